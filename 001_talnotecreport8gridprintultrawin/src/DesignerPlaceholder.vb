@@ -1,0 +1,3 @@
+Public Class DesignerPlaceholder
+
+End Class
