@@ -268,7 +268,7 @@ Public Class SBSettingsXMLIO2
 
             ' These arguments (3, EncryptBase3x53, Hash) must match the decryption in GetValue, or
             ' stored values cannot be read back.
-            Dim lcSettingsValue As String = SBCrypt2.IB1300StringCryptWithCheckSum(System.Text.Encoding.UTF8.GetString(loMemStream.ToArray), vCryptKey, 3, SBCrypt2.SBCryptModeEnum.EncryptBase3x53, SBCrypt2.SBCheckSumType.Hash)
+            Dim lcSettingsValue As String = SBCrypt3.IB1300StringCryptWithCheckSum(System.Text.Encoding.UTF8.GetString(loMemStream.ToArray), vCryptKey, 3, SBCrypt3.SBCryptModeEnum.EncryptBase3x53, SBCrypt3.SBCheckSumType.Hash)
             loMemStream.Close()
             loMemStream = Nothing
             lbRetVal = Me.SetValue(Of String)(vSection, vKey, lcSettingsValue)
@@ -295,7 +295,7 @@ Public Class SBSettingsXMLIO2
                 'Special handling to check if settings is saved with old SBCrypt class
                 'Because with this class we would have different encryption for section/key/values
                 '1) user standard encryption
-                lcDecrypted = SBCrypt2.IB1300StringCryptWithCheckSum(lcSettingsValue, vCryptKey, 3, SBCrypt2.SBCryptModeEnum.DecryptBase3x53, SBCrypt2.SBCheckSumType.Hash)
+                lcDecrypted = SBCrypt3.IB1300StringCryptWithCheckSum(lcSettingsValue, vCryptKey, 3, SBCrypt3.SBCryptModeEnum.DecryptBase3x53, SBCrypt3.SBCheckSumType.Hash)
                 '2) if failed (empty string), try SBCrypt version encrypted value
                 If (SBZalrorio.ZALRORIOOnkoArvoTyhjaTaiNull(lcDecrypted)) Then
                     lcDecrypted = SBCrypt.IB1300StringCryptWithCheckSum(lcSettingsValue, vCryptKey, 3, SBCrypt.SBCryptModeEnum.Decrypt)
