@@ -9,6 +9,14 @@ PIDS=()
 cleanup() { for p in "${PIDS[@]}"; do kill "$p" 2>/dev/null || true; done; }
 trap cleanup EXIT
 # --- hosts used by the tests (each stand-in is named in the README) ---
+# SQL Server stand-in (stubs/SqlServer) on 127.0.0.1:14330, fresh data folder each run
+SQLDATA=$(mktemp -d)
+mono stubs/SqlServer/bin/Release/SqlServerStandIn.exe --port 14330 --sa-password 'StandIn#2024' --data "$SQLDATA" & PIDS+=($!)
+for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done
+# SMTP server for 005's mail tests: Debian's aiosmtpd on 127.0.0.1:25, saving each message to a Maildir
+export TALNOTEC_MAILDIR="$PWD/out/talnotec-mail"
+/usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:25 -c aiosmtpd.handlers.Mailbox "$TALNOTEC_MAILDIR" & PIDS+=($!)
+for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/25) 2>/dev/null && break; sleep 0.2; done
 # --- end of hosts ---
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 xvfb-run -a mono "$RUNNER" $(ls tests/*/bin/Release/*.Tests.dll) -parallel none

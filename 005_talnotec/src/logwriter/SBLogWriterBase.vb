@@ -327,7 +327,7 @@ Namespace logwriter
         Public Sub WriteLogRowWithItemValueIFItemKeyExists(Of MyType)(ByVal vText As String, ByVal vItemKey As String)
             ' Nothing is written when the key is missing.
             If CounterCollection.ContainsKey(vItemKey) Then
-                Dim vNumText As String = String.Format(vText, MemoryItem_CurrentValue(Of MyType)(vItemKey).ToString())
+                Dim vNumText As String = MemoryItem_CurrentValue(Of MyType)(vItemKey).ToString()
                 If vText.IndexOf("{0}") > -1 Then
                     Append(String.Format(vText, vNumText))
                 Else

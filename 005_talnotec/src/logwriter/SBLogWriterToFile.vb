@@ -50,7 +50,10 @@ Namespace logwriter
         ''' <returns></returns>
         ''' <remarks></remarks>
         Public Function ReadLog() As String
-            Return voS.ToString()
+            voS.Flush()
+            Using vReader As New IO.StreamReader(New IO.FileStream(voS.Name, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
+                Return vReader.ReadToEnd()
+            End Using
         End Function
 #End Region
 
@@ -150,7 +153,7 @@ Namespace logwriter
             Dim bytText() As Byte
             Dim vStr As String
 
-            vStr = CreateText(vText, AddTimeStamp)
+            vStr = vText
             If Not IsNothing(vValue) Then
                 vStr = SBZalrorio.ZALRORIOYhdistaMJ(vStr, vValue, " ")
             End If

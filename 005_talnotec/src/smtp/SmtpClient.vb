@@ -176,7 +176,7 @@ Namespace smtp
             messageBody.Append("--" & boundary & vbCr & vbLf)
             messageBody.Append("Content-Type: text/html; charset=us-ascii" & vbCr & vbLf)
             messageBody.Append("Content-Transfer-Encoding: ")
-            messageBody.Append("quoted - printable")
+            messageBody.Append("quoted-printable")
             messageBody.Append(vbCr & vbLf & vbCr & vbLf)
             ' Body goes in unchanged. The later Encoding.ASCII conversion turns any non-ASCII
             ' character into '?'.
@@ -221,7 +221,7 @@ Namespace smtp
             encapsulatedBuilder.Append(messageboundary)
             encapsulatedBuilder.Append("""" & vbCr & vbLf)
             encapsulatedBuilder.Append("Content-Transfer-Encoding: ")
-            encapsulatedBuilder.Append(2)
+            encapsulatedBuilder.Append("7bit")
             encapsulatedBuilder.Append(vbCr & vbLf)
             encapsulatedBuilder.Append(Content)
 
@@ -264,7 +264,7 @@ Namespace smtp
             encapsulatedBuilder.Append("""; protocol=""application/x-pkcs7-signature""; micalg=SHA1; ")
             encapsulatedBuilder.Append(vbCr & vbLf)
             encapsulatedBuilder.Append("Content-Transfer-Encoding: ")
-            encapsulatedBuilder.Append(2)
+            encapsulatedBuilder.Append("7bit")
             encapsulatedBuilder.Append(vbCr & vbLf & vbCr & vbLf)
             encapsulatedBuilder.Append(content)
 
@@ -278,7 +278,7 @@ Namespace smtp
             Dim encryptedStream As New MemoryStream(encryptedBytes)
             ' The view reads the stream when the message is sent, so the stream is left open here.
             ' Base64 is used because the encoded CMS bytes are binary.
-            Dim alternteview As New AlternateView(encryptedStream, "application/pkcs7-mime; smime-type=signed-data;name=smime.p7m") With {
+            Dim alternteview As New AlternateView(encryptedStream, New System.Net.Mime.ContentType("application/pkcs7-mime; smime-type=signed-data;name=smime.p7m")) With {
                 .TransferEncoding = System.Net.Mime.TransferEncoding.Base64
             }
 

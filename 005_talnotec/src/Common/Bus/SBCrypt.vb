@@ -20,7 +20,7 @@ Namespace Common.Bus
         End Function
 
         ''' <summary>
-        ''' Nothing when the checksum does not match.
+        ''' An empty string when the checksum does not match.
         ''' </summary>
         Public Shared Function IB1300StringCryptWithCheckSum(ByVal OrigTxt As String, ByVal CryptKey As String, ByVal vCheckSumLenght As Integer, ByVal vAction As SBCryptModeEnum) As String
             Return SBCrypt3.IB1300StringCryptWithCheckSum(OrigTxt, CryptKey, vCheckSumLenght, CType(vAction, SBCrypt3.SBCryptModeEnum), SBCrypt3.SBCheckSumType.CompatibilityModeAscii)

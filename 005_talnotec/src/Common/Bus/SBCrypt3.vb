@@ -237,7 +237,7 @@ Namespace Common.Bus
                                 NCW = ACW
                             Else
                                 xWK = ACW - KeyZ + 1       ''Normierung der Zahl als Minuend auf die StartChar–Zahl
-                                If xWK < 0 Then
+                                If xWK <= 0 Then
                                     xWK = (EndChar - KeyZ + 1) + (ACW - StartChar + 1)
                                 End If
                                 'Wert zwischen 0 und StartChar, EndChar  + verschoeben um StartChar
@@ -252,7 +252,7 @@ Namespace Common.Bus
                                 NCW = ACW
                             Else
                                 xWK = ACW - KeyZ + 1       ''Normierung der Zahl als Minuend auf die StartChar–Zahl
-                                If xWK < 0 Then
+                                If xWK <= 0 Then
                                     xWK = (EndChar - KeyZ + 1) + (ACW - StartChar + 1)
                                 End If
                                 'Wert zwischen 0 und StartChar, EndChar  + verschoeben um StartChar
@@ -268,7 +268,7 @@ Namespace Common.Bus
                                 NCW = ACW
                             Else
                                 xWK = ACW - KeyZ + 1       ''Normierung der Zahl als Minuend auf die StartChar–Zahl
-                                If xWK < 0 Then
+                                If xWK <= 0 Then
                                     xWK = (EndChar - KeyZ + 1) + (ACW - StartChar + 1)
                                 End If
                                 'Wert zwischen 0 und StartChar, EndChar  + verschoeben um StartChar
@@ -300,7 +300,7 @@ Namespace Common.Bus
                                 NCW = ACW
                             Else
                                 xWK = ACW - KeyZ + 1       ''Normierung der Zahl als Minuend auf die StartChar–Zahl
-                                If xWK < 0 Then
+                                If xWK <= 0 Then
                                     xWK = (EndChar - KeyZ + 1) + (ACW - StartChar + 1)
                                 End If
                                 'Wert zwischen 0 und StartChar, EndChar  + verschoeben um StartChar

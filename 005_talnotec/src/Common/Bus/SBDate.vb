@@ -71,7 +71,7 @@ Public Class SBDate
             ' Steps back by the day-number gap: a Wednesday (3) with a Monday (1) start gives -2.
             iDayIncrementer = (vWeekStartDay - vDate.DayOfWeek)
         Else
-            iDayIncrementer = (vWeekStartDay - (vWeekStartDay + 6))
+            iDayIncrementer = (vWeekStartDay - (vDate.DayOfWeek + 7))
         End If
 
         Return DateAdd("d", iDayIncrementer, vDate)

@@ -331,10 +331,10 @@ Public Class SBFile
     Public Function ForceDelete(vPath As String) As Boolean
 
         Dim vPalauttava As Boolean = False
-        Dim vFa As New SBFileAccessAttributes(vPath)
+        Dim vFa As SBFileAccessAttributes = If(File.Exists(vPath), New SBFileAccessAttributes(vPath), Nothing)
         Dim vDeletePossible As Boolean
 
-        If vFa.CanWrite = False Then
+        If vFa IsNot Nothing AndAlso vFa.CanWrite = False Then
             Try
                 File.SetAttributes(vPath, File.GetAttributes(vPath) - FileAttributes.ReadOnly)
             Catch e As Exception

@@ -60,9 +60,9 @@ Public Class SBFileAccess
     Public Sub New(ByVal vPath As String)
         Try
             Me.FileNameWithPath = vPath
-            ' Attributes and rights are built only for an existing file and stay Nothing
+            ' Attributes and rights are built only for an existing file or folder and stay Nothing
             ' otherwise, so every check tests HasFile first.
-            If File.Exists(vPath) Then
+            If File.Exists(vPath) OrElse Directory.Exists(vPath) Then
                 _HasFile = True
                 FileAccessAttributes = New SBFileAccessAttributes(vPath)
                 FileAccessUserRights = New SBFileAccessUserRights(vPath)

@@ -353,7 +353,7 @@ Public Class SBFormat
         Return BusToUi_Dbl(vValue, vDesimaaleja, False, False, False)
     End Function
     Public Shared Function BusToUi_Dbl(ByVal vValue As Nullable(Of Double), ByVal vDesimaaleja As Integer, ByVal vTyhjatDesimaalitPois As Boolean) As String
-        Return BusToUi_Dbl(vValue, vDesimaaleja, vTyhjatDesimaalitPois, False, False)
+        Return BusToUi_Dbl(vValue, vDesimaaleja, False, vTyhjatDesimaalitPois, False)
     End Function
     ''' <summary>
     ''' Formats a Double with space-grouped thousands in the current culture. With 2 decimals 1234.5
@@ -438,7 +438,7 @@ Public Class SBFormat
         Return BusToUi_Single(vValue, vDesimaaleja, False, False, False)
     End Function
     Public Shared Function BusToUi_Single(ByVal vValue As Nullable(Of Single), ByVal vDesimaaleja As Integer, ByVal vTyhjatDesimaalitPois As Boolean) As String
-        Return BusToUi_Single(vValue, vDesimaaleja, vTyhjatDesimaalitPois, False, False)
+        Return BusToUi_Single(vValue, vDesimaaleja, False, vTyhjatDesimaalitPois, False)
     End Function
     ''' <summary>
     ''' Same formatting rules as BusToUi_Dbl, applied to Single.
@@ -1739,9 +1739,8 @@ Public Class SBFormat
                 vD2UiDesimal = 0   'ei desimaaleja
             End If
 
-            ' The three-argument BusToUi_Dbl passes its flag on as vNaytaNollaTyhjana, so
             ' vShowZeroAsEmpty blanks a zero result.
-            vRetVal = BusToUi_Dbl(vRound, vD2UiDesimal, vShowZeroAsEmpty)
+            vRetVal = BusToUi_Dbl(vRound, vD2UiDesimal, vShowZeroAsEmpty, False, False)
         Else
             ' 999 skips the grouped pattern; the culture's default ToString is used, without group
             ' spaces.

@@ -256,7 +256,7 @@ Namespace Common.Bus
                             Return CStr(CInt(SBFormat.RecoToBus_Short(proSettingsReco.Tables("ZalrorioSettings").DefaultView.Item(0).Item("NumberValue"))))
 
                         Case "SYSTEM.INT32"
-                            Return CStr(CInt(SBFormat.RecoToBus_Short(proSettingsReco.Tables("ZalrorioSettings").DefaultView.Item(0).Item("NumberValue"))))
+                            Return CStr(CInt(SBFormat.RecoToBus_Int(proSettingsReco.Tables("ZalrorioSettings").DefaultView.Item(0).Item("NumberValue"))))
 
                         Case "SYSTEM.DOUBLE"
                             Return CStr(SBFormat.RecoToBus_Dbl(proSettingsReco.Tables("ZalrorioSettings").DefaultView.Item(0).Item("NumberValue")))

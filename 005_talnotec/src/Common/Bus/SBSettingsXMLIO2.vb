@@ -25,7 +25,7 @@ Namespace Common.Bus
 ''' own file IO class
 ''' </summary>
 Public Class SBSettingsXMLIO2
-    Implements IDisposable
+    Implements IDisposable, ISBSettingProvider
 
     Public SBErr As New SBErr
     Private proSettingsReco As DataSet
@@ -151,7 +151,7 @@ Public Class SBSettingsXMLIO2
     ''' Returns vDefault when the file cannot be opened or no row matches. Only the first matching
     ''' row is used.
     ''' </summary>
-    Public Function GetValue(Of mytype)(ByVal vSection As String, ByVal vKey As String, ByVal vDefault As mytype) As mytype
+    Public Function GetValue(Of mytype)(ByVal vSection As String, ByVal vKey As String, ByVal vDefault As mytype) As mytype Implements ISBSettingProvider.GetValue
         Dim loRetVal As mytype
         If OpenSettingsRecoIF() Then
             Dim loRows() As DataRow = GetFilteredRow(vSection, prConfKey, vKey)
@@ -194,7 +194,7 @@ Public Class SBSettingsXMLIO2
     ''' Changes stay in memory until SaveSettings. An existing row gets only the column for mytype
     ''' written, and its other columns keep their values.
     ''' </summary>
-    Public Function SetValue(Of mytype)(ByVal vSection As String, ByVal vKey As String, ByVal vValue As mytype) As Boolean
+    Public Function SetValue(Of mytype)(ByVal vSection As String, ByVal vKey As String, ByVal vValue As mytype) As Boolean Implements ISBSettingProvider.SetValue
 
         Dim loRetVal As Boolean
         Dim lowRow As DataRow = Nothing
@@ -225,7 +225,7 @@ Public Class SBSettingsXMLIO2
     ''' Writes the whole DataSet over prFileName. If nothing was ever loaded, nothing is written and
     ''' True is returned.
     ''' </summary>
-    Public Function SaveSettings() As Boolean
+    Public Function SaveSettings() As Boolean Implements ISBSettingProvider.SaveSettings
         Dim lbRetVal As Boolean
 
         If ((IsNothing(proSettingsReco)) = False) Then

@@ -513,7 +513,7 @@ Public Class SBWeb
             Case "wbmp"
                 nMIMEType = "image/vnd.wap.wbmp"
 
-            Case "wbmxl"
+            Case "wbxml"
                 nMIMEType = "application/vnd.wap.wbxml"
 
             Case "wml"

@@ -34,8 +34,8 @@ Public NotInheritable Class SBZalrorio
             ' With vStartingRight True, this moves the trailing run of digits into numeroStr and
             ' leaves the prefix before it in vString.
             While vString.Length <> 0
-                If IsNumeric(Right(vString, 1)) Then
-                    numeroStr = IIf(vStartingRight, Right(vString, 1), Left(vString, 1)).ToString & numeroStr
+                If IsNumeric(IIf(vStartingRight, Right(vString, 1), Left(vString, 1))) Then
+                    numeroStr = IIf(vStartingRight, Right(vString, 1) & numeroStr, numeroStr & Left(vString, 1)).ToString
                     vString = IIf(vStartingRight, Left(vString, Len(vString) - 1), Right(vString, Len(vString) - 1)).ToString
 
                     ' nollia ends as the count of leading zeros in the digit run: "007" gives 2,
