@@ -14,7 +14,7 @@ SQLDATA=$(mktemp -d)
 mono stubs/SqlServer/bin/Release/SqlServerStandIn.exe --port 14330 --sa-password 'StandIn#2024' --data "$SQLDATA" & PIDS+=($!)
 for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done
 # SMTP server for 005's mail tests: Debian's aiosmtpd on 127.0.0.1:25, saving each message to a Maildir
-export TALNOTEC_MAILDIR="$PWD/out/talnotec-mail"; mkdir -p "$TALNOTEC_MAILDIR"
+export TALNOTEC_MAILDIR="$PWD/out/talnotec-mail"; mkdir -p "$TALNOTEC_MAILDIR"/{cur,new,tmp}
 /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:25 -c aiosmtpd.handlers.Mailbox "$TALNOTEC_MAILDIR" & PIDS+=($!)
 for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/25) 2>/dev/null && break; sleep 0.2; done
 # --- end of hosts ---
