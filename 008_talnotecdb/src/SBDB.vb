@@ -397,17 +397,18 @@ Public Class SBDB
                 LResult.ReturnValue = LCmd.ExecuteNonQuery()
                 LRetryCount = 0
             Catch ex As SqlException
-                ' Same retry rules as the OLE DB overload.
-                Select Case ex.ErrorCode
-                    Case -2147217873, -2146232060
-                        LResult.SBErr.SetError(ex.ErrorCode, ex.Message)
+                ' Same retry rules as the OLE DB overload, on the SQL Server error number
+                ' (2627 is a duplicate key).
+                Select Case ex.Number
+                    Case -2147217873, -2146232060, 2627
+                        LResult.SBErr.SetError(ex.Number, ex.Message)
                         LRetryCount = 0
                     Case 0
                         LRetryCount = 0
                     Case Else
                         LRetryCount += 1
                         If LRetryCount > 100 Then
-                            LResult.SBErr.SetError(ex.ErrorCode, ex.Message)
+                            LResult.SBErr.SetError(ex.Number, ex.Message)
                             LRetryCount = 0
                         End If
                 End Select
@@ -727,7 +728,7 @@ Public Class SBDB
         Dim LIsRerun As Boolean
         Dim LResult As New SBFunctionResult(Of Long)
         Dim LIDArvo As Integer
-        Dim LSQL As String = String.Empty
+        Dim LSQL As String = vQuery
         Dim LRerunCount As Integer = 0
         Do
             Dim LRet As SBFunctionResult(Of Long)
@@ -790,7 +791,7 @@ Public Class SBDB
         Dim LIsRerun As Boolean
         Dim LResult As New SBFunctionResult(Of Long)
         Dim LIDArvo As Integer
-        Dim LSQL As String = String.Empty
+        Dim LSQL As String = vQuery
         Dim LRerunCount As Integer = 0
         Do
             Dim LRet As SBFunctionResult(Of Long)
@@ -814,7 +815,8 @@ Public Class SBDB
             LRet = SQLExecute(LSQL, voConnection, voTrans)
             If LRet.HasError Then
                 LRerunCount += 1
-                If LRet.SBErr.ErrorNumber = -2147217873 Or LRet.SBErr.ErrorNumber = -2146232060 Then
+                If LRet.SBErr.ErrorNumber = -2147217873 Or LRet.SBErr.ErrorNumber = -2146232060 Or
+                   LRet.SBErr.ErrorNumber = 2627 Then
                     LIsRerun = True
                 Else
                     LIsRerun = False

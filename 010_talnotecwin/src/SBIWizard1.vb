@@ -5,7 +5,7 @@ Imports talnotec.win.Controls
 ''' </summary>
 <Obsolete()> _
 Public Class SBIWizard1
-    Inherits SBWizard1
+    Inherits SBWizard
 
 
     ''' <summary>

@@ -62,21 +62,30 @@ Friend Module SqlText
         Return EndOfComment(s, i)
     End Function
 
-    ''' <summary>The statements of a batch, split on semicolons outside literals and comments.</summary>
+    Private ReadOnly StatementStart As New Regex("\G\s*(INSERT|UPDATE|DELETE|CREATE|DROP|ALTER|EXEC|EXECUTE)\b", RegexOptions.IgnoreCase)
+
+    ''' <summary>
+    ''' The statements of a batch: split on semicolons outside literals and comments, and, as T-SQL
+    ''' needs no semicolons, before a line that starts a new INSERT, UPDATE, DELETE, CREATE, DROP,
+    ''' ALTER or EXEC outside parentheses.
+    ''' </summary>
     Public Function Split(batch As String) As List(Of String)
         Dim list As New List(Of String)
-        Dim start = 0, i = 0
+        Dim start = 0, i = 0, depth = 0
         While i < batch.Length
             Dim j = SkipQuoted(batch, i)
             If j > i Then
                 i = j
-            ElseIf batch(i) = ";"c Then
-                list.Add(batch.Substring(start, i - start))
-                i += 1
-                start = i
-            Else
-                i += 1
+                Continue While
             End If
+            Dim c = batch(i)
+            If c = "("c Then depth += 1
+            If c = ")"c Then depth -= 1
+            If c = ";"c OrElse (c = ControlChars.Lf AndAlso depth = 0 AndAlso StatementStart.IsMatch(batch, i + 1)) Then
+                list.Add(batch.Substring(start, i - start))
+                start = i + 1
+            End If
+            i += 1
         End While
         list.Add(batch.Substring(start))
         list.RemoveAll(Function(x) Lex(x).Count = 0)
@@ -153,8 +162,8 @@ Friend Module SqlText
 
     ''' <summary>
     ''' Rewrites one T-SQL statement for SQLite: N'…' and […] quoting, TOP n, GETDATE(), ISNULL,
-    ''' LEN, CONVERT(type, x), @@IDENTITY / SCOPE_IDENTITY(), IDENTITY(1,1), db..table, dbo.,
-    ''' (MAX), SYSTEM_USER, DB_NAME() and SERVERPROPERTY('productversion').
+    ''' LEN, CONVERT(type, x), INSERT without INTO, @@IDENTITY / SCOPE_IDENTITY(), IDENTITY(1,1),
+    ''' db..table, dbo., (MAX), SYSTEM_USER, DB_NAME() and SERVERPROPERTY('productversion').
     ''' </summary>
     Public Function ToSqlite(stmt As String, login As String, database As String) As String
         Dim lits As New List(Of String)
@@ -185,6 +194,7 @@ Friend Module SqlText
             End If
         End While
         Dim s = code.ToString()
+        s = Regex.Replace(s, "^\s*INSERT\s+(?!INTO\b)", "INSERT INTO ", RegexOptions.IgnoreCase)
         Dim top = Regex.Match(s, "^\s*SELECT\s+(DISTINCT\s+)?TOP\s*\(?\s*(\d+)\s*\)?", RegexOptions.IgnoreCase)
         If top.Success Then s = "SELECT " & top.Groups(1).Value & s.Substring(top.Length) & " LIMIT " & top.Groups(2).Value
         For r = 0 To Rewrites.GetLength(0) - 1

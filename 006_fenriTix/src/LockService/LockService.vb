@@ -603,7 +603,7 @@ Namespace LockService
             webRequest.Headers.Add("SessionId", Me.SessionID)
             ' The caller gets the wrapper and not the raw request. The provider is passed as it
             ' stands at this moment, which is Nothing if ContentEncodingProvider was never set.
-            Return New bus.ws.WSClientWebRequestHandlerSydeto(webRequest, _ContentProvider)
+            Return New WSClientWebRequestHandlerSydeto(webRequest, _ContentProvider)
         End Function
         
         ''' <summary>

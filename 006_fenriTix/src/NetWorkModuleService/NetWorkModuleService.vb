@@ -208,7 +208,7 @@ Namespace NetWorkModuleService
         
         '''<remarks/>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/GetCalendarIds", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function GetCalendarIds(ByVal paramList As GetCalendarIdsParam) As GetCalendarIdsResult
+        Public Function GetCalendarIds(ByVal paramList As LockService.GetCalendarIdsParam) As GetCalendarIdsResult
             ' The operation string must equal this method's name, because Invoke looks up the
             ' method's SOAP attributes by that name. Renaming one without the other breaks the
             ' call. In the wrapped document style the return value is the first entry of results.
@@ -218,7 +218,7 @@ Namespace NetWorkModuleService
         End Function
         
         '''<remarks/>
-        Public Overloads Sub GetCalendarIdsAsync(ByVal paramList As GetCalendarIdsParam)
+        Public Overloads Sub GetCalendarIdsAsync(ByVal paramList As LockService.GetCalendarIdsParam)
             ' This overload passes Nothing as userState, so the call carries no token that
             ' CancelAsync or a completed handler could match it to. Use the two-argument overload
             ' when calls must be told apart.
@@ -226,7 +226,7 @@ Namespace NetWorkModuleService
         End Sub
         
         '''<remarks/>
-        Public Overloads Sub GetCalendarIdsAsync(ByVal paramList As GetCalendarIdsParam, ByVal userState As Object)
+        Public Overloads Sub GetCalendarIdsAsync(ByVal paramList As LockService.GetCalendarIdsParam, ByVal userState As Object)
             ' The completion delegate is created on first use and then reused by every later async
             ' call of this operation.
             If (Me.GetCalendarIdsOperationCompleted Is Nothing) Then

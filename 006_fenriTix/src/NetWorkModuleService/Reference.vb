@@ -657,7 +657,7 @@ Namespace NetWorkModuleService
         ''' </summary>
         Private netWorkModuleDeviceIdsField() As System.Guid
         
-        Private queryParamField As QueryParam
+        Private queryParamField As LockService.QueryParam
         
         '''<remarks/>
         Public Property NetWorkModuleDeviceIds() As System.Guid()
@@ -670,7 +670,7 @@ Namespace NetWorkModuleService
         End Property
         
         '''<remarks/>
-        Public Property QueryParam() As QueryParam
+        Public Property QueryParam() As LockService.QueryParam
             Get
                 Return Me.queryParamField
             End Get
@@ -992,7 +992,7 @@ Namespace NetWorkModuleService
         ''' QueryParam and CalendarIds may be Nothing, but OnlyLockRelays and RealEstateId are value
         ''' types and always go out. OnlyLockRelays is False unless set.
         ''' </summary>
-        Private queryParamField As QueryParam
+        Private queryParamField As LockService.QueryParam
         
         Private calendarIdsField() As System.Guid
         
@@ -1005,7 +1005,7 @@ Namespace NetWorkModuleService
         Private realEstateIdField As System.Guid
         
         '''<remarks/>
-        Public Property QueryParam() As QueryParam
+        Public Property QueryParam() As LockService.QueryParam
             Get
                 Return Me.queryParamField
             End Get

@@ -377,7 +377,7 @@ Namespace ZoneService
         
         Private zoneIdsField() As System.Guid
         
-        Private queryParamField As QueryParam
+        Private queryParamField As LockService.QueryParam
         
         Public Property ZoneIds() As System.Guid()
             Get
@@ -388,7 +388,7 @@ Namespace ZoneService
             End Set
         End Property
         
-        Public Property QueryParam() As QueryParam
+        Public Property QueryParam() As LockService.QueryParam
             Get
                 Return Me.queryParamField
             End Get

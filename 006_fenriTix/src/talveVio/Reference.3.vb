@@ -67,13 +67,13 @@ Namespace talveVio
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As dsZalrorioReportText.ZalrorioReportTextDataTable
+        Public ReadOnly Property Result() As dsBelvaLor.BelvaLorDataTable
             Get
                 Me.RaiseExceptionIfNecessary
                 ' Each read returns the same table instance, so rows changed by one reader are
                 ' seen by later reads. A Nothing element gives Nothing, and an element of another
                 ' type throws InvalidCastException.
-                Return CType(Me.results(0),dsZalrorioReportText.ZalrorioReportTextDataTable)
+                Return CType(Me.results(0),dsBelvaLor.BelvaLorDataTable)
             End Get
         End Property
     End Class
@@ -93,12 +93,12 @@ Namespace talveVio
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As dsZalrorioReportText.ZalrorioReportTextDataTable
+        Public ReadOnly Property Result() As dsBelvaLor.BelvaLorDataTable
             Get
                 Me.RaiseExceptionIfNecessary
                 ' Returns the same table instance on every read. A Nothing element gives Nothing,
                 ' so callers must check before using rows.
-                Return CType(Me.results(0),dsZalrorioReportText.ZalrorioReportTextDataTable)
+                Return CType(Me.results(0),dsBelvaLor.BelvaLorDataTable)
             End Get
         End Property
     End Class

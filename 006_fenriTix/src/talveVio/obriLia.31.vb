@@ -11,7 +11,7 @@ Namespace talveVio
     
     Partial Public Class obriLia
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
-        Implements fenriTix.SharedServerObjects.IHasHttpContentEncodingProvider, fenriTix.SharedServerObjects.ISessionContainer
+        Implements fenriTix.bus.ws.IHasHttpContentEncodingProvider, fenriTix.bus.ws.ISessionContainer
         
         ''' <summary>
         ''' Each operation here comes in three forms: a blocking function, a pair of Async overloads

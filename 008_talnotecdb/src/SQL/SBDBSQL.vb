@@ -82,6 +82,12 @@ Public Class SBDBSQL
 
     End Function
 
+    Private Shared Function SQLVaihdaSanaLainaustenUlkopuolella(ByVal vTeksti As String, ByVal vSana As String, ByVal vKorvattava As String) As String
+        Return System.Text.RegularExpressions.Regex.Replace(vTeksti, "\b" & vSana & "\b",
+            Function(m) If(SQLOnkoLainausMerkkiPaalla(vTeksti, m.Index + 1), m.Value, vKorvattava),
+            System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+    End Function
+
     ''' <summary>
     ''' True when an odd number of single quotes stands before position vMerkki, meaning that
     ''' position is inside a literal. In "a='x'" position 4 is inside, the opening quote itself
@@ -319,10 +325,10 @@ Public Class SBDBSQL
 
                 vKomento = SQLServerKonvertoinnit(vKomento)
                 vKomento = SQLVaihdaLainaustenUlkopuolisetMerkit(vKomento, " DISTINCTROW ", " ")
-                ' Runs after the function rewrites; matching is case-insensitive and skips quoted
-                ' text, so 'True' inside a literal stays.
-                vKomento = SQLVaihdaLainaustenUlkopuolisetMerkit(vKomento, "True", "-1")
-                vKomento = SQLVaihdaLainaustenUlkopuolisetMerkit(vKomento, "False", "0")
+                ' Runs after the function rewrites; matching is case-insensitive, whole words only,
+                ' and skips quoted text, so 'True' inside a literal or FalseCount stays.
+                vKomento = SQLVaihdaSanaLainaustenUlkopuolella(vKomento, "True", "-1")
+                vKomento = SQLVaihdaSanaLainaustenUlkopuolella(vKomento, "False", "0")
 
         End Select
 

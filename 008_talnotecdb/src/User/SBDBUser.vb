@@ -1019,7 +1019,7 @@ Public Class SBDBUser
     Public Shared Function MigrateUsersToContainedDatabase(connection As SqlConnection, users As IEnumerable(Of String)) As Integer
         Dim migrations As New List(Of ContainedDatabaseUserMigration)()
 
-        For Each user In users
+        For Each user As String In users
             migrations.Add(New ContainedDatabaseUserMigration(user))
         Next
 
@@ -1031,7 +1031,7 @@ Public Class SBDBUser
 
         Dim migratedUsersCount As Integer = 0
 
-        For Each user In users
+        For Each user As ContainedDatabaseUserMigration In users
             Using cmd As New SqlCommand
                 cmd.Connection = connection
                 cmd.CommandType = CommandType.StoredProcedure
@@ -1047,10 +1047,8 @@ Public Class SBDBUser
             End Using
         Next
 
-        ' The result is users.Length minus the sum of the ExecuteNonQuery return values. For
-        ' example, three users whose calls return 1, 0 and 1 give 3 - 2 = 1. A call that returns
-        ' -1 (no row count reported) raises the result by one.
-        Return users.Length - migratedUsersCount
+        ' The result is the sum of the ExecuteNonQuery return values, the number of users migrated.
+        Return migratedUsersCount
 
     End Function
 

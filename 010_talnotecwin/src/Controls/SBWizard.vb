@@ -179,8 +179,10 @@ Public Class SBWizard
     Public Function InitializeWizard(ByVal voTabs As UltraTabControl, _
                                      ByVal vRoute As List(Of Integer), _
                                      ByVal voActiveControlList As Dictionary(Of Integer, Control)) As Boolean
-        InitializeWizard(voTabs, voActiveControlList)
-
+        proTabs = voTabs
+        _ActiveControlList = voActiveControlList
+        ' The wizard starts on the first point of the given route.
+        Return SetRoute(vRoute) And PageSelect(prRoute(0).RoutePoint, True)
     End Function
 
 
@@ -217,7 +219,7 @@ Public Class SBWizard
         ' After this prRoute is Nothing, and every route method throws NullReferenceException.
         prRoute.Clear()
         prRoute = Nothing
-        Dispose(Me.Disposing)
+        Dispose(True)
     End Sub
 
 #End Region

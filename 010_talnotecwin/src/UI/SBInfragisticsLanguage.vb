@@ -26,7 +26,7 @@ Public NotInheritable Class SBInfragisticsLanguage
         ' With tryParents True, the first set found walking up the culture's parents is returned.
         ' Its entries are not merged with parent cultures, so a key must be in that file to be
         ' applied.
-        moEnumerator = My.Resources.InfragisticsShared.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
+        moEnumerator = Global.My.Resources.InfragisticsShared.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
         While moEnumerator.MoveNext
             ' The resource key is passed as the Infragistics string name, and the value as its
             ' replacement text.
@@ -42,7 +42,7 @@ Public NotInheritable Class SBInfragisticsLanguage
         moResource = Infragistics.Win.UltraWinGrid.Resources.Customizer
         moResource.ResetAllCustomizedStrings()
 
-        moEnumerator = My.Resources.InfragisticsWinGrid.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
+        moEnumerator = Global.My.Resources.InfragisticsWinGrid.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
         While moEnumerator.MoveNext
             moResource.SetCustomizedString(moEnumerator.Key.ToString, moEnumerator.Value.ToString)
         End While
@@ -54,7 +54,7 @@ Public NotInheritable Class SBInfragisticsLanguage
         moResource = Infragistics.Win.UltraWinCalcManager.Resources.Customizer
         moResource.ResetAllCustomizedStrings()
 
-        moEnumerator = My.Resources.InfragisticsWinCalcManager.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
+        moEnumerator = Global.My.Resources.InfragisticsWinCalcManager.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
         While moEnumerator.MoveNext
             moResource.SetCustomizedString(moEnumerator.Key.ToString, moEnumerator.Value.ToString)
         End While
@@ -66,7 +66,7 @@ Public NotInheritable Class SBInfragisticsLanguage
         moResource = Infragistics.Win.UltraWinSchedule.Resources.Customizer
         moResource.ResetAllCustomizedStrings()
 
-        moEnumerator = My.Resources.InfragisticsWinSchedule.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
+        moEnumerator = Global.My.Resources.InfragisticsWinSchedule.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
         While moEnumerator.MoveNext
             moResource.SetCustomizedString(moEnumerator.Key.ToString, moEnumerator.Value.ToString)
         End While
@@ -78,7 +78,7 @@ Public NotInheritable Class SBInfragisticsLanguage
         moResource = Infragistics.Win.UltraWinTabControl.Resources.Customizer
         moResource.ResetAllCustomizedStrings()
 
-        moEnumerator = My.Resources.InfragisticsWinTab.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
+        moEnumerator = Global.My.Resources.InfragisticsWinTab.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
         While moEnumerator.MoveNext
             moResource.SetCustomizedString(moEnumerator.Key.ToString, moEnumerator.Value.ToString)
         End While
@@ -90,7 +90,7 @@ Public NotInheritable Class SBInfragisticsLanguage
         moResource = Infragistics.Win.UltraWinToolbars.Resources.Customizer
         moResource.ResetAllCustomizedStrings()
 
-        moEnumerator = My.Resources.InfragisticsWinToolbarsManager.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
+        moEnumerator = Global.My.Resources.InfragisticsWinToolbarsManager.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
         While moEnumerator.MoveNext
             moResource.SetCustomizedString(moEnumerator.Key.ToString, moEnumerator.Value.ToString)
         End While
@@ -102,7 +102,7 @@ Public NotInheritable Class SBInfragisticsLanguage
         moResource = Infragistics.Win.UltraWinTabbedMdi.Resources.Customizer
         moResource.ResetAllCustomizedStrings()
 
-        moEnumerator = My.Resources.InfragisticsWinTabbedMdi.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
+        moEnumerator = Global.My.Resources.InfragisticsWinTabbedMdi.ResourceManager.GetResourceSet(voCulture, True, True).GetEnumerator()
         While moEnumerator.MoveNext
             moResource.SetCustomizedString(moEnumerator.Key.ToString, moEnumerator.Value.ToString)
         End While

@@ -99,7 +99,7 @@ Public Class SBScreen
             Return False
         End If
 
-        Return Nothing
+        Return True
     End Function
 
     Public Sub SetFormLocation(vofForm As Form, voLocation As Rectangle, Optional vMaximize As Boolean = True)

@@ -76,7 +76,7 @@ Public NotInheritable Class SBWinFormUIZalrorio
         Dim lsErrorText As String
         ' Example: a first detail child with Code "E1" and Message "Not found" gives "E1 Not
         ' found".
-        lsErrorText = System.Convert.ToString(IIf(voSoapEx.Detail.ChildNodes.Count > 0, voSoapEx.Detail.ChildNodes(0).Attributes("Code").Value & " " & voSoapEx.Detail.ChildNodes(0).Attributes("Message").Value, voSoapEx.Message))
+        lsErrorText = System.Convert.ToString(If(voSoapEx.Detail.ChildNodes.Count > 0, voSoapEx.Detail.ChildNodes(0).Attributes("Code").Value & " " & voSoapEx.Detail.ChildNodes(0).Attributes("Message").Value, voSoapEx.Message))
 
         Call ZalrorioShowError(vUserFriendlyMessageText, lsErrorText, vTitle, vMessageFormStyle, settings)
     End Sub
@@ -340,7 +340,7 @@ Public NotInheritable Class SBWinFormUIZalrorio
         Dim lnFound As Integer = -1
 
         For lnI = 0 To voListBox.Items.Count - 1
-            If CType(voListBox.Items(lnI), ComboItem).Value = vValue Then
+            If String.Equals(CType(voListBox.Items(lnI), CheckedListBoxItem).UniqueidentifierValue.ToString, vValue, StringComparison.OrdinalIgnoreCase) Then
                 Return lnI
             End If
         Next

@@ -1,0 +1,123 @@
+Imports System.Web.Services.Protocols
+Imports System.Windows.Forms
+Imports System.Xml
+Imports talnotec.win.UI
+Imports Xunit
+Imports Style = talnotec.win.UI.SBWinFormUIZalrorio.pnuMessageFormStyle
+
+''' <summary>Job 1: messages, errors and questions as a plain box, the Office 2007 form and the
+''' Office 2013 form, with "don't show again".</summary>
+Public Class MessageBoxTests
+    <Fact>
+    Public Sub TheClickedAnswerComesBackFromEachStyle()
+        WhenShown(Of Form)(Sub(f) f.Controls.OfType(Of Button)().Single(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick(), which:=Function(f) f.Text = "Plain")
+        Assert.Equal(MsgBoxResult.Yes, SBWinFormUIZalrorio.ZalrorioAskQuestion("Save?", MsgBoxStyle.YesNo, "Plain", Style.eniMessageBox))
+
+        Dim shown As String = Nothing
+        WhenShown(Of SBOffice2007MessageBox)(Sub(f)
+                                                 shown = MessageOf(f) & "|" & Find(Of Button)(f, "cmdOk").Visible
+                                                 Click(f, "cmdYes")
+                                             End Sub)
+        Assert.Equal(MsgBoxResult.Yes, SBWinFormUIZalrorio.ZalrorioAskQuestion("Save?", MsgBoxStyle.YesNo, "T", Style.eniOffice2007Form))
+        Assert.Equal("Save?|False", shown)
+
+        WhenShown(Of SBOffice2013MessageBox)(Sub(f) Click(f, "cmdNo"))
+        Assert.Equal(MsgBoxResult.No, SBWinFormUIZalrorio.ZalrorioAskQuestion("Save?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "T", Style.eniOffice2013Form))
+
+        ' The OK/Cancel form of the question reduces the answer to True or False.
+        WhenShown(Of SBOffice2013MessageBox)(Sub(f) Click(f, "cmdOk"))
+        Assert.True(SBWinFormUIZalrorio.ZalrorioAskQuestion("Go on?", "T", Style.eniOffice2013Form))
+    End Sub
+
+    <Fact>
+    Public Sub ClosingWithoutAClickGivesTheSafeAnswer()
+        WhenShown(Of SBOffice2007MessageBox)(Sub(f) f.Close())
+        Assert.Equal(MsgBoxResult.No, SBWinFormUIZalrorio.ZalrorioAskQuestion("Delete?", MsgBoxStyle.YesNo, "T", Style.eniOffice2007Form))
+        WhenShown(Of SBOffice2013MessageBox)(Sub(f) f.Close())
+        Assert.False(SBWinFormUIZalrorio.ZalrorioAskQuestion("Go on?", "T", Style.eniOffice2013Form))
+    End Sub
+
+    ''' <summary>The friendly text is shown and the technical one sits behind the Info button.</summary>
+    Private Shared Function ShowErrorAndReadDetails(Of T As Form)(show As Action) As String()
+        Dim texts(1) As String
+        WhenShown(Of T)(Sub(f)
+                            texts(0) = MessageOf(f)
+                            WhenShown(Of T)(Sub(info)
+                                                texts(1) = MessageOf(info)
+                                                Click(info, "cmdOk")
+                                            End Sub)
+                            Click(f, "cmdInfo")
+                            Click(f, "cmdOk")
+                        End Sub)
+        show()
+        Return texts
+    End Function
+
+    <Fact>
+    Public Sub ErrorsShowTheFriendlyTextWithTheDetailsBehindInfo()
+        Dim doc As New XmlDocument
+        Dim detail = doc.CreateElement("detail")
+        Dim emptyDetail As New SoapException("Server said no", SoapException.ServerFaultCode, "", detail)
+        ' An empty SOAP detail falls back to the exception's message.
+        Assert.Equal({"Could not save", "Server said no"}, ShowErrorAndReadDetails(Of SBOffice2013MessageBox)(
+            Sub() SBWinFormUIZalrorio.ZalrorioShowError("Could not save", emptyDetail, "T", Style.eniOffice2013Form)))
+
+        Dim fault = doc.CreateElement("fault")
+        fault.SetAttribute("Code", "E1")
+        fault.SetAttribute("Message", "Not found")
+        detail.AppendChild(fault)
+        Dim withDetail As New SoapException("Server said no", SoapException.ServerFaultCode, "", detail)
+        Assert.Equal({"Could not save", "E1 Not found"}, ShowErrorAndReadDetails(Of SBOffice2007MessageBox)(
+            Sub() SBWinFormUIZalrorio.ZalrorioShowError("Could not save", withDetail, "T", Style.eniOffice2007Form)))
+    End Sub
+
+    <Fact>
+    Public Sub AnErrorWithoutFriendlyTextShowsTheErrorItselfWithNoInfoButton()
+        Dim shown As String = Nothing
+        WhenShown(Of SBOffice2007MessageBox)(Sub(f)
+                                                 shown = MessageOf(f) & "|" & Find(Of Button)(f, "cmdInfo").Visible
+                                                 Click(f, "cmdOk")
+                                             End Sub)
+        SBWinFormUIZalrorio.ZalrorioShowError("disk full", "T", Style.eniOffice2007Form)
+        Assert.Equal("disk full|False", shown)
+    End Sub
+
+    <Fact>
+    Public Sub DoNotShowAgainIsRememberedForItsOwnAnswerOnly()
+        Dim remembered As Boolean = False
+        ' Ticked, but answered No while Yes is the answer to remember: nothing is remembered.
+        WhenShown(Of SBOffice2007MessageBox)(Sub(f)
+                                                 Find(Of CheckBox)(f, "chkDoNotShow").Checked = True
+                                                 Click(f, "cmdNo")
+                                             End Sub)
+        Assert.Equal(MsgBoxResult.No, SBWinFormUIZalrorio.ZalrorioAskQuestionWithDoNotShow("Open?", MsgBoxStyle.YesNo, "T", remembered, MsgBoxResult.Yes))
+        Assert.False(remembered)
+
+        WhenShown(Of SBOffice2013MessageBox)(Sub(f)
+                                                 Find(Of CheckBox)(f, "chkDoNotShow").Checked = True
+                                                 Click(f, "cmdYes")
+                                             End Sub)
+        Assert.Equal(MsgBoxResult.Yes, SBWinFormUIZalrorio.ZalrorioAskQuestionWithDoNotShow("Open?", MsgBoxStyle.YesNo, "T", remembered, MsgBoxResult.Yes, Style.eniOffice2013Form, Nothing))
+        Assert.True(remembered)
+
+        ' Once remembered, no box opens and the remembered answer comes back.
+        Dim opened As Boolean = False
+        Using WhenShown(Of Form)(Sub(f)
+                                     opened = True
+                                     f.Close()
+                                 End Sub, which:=Function(f) f.Text = "T")
+            Assert.Equal(MsgBoxResult.Yes, SBWinFormUIZalrorio.ZalrorioAskQuestionWithDoNotShow("Open?", MsgBoxStyle.YesNo, "T", remembered, MsgBoxResult.Yes, Style.eniOffice2013Form, Nothing))
+            SBWinFormUIZalrorio.ZalrorioShowMessageWithDoNotShow("Hi", "T", remembered)
+        End Using
+        Assert.False(opened)
+
+        ' A message box writes the box's state back, ticked or not.
+        Dim hide As Boolean = False
+        WhenShown(Of SBOffice2007MessageBox)(Sub(f)
+                                                 Find(Of CheckBox)(f, "chkDoNotShow").Checked = True
+                                                 Click(f, "cmdOk")
+                                             End Sub)
+        SBWinFormUIZalrorio.ZalrorioShowMessageWithDoNotShow("Hi", "T", hide)
+        Assert.True(hide)
+    End Sub
+End Class
