@@ -19,4 +19,8 @@ export TALNOTEC_MAILDIR="$PWD/out/talnotec-mail"; mkdir -p "$TALNOTEC_MAILDIR"/{
 for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/25) 2>/dev/null && break; sleep 0.2; done
 # --- end of hosts ---
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
-xvfb-run -a mono "$RUNNER" $(ls tests/*/bin/Release/*.Tests.dll) -parallel none
+mkdir -p out
+rc=0
+xvfb-run -a mono "$RUNNER" $(ls tests/*/bin/Release/*.Tests.dll) -parallel none -xml out/tests.xml || rc=$?
+python3 -c 'import sys, xml.etree.ElementTree as E; a = E.parse(sys.argv[1]).getroot().findall("assembly"); print("%d passed, %d failed, %d skipped" % tuple(sum(int(x.get(k)) for x in a) for k in ("passed", "failed", "skipped")))' out/tests.xml
+exit $rc
