@@ -12,11 +12,7 @@ Namespace Common.Bus
         End Enum
 
         Public Shared Function CountAsciiCodeTotalFromCode(ByVal vText As String) As Long
-            Dim vCount As Long = 0
-            For j As Integer = 0 To vText.Length - 1
-                vCount += AscW(vText(j)) * (j + 1)
-            Next
-            Return vCount
+            Return CLng(SBCrypt3.GetCheckSum(vText.ToCharArray, SBCrypt3.SBCheckSumType.CompatibilityModeAscii))
         End Function
 
         ''' <summary>

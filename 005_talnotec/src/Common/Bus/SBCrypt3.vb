@@ -36,7 +36,7 @@ Namespace Common.Bus
             Return GetCheckSum(vText.ToCharArray, vLength, vType)
         End Function
 
-        Private Shared Function GetCheckSum(ByVal vTextCharArray() As Char, _
+        Friend Shared Function GetCheckSum(ByVal vTextCharArray() As Char, _
                                             ByVal vType As SBCheckSumType) As String
             Dim oCount As Long = 0
             Dim j As Integer = 0
