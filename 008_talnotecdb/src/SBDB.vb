@@ -397,10 +397,11 @@ Public Class SBDB
                 LResult.ReturnValue = LCmd.ExecuteNonQuery()
                 LRetryCount = 0
             Catch ex As SqlException
-                ' Same retry rules as the OLE DB overload, on the SQL Server error number
-                ' (2627 is a duplicate key).
-                Select Case ex.Number
-                    Case -2147217873, -2146232060, 2627
+                ' Same retry rules as the OLE DB overload: every SqlException (ErrorCode
+                ' -2146232060) ends the loop at once, recorded under its SQL Server error number,
+                ' so SQLExecuteInsertID can rerun a duplicate key (2627).
+                Select Case ex.ErrorCode
+                    Case -2147217873, -2146232060
                         LResult.SBErr.SetError(ex.Number, ex.Message)
                         LRetryCount = 0
                     Case 0
@@ -621,7 +622,7 @@ Public Class SBDB
                 SetTransIF(LCmd, voTrans)
                 LResult.ReturnValue = LCmd.ExecuteReader()
             Catch ex As SqlException
-                LResult.SBErr.SetError(ex.ErrorCode, ex.Message, ex.GetBaseException().ToString())
+                LResult.SBErr.SetError(ex.Number, ex.Message, ex.GetBaseException().ToString())
             Catch ex As Exception
                 LResult.SBErr.SetError(ex)
             End Try

@@ -12,6 +12,10 @@ Public Class OfflineTests
         Assert.Equal("SELECT  CASE WHEN a>0 THEN CONVERT(Int,b) ELSE 'True' END  AS FalseCount FROM T WHERE x=-1 AND y=0",
                      SBDBSQL.DBDAOSQLToADO("SELECT IIF(a>0,CLNG(b),'True') AS FalseCount FROM T WHERE x=True AND y=False;",
                                            SBConst.SBADODatabaseType.SQLServer))
+        ' The column list is the select list's aliases, which ends at FROM.
+        Assert.Equal("INSERT INTO LampArchive (OldID,OldRoom) SELECT ID AS OldID, Room AS OldRoom FROM Lamp WHERE Lit = 0",
+                     SBDBSQL.DBDAOSQLToADO("INSERT INTO LampArchive SELECT ID AS OldID, Room AS OldRoom FROM Lamp WHERE Lit = False",
+                                           SBConst.SBADODatabaseType.SQLServer))
     End Sub
 
     <Fact>
@@ -19,6 +23,10 @@ Public Class OfflineTests
         Const dao As String = "DELETE * FROM T WHERE a=1 SB_SRVC(SQLSERVER,AND b=FORMATN(c))"
         Assert.Equal("DELETE FROM T WHERE a=1 AND b=COALESCE(c,0)", SBDBSQL.DBDAOSQLToADO(dao, SBConst.SBADODatabaseType.SQLServer))
         Assert.Equal("DELETE FROM T WHERE a=1 ", SBDBSQL.DBDAOSQLToADO(dao, SBConst.SBADODatabaseType.Access))
+        ' Back to back, each section is resolved.
+        Const twoSections As String = "SELECT * FROM T WHERE a=1 SB_SRVC(ACCESS,AND b=-1)SB_SRVC(SQLSERVER,AND b<>0)"
+        Assert.Equal("SELECT * FROM T WHERE a=1 AND b<>0", SBDBSQL.DBDAOSQLToADO(twoSections, SBConst.SBADODatabaseType.SQLServer))
+        Assert.Equal("SELECT * FROM T WHERE a=1 AND b=-1", SBDBSQL.DBDAOSQLToADO(twoSections, SBConst.SBADODatabaseType.Access))
     End Sub
 
     <Fact>

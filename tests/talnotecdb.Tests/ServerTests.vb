@@ -98,12 +98,27 @@ Public Class ServerTests
 
     <Fact>
     Public Sub SqlErrorsAreReportedThroughSBErr()
-        Dim executed = SBDB.SQLExecute("DELETE FROM Missing", conn)
+        Assert.Equal(2627, SBDB.SQLExecute("INSERT INTO Item VALUES (1, 'X', 'Again')", conn).SBErr.ErrorNumber)
+        ' A failing batch runs once: the UPDATE before the error is not repeated.
+        Dim executed = SBDB.SQLExecute("UPDATE Item SET ID = ID + 1" & vbLf & "DELETE FROM Missing", conn)
         Assert.True(executed.HasError)
         Assert.Equal(208, executed.SBErr.ErrorNumber)
+        Assert.Equal("2", SBDB.ReadOneValueFromDB("Item", "ID", "Code = 'A'", conn).ReturnValue)
+        Assert.Equal(208, SBDB.FillDataReader("SELECT x FROM Missing", conn).SBErr.ErrorNumber)
         Assert.Equal(208, SBDB.ReadOneValueFromDBWithQuery("SELECT x FROM Missing", conn).SBErr.ErrorNumber)
-        Assert.Equal(2627, SBDB.SQLExecute("INSERT INTO Item VALUES (1, 'X', 'Again')", conn).SBErr.ErrorNumber)
         Assert.Equal(208, SBDBUser.SQLExecute("DROP TABLE Missing", conn, Nothing).SBSQLErr.SQLErrorNumber)
+    End Sub
+
+    <Fact>
+    Public Sub DaoInsertSelectAndServerSectionsRunOnTheServer()
+        SBDB.ExecuteScriptNonQuery(conn, "CREATE TABLE Lamp (ID int, Room nvarchar(10), Lit bit)" & vbLf & "GO" & vbLf &
+                                         "CREATE TABLE LampArchive (OldID int, OldRoom nvarchar(10))" & vbLf & "GO" & vbLf &
+                                         "INSERT INTO Lamp VALUES (5, 'Cellar', 0), (11, 'Hall', 0), (12, 'Attic', 1)", Nothing)
+        Dim copied = SBDB.SQLExecute("INSERT INTO LampArchive SELECT ID AS OldID, Room AS OldRoom FROM Lamp WHERE Lit = False", conn)
+        Assert.False(copied.HasError, copied.SBErr.ErrorText)
+        Assert.Equal(16L, CLng(SBDB.ReadOneValueFromDBWithQuery("SELECT SUM(OldID) FROM LampArchive", conn).ReturnValue))
+        Assert.Equal(1L, SBDB.SQLExecute("UPDATE Lamp SET Room = 'Lit' WHERE ID > 10 SB_SRVC(ACCESS,AND Lit = -1)SB_SRVC(SQLSERVER,AND Lit <> 0)", conn).ReturnValue)
+        Assert.Equal("Lit", SBDB.ReadOneValueFromDB("Lamp", "Room", "ID = 12", conn).ReturnValue)
     End Sub
 
     <Fact>

@@ -153,6 +153,7 @@ Public Class SBDBSQL
 
         Dim vKohta As Integer
         Dim vWhereKohta As Integer
+        Dim vFromKohta As Integer
 
         vUusiPaatteet = "" 'Uudet pääteet pitää kerätä selectlauseen kenttien mukaan
 
@@ -167,6 +168,16 @@ Public Class SBDBSQL
 
             ' 7 skips "SELECT" and the character after it.
             vSelectLause = Trim$(Mid$(vSQL, vKohta + 7))
+            ' The select list ends at the first unquoted " FROM" outside parentheses, so the last
+            ' alias does not run on into the table name.
+            vFromKohta = InStr(UCase$(vSelectLause), " FROM")
+            Do While vFromKohta <> 0 AndAlso (SQLOnkoLainausMerkkiPaalla(vSelectLause, vFromKohta) OrElse
+                                              Not SQLOnkoSamanSulkuRajauksenSisalla(vSelectLause, 1, vFromKohta))
+                vFromKohta = InStr(vFromKohta + 5, UCase$(vSelectLause), " FROM")
+            Loop
+            If vFromKohta <> 0 Then
+                vSelectLause = Trim$(Mid$(vSelectLause, 1, vFromKohta))
+            End If
             vWhereKohta = InStr(UCase$(vSelectLause), " WHERE")
 
             Do While vWhereKohta <> 0 And SQLOnkoLainausMerkkiPaalla(vSelectLause, vWhereKohta)
@@ -575,7 +586,10 @@ Public Class SBDBSQL
 
                 vUUSIKOMENTO = vAluksiOsuus & vKohteenUUSITekstina & vLoppuosuus
 
-                vKohta = vKohta + 1
+                ' A dropped section leaves the text after it, maybe the next section, at vKohta.
+                If vKohteenUUSITekstina <> "" Then
+                    vKohta = vKohta + 1
+                End If
 
                 vVETOINEN = UCase$(vUUSIKOMENTO)
                 vKULUTUSPURKITUS = vUUSIKOMENTO
