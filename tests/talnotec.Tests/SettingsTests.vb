@@ -37,6 +37,24 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub StringsPassBetweenTheOlderAndNewerSettingsClasses()
+        Dim file As String = Path.Combine(WorkDir, "shared-settings.xml")
+        Using old As New SBSettingsXMLIO(file, "app")
+            old.HaeAsetuksetArvo("Db", "Name", "")
+            old.AsetaAsetuksetArvo("Db", "Name", "alpha")
+            old.SaveSettings()
+        End Using
+        Using settings As New SBSettingsXMLIO2(file, "ZalrorioSettings", "app")
+            Assert.Equal("alpha", settings.GetValue("Db", "Name", ""))
+            settings.SetValue("Db", "Server", "beta")
+            settings.SaveSettings()
+        End Using
+        Using old As New SBSettingsXMLIO(file, "app")
+            Assert.Equal("beta", old.HaeAsetuksetArvo("Db", "Server", ""))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub OlderSettingsClassReadsInt32Values()
         Dim file As String = Path.Combine(WorkDir, "old-settings.xml")
         Using settings As New SBSettingsXMLIO(file, "app")

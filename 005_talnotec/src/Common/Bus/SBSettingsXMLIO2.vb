@@ -35,16 +35,17 @@ Public Class SBSettingsXMLIO2
 
 
     ''' <summary>
-    ''' Picks the column by testing the default value of mytype. Integer and Int16 share NumberValue
-    ''' with Double, and DateTime goes to ObjectValue. GetValue and SetValue both use this, so reads
-    ''' find what writes stored.
+    ''' Picks the column by mytype: String by the type itself (its default value is Nothing), the
+    ''' others by testing their default value. Integer and Int16 share NumberValue with Double, and
+    ''' DateTime goes to ObjectValue. GetValue and SetValue both use this, so reads find what writes
+    ''' stored.
     ''' </summary>
     Private Function GetDatasetTypeFieldNameByType(Of mytype)() As String
         Dim loRetVal As String
 
         Dim loMyValue As mytype
 
-        If TypeOf loMyValue Is String Then
+        If GetType(mytype) Is GetType(String) Then
             loRetVal = "StringValue"
         ElseIf TypeOf loMyValue Is Double Then
             loRetVal = "NumberValue"
