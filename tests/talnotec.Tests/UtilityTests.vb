@@ -12,16 +12,21 @@ Public Class UtilityTests
         Assert.Equal("/USER admin", SBVB6.CreateVB6CompatibleCommandLine(New ObjectModel.ReadOnlyCollection(Of String)({"/USER", "admin"})))
         Assert.Equal("admin", SBZalrorio.GetCommandLineArgByKey("/user", {"/USER", "admin"}))
         Assert.Equal("", SBZalrorio.GetCommandLineArgByKey("/user", {"/USER", "/X"}))
-        Assert.Equal("AB008", SBZalrorio.GrowStringNumericValue("AB007", 1, True).ReturnValue)
-        Assert.Equal("A1000", SBZalrorio.GrowStringNumericValue("A999", 1, True).ReturnValue)
-        Assert.Equal("AB13", SBZalrorio.GrowStringNumericValue("12AB", 1, False).ReturnValue)
-        Assert.Equal("Report_1", SBZalrorio.GrowStringNumericValue("Report", 1, False).ReturnValue)
         Assert.Equal("a-b-", SBZalrorio.ZALRORIOVaihdaMerkit("aXbx", "x", "-"))
         Assert.Equal("C:\dir\file", SBString.CombineStringWithSeparator("C:\dir\", "file", "\"))
         Assert.Equal("paiva", SBString.ReplaceLetters("päivä", {"ä"c}, {"a"c}))
         Assert.Equal("CommandLineAndStringHelpers", CallerName())
         Assert.Equal("talnotec.dll", SBThisApp.ExeName)
         Assert.Equal(Path.GetDirectoryName(GetType(SBThisApp).Assembly.Location) & "/", SBThisApp.AppPath)
+    End Sub
+
+    <Fact>
+    Public Sub GrowStringNumericValueFromEitherSide()
+        Assert.Equal("AB008", SBZalrorio.GrowStringNumericValue("AB007", 1, True).ReturnValue)
+        Assert.Equal("A1000", SBZalrorio.GrowStringNumericValue("A999", 1, True).ReturnValue)
+        Assert.Equal("13AB", SBZalrorio.GrowStringNumericValue("12AB", 1, False).ReturnValue)
+        Assert.Equal("008bond", SBZalrorio.GrowStringNumericValue("007bond", 1, False).ReturnValue)
+        Assert.Equal("Report_1", SBZalrorio.GrowStringNumericValue("Report", 1, False).ReturnValue)
     End Sub
 
     Private Shared Function CallerName() As String

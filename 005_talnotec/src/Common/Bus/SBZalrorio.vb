@@ -51,6 +51,8 @@ Public NotInheritable Class SBZalrorio
             End While
 
             If numeroStr.Length <> 0 Then
+                ' The grown number goes where its digits were: after the text from the right, before it from the left.
+                Dim alku As String = IIf(vStartingRight, vString, "").ToString
                 If nollia > 0 Then
                     ' Puts back only as many leading zeros as still fit the original digit width,
                     ' so "007" plus 1 keeps two zeros ("008") and "099" plus 1 keeps none ("100").
@@ -59,11 +61,11 @@ Public NotInheritable Class SBZalrorio
                         If Len((SBFormat.UiToBus_Int(numeroStr) + vGrowNumber).ToString & zeroCol) > numeroStr.Length Then
                             Exit For
                         End If
-                        vString &= "0"
+                        alku &= "0"
                     Next
                 End If
 
-                tulos.ReturnValue = vString & (SBFormat.UiToBus_Int(numeroStr) + vGrowNumber).ToString
+                tulos.ReturnValue = alku & (SBFormat.UiToBus_Int(numeroStr) + vGrowNumber).ToString & IIf(vStartingRight, "", vString).ToString
             Else
                 ' With no trailing digits, "_1" is appended whatever vGrowNumber is: "Report"
                 ' gives "Report_1", and an empty string gives "_1".
