@@ -44,4 +44,16 @@ Friend Module Hosts
         Process.Start(New ProcessStartInfo("certmgr", "-importKey -c -p test My " & pfxFile) With {.UseShellExecute = False, .RedirectStandardOutput = True}).WaitForExit()
         Return pfx
     End Function
+
+    ''' <summary>Runs a receiver's tool (openssl, python3); its standard output, or a throw with its errors.</summary>
+    Friend Function Tool(program As String, args As String) As String
+        Dim info As New ProcessStartInfo(program, args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        Using p As Process = Process.Start(info)
+            Dim errors = p.StandardError.ReadToEndAsync()
+            Dim output As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            If p.ExitCode <> 0 Then Throw New InvalidOperationException(program & " " & args & ": " & errors.Result)
+            Return output
+        End Using
+    End Function
 End Module

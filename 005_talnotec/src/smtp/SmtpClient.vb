@@ -176,7 +176,7 @@ Namespace smtp
             messageBody.Append("--" & boundary & vbCr & vbLf)
             messageBody.Append("Content-Type: text/html; charset=us-ascii" & vbCr & vbLf)
             messageBody.Append("Content-Transfer-Encoding: ")
-            messageBody.Append("quoted-printable")
+            messageBody.Append("7bit")
             messageBody.Append(vbCr & vbLf & vbCr & vbLf)
             ' Body goes in unchanged. The later Encoding.ASCII conversion turns any non-ASCII
             ' character into '?'.
@@ -242,7 +242,7 @@ Namespace smtp
             signedStringBuilder.Append("Content-Transfer-Encoding: base64" & vbCr & vbLf)
             signedStringBuilder.Append("Content-Disposition: attachment; filename=""smime.p7s""" & vbCr & vbLf & vbCr & vbLf)
 
-            signedStringBuilder.Append(Convert.ToBase64String(signBytes))
+            signedStringBuilder.Append(Convert.ToBase64String(signBytes, Base64FormattingOptions.InsertLineBreaks))
             signedStringBuilder.Append(vbCr & vbLf & vbCr & vbLf)
             signedStringBuilder.Append("--" & signedboundary)
             signedStringBuilder.Append("--" & vbCr & vbLf)
@@ -278,7 +278,7 @@ Namespace smtp
             Dim encryptedStream As New MemoryStream(encryptedBytes)
             ' The view reads the stream when the message is sent, so the stream is left open here.
             ' Base64 is used because the encoded CMS bytes are binary.
-            Dim alternteview As New AlternateView(encryptedStream, New System.Net.Mime.ContentType("application/pkcs7-mime; smime-type=signed-data;name=smime.p7m")) With {
+            Dim alternteview As New AlternateView(encryptedStream, New System.Net.Mime.ContentType("application/pkcs7-mime; smime-type=enveloped-data;name=smime.p7m")) With {
                 .TransferEncoding = System.Net.Mime.TransferEncoding.Base64
             }
 
