@@ -16,7 +16,7 @@ Public Class ConvertCommandTests
 
     Private Function Run(args As String) As String
         Directory.CreateDirectory(dir)
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TwoPages.pdf"), Path.Combine(dir, "in.pdf"))
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TwoPages.pdf"), Path.Combine(dir, "in.pdf"), True)
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SBPDFConvertCMD.exe")
         Dim info As New ProcessStartInfo("mono", """" & exe & """ " & args) With {.WorkingDirectory = dir, .UseShellExecute = False}
         Using p As Process = Process.Start(info)
@@ -48,6 +48,15 @@ Public Class ConvertCommandTests
     <Fact>
     Public Sub MissingPdfGivesStatusZeroAndNoImage()
         Assert.Equal("0", Run("/PDF missing.pdf /JPG out.jpg /RES 72 /RET status.txt"))
+        Assert.False(File.Exists(Path.Combine(dir, "out.jpg")))
+    End Sub
+
+    <Fact>
+    Public Sub PageOutOfRangeOrNoPdfGivesStatusZeroAndNoImage()
+        Assert.Equal("0", Run("/PDF in.pdf /JPG out.png /PAGE 2 /FORMAT PNG /RET status.txt"))
+        Assert.False(File.Exists(Path.Combine(dir, "out.png")))
+        File.WriteAllText(Path.Combine(dir, "text.pdf"), "not a PDF")
+        Assert.Equal("0", Run("/PDF text.pdf /JPG out.jpg /RET status.txt"))
         Assert.False(File.Exists(Path.Combine(dir, "out.jpg")))
     End Sub
 

@@ -15,12 +15,16 @@ Namespace Global.Talnotec.PDF
         Private Const DefaultResolution As Single = 300
 
         Public Function ConvertPDFPageToJPG(pdf As String, image As String, page As Integer, resolution As Single) As String
-            Conversion.SaveJpeg(image, File.ReadAllBytes(pdf), page, Nothing, Options(resolution))
+            Dim jpg As New MemoryStream()
+            Conversion.SaveJpeg(jpg, File.ReadAllBytes(pdf), page, Nothing, Options(resolution))
+            File.WriteAllBytes(image, jpg.ToArray())
             Return image
         End Function
 
         Public Function ConvertPDFPageToPNG(pdf As String, image As String, page As Integer, resolution As Single) As String
-            Conversion.SavePng(image, File.ReadAllBytes(pdf), page, Nothing, Options(resolution))
+            Dim png As New MemoryStream()
+            Conversion.SavePng(png, File.ReadAllBytes(pdf), page, Nothing, Options(resolution))
+            File.WriteAllBytes(image, png.ToArray())
             Return image
         End Function
 
