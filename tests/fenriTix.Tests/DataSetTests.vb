@@ -48,17 +48,19 @@ Public Class DataSetTests
         Next
     End Sub
 
-    ' What a proxy does with a typed table it sends or receives.
+    ' What a proxy does with a typed table it sends or receives: the table travels in its DataSet's namespace.
     <Fact>
     Public Sub EachTypedTableTravelsThroughTheXmlSerializer()
-        For Each kind In TableKinds
-            Dim table = CType(Activator.CreateInstance(kind), DataTable)
-            Fill(table)
-            Dim serializer As New XmlSerializer(kind)
-            Dim xml As New StringWriter()
-            serializer.Serialize(xml, table)
-            Dim back = CType(serializer.Deserialize(New StringReader(xml.ToString())), DataTable)
-            Assert.Equal(Describe(table), Describe(back))
+        For Each kind In DataSetKinds
+            Dim ds = CType(Activator.CreateInstance(kind), DataSet)
+            For Each table As DataTable In ds.Tables
+                Fill(table)
+                Dim serializer As New XmlSerializer(table.GetType())
+                Dim xml As New StringWriter()
+                serializer.Serialize(xml, table)
+                Dim back = CType(serializer.Deserialize(New StringReader(xml.ToString())), DataTable)
+                Assert.Equal(Describe(table), Describe(back))
+            Next
         Next
     End Sub
 

@@ -94,6 +94,16 @@ Friend Module TypedData
         read.ReadXml(reader)
         ds.Merge(read, False, MissingSchemaAction.Add)
     End Sub
+
+    ' ReadXmlSerializable of a typed table: a table sent inside its DataSet (as a proxy's result is) comes in the
+    ' DataSet's namespace, which a table read on its own must take from the schema that comes with the data, or
+    ' read passes its rows over.
+    Sub ReadTable(table As DataTable, reader As System.Xml.XmlReader, read As Action(Of System.Xml.XmlReader))
+        Dim data = CType(System.Xml.Linq.XNode.ReadFrom(reader), System.Xml.Linq.XElement)
+        Dim schema = data.Element(System.Xml.Linq.XName.Get("schema", System.Xml.Schema.XmlSchema.Namespace))
+        If schema IsNot Nothing Then table.Namespace = If(CStr(schema.Attribute("targetNamespace")), "")
+        read(data.CreateReader())
+    End Sub
 End Module
 
 ' A typed DataSet that no file holds.
@@ -123,6 +133,10 @@ Public MustInherit Class TypedTable
 
     Friend Sub InitVars()
         BindColumns(Me)
+    End Sub
+
+    Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+        ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
     End Sub
 End Class
 

@@ -36,6 +36,10 @@ Namespace dalsaTro
             Public Function GetEnumerator() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
                 Return Rows.GetEnumerator()
             End Function
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
         End Class
 
         Partial Public Class FLockSelectionDataTable
@@ -46,6 +50,10 @@ Namespace dalsaTro
             Public Function GetEnumerator() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
                 Return Rows.GetEnumerator()
             End Function
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
         End Class
 
         Partial Public Class FLockBasicDataTable
@@ -73,6 +81,10 @@ Namespace dalsaTro
             Public Shared Function GetTypedTableSchema(xs As System.Xml.Schema.XmlSchemaSet) As System.Xml.Schema.XmlSchemaComplexType
                 Return TableSchema(New dsFLock(), "FLockBasicDataTable", xs)
             End Function
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
         End Class
     End Class
 End Namespace

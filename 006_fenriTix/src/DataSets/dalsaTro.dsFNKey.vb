@@ -21,12 +21,26 @@ Namespace dalsaTro
                 TableName = "FNKeySelection"
                 InitClass()
             End Sub
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
         End Class
 
         Partial Public Class FNKeySelectionWithAccessModeDataTable
             Public Sub New()
                 TableName = "FNKeySelectionWithAccessMode"
                 InitClass()
+            End Sub
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
+        End Class
+
+        Partial Public Class FNKeyOnlineAccessDataTable
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
             End Sub
         End Class
 
@@ -51,6 +65,10 @@ Namespace dalsaTro
             Public Shared Function GetTypedTableSchema(xs As System.Xml.Schema.XmlSchemaSet) As System.Xml.Schema.XmlSchemaComplexType
                 Return TableSchema(New dsFNKey(), "FNKeyBasicDataTable", xs)
             End Function
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
         End Class
 
         Partial Public Class FNKeyIDAndDescDataTable
@@ -67,6 +85,10 @@ Namespace dalsaTro
             Public Shared Function GetTypedTableSchema(xs As System.Xml.Schema.XmlSchemaSet) As System.Xml.Schema.XmlSchemaComplexType
                 Return TableSchema(New dsFNKey(), "FNKeyIDAndDescDataTable", xs)
             End Function
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
         End Class
     End Class
 End Namespace

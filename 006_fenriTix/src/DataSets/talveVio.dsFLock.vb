@@ -33,6 +33,10 @@ Namespace talveVio
             Public Function GetEnumerator() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
                 Return Rows.GetEnumerator()
             End Function
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
         End Class
 
         Partial Public Class FLockSelectionDataTable
@@ -52,6 +56,10 @@ Namespace talveVio
             Public Function GetEnumerator() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
                 Return Rows.GetEnumerator()
             End Function
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
         End Class
 
         Partial Public Class FLockBasicDataTable
@@ -87,6 +95,10 @@ Namespace talveVio
             Public Shared Function GetTypedTableSchema(xs As System.Xml.Schema.XmlSchemaSet) As System.Xml.Schema.XmlSchemaComplexType
                 Return TableSchema(New dsFLock(), "FLockBasicDataTable", xs)
             End Function
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
         End Class
 
         ' The table of FLockPropertiesRow, with the columns that row reads and writes.

@@ -33,6 +33,10 @@ Namespace talveVio
                 TableName = "FNKeySelection"
                 InitClass()
             End Sub
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
         End Class
 
         Partial Public Class FNKeySelectionWithAccessModeDataTable
@@ -47,6 +51,10 @@ Namespace talveVio
             Public Shared Function GetTypedTableSchema(xs As System.Xml.Schema.XmlSchemaSet) As System.Xml.Schema.XmlSchemaComplexType
                 Return TableSchema(New dsFNKey(), "FNKeySelectionWithAccessModeDataTable", xs)
             End Function
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
         End Class
 
         Public Class FNKeyDataTable

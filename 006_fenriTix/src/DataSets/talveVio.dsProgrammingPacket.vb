@@ -21,6 +21,10 @@ Namespace talveVio
                 TableName = "spLockDataForProgramming"
                 InitClass()
             End Sub
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
         End Class
 
         Partial Public Class LLockIdListDataTable
@@ -35,6 +39,10 @@ Namespace talveVio
             Public Shared Function GetTypedTableSchema(xs As System.Xml.Schema.XmlSchemaSet) As System.Xml.Schema.XmlSchemaComplexType
                 Return TableSchema(New dsProgrammingPacket(), "LLockIdListDataTable", xs)
             End Function
+
+            Protected Overrides Sub ReadXmlSerializable(reader As System.Xml.XmlReader)
+                ReadTable(Me, reader, AddressOf MyBase.ReadXmlSerializable)
+            End Sub
         End Class
 
         Public Class KeyProgrammingPacketDataTable
