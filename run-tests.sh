@@ -17,6 +17,10 @@ for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break;
 export TALNOTEC_MAILDIR="$PWD/out/talnotec-mail"; mkdir -p "$TALNOTEC_MAILDIR"/{cur,new,tmp}
 /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:25 -c aiosmtpd.handlers.Mailbox "$TALNOTEC_MAILDIR" & PIDS+=($!)
 for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/25) 2>/dev/null && break; sleep 0.2; done
+# Lock server stand-in (stubs/LockServer) on 127.0.0.1:18080, with the keys of 006's encoded-body tests
+export LOCKSERVER_STANDIN_PORT=18080
+mono stubs/LockServer/bin/Release/LockServerStandIn.exe --port $LOCKSERVER_STANDIN_PORT --client-keys reader-key-16byt,writer-key-16byt,init-vector-16by & PIDS+=($!)
+for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/$LOCKSERVER_STANDIN_PORT) 2>/dev/null && break; sleep 0.2; done
 # --- end of hosts ---
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 mkdir -p out
