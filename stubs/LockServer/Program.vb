@@ -8,8 +8,8 @@
 ' with soap:Fault (faultcode, faultstring, <detail/>). It answers only the operations in Operations.vb (the
 ' session operations and one or two more of each proxy), over what earlier requests stored in memory.
 '
-' A request sent in the content encoding of 006's HttpContentEncodingProviderSydeto (Content-Encoding
-' "iloqdynamic", with its Talnotec-senttime header) is read and answered through 006's own
+' A request sent in the content encoding of 006's HttpContentEncodingProviderSydeto (the Content-Encoding
+' name that provider gives, with its Talnotec-senttime header) is read and answered through 006's own
 ' ContentEncodingProviderSydeto with the client's keys swapped. A body that can't be decoded (a wrong key) gets
 ' a plain fault, as the client's keys can't be known.
 '
