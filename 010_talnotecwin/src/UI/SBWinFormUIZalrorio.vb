@@ -359,6 +359,11 @@ Public NotInheritable Class SBWinFormUIZalrorio
         eniOffice2007FormWithDoNotShow = 2
         eniOffice2013Form = 3
         eniOffice2013FormWithDoNotShow = 4
+        ' The names the report parts (009, 001) give the plain message box.
+        Standard = eniMessageBox
+        [Default] = eniMessageBox
+        zalrorioMessageStyleClassic = eniMessageBox
+        cnsMessageFormStyleFailure = eniMessageBox
     End Enum
 
     ''' <summary>

@@ -23,6 +23,7 @@ Namespace DB.SQL
         Public Enum pnuSeachType As Int16
             enuSQL = 0
             enuRowFilter = 1
+            eniNothing = -1 ' no search condition
         End Enum
 
         ''' <summary>

@@ -1,0 +1,175 @@
+' Plain stand-in for the report engine: a run's document (its pages of placed texts, lines, boxes
+' and images), the Printer that prints them as a PrintDocument, and the drawing of a page that the
+' printer and the viewer share.
+
+Imports System.Drawing.Printing
+Imports System.Xml.Linq
+
+Namespace GrapeCity.ActiveReports.Document
+    Public Enum PageItemKind
+        Text = 0
+        Line = 1
+        Box = 2
+        Image = 3
+    End Enum
+
+    ''' <summary>One thing on a page, placed in inches from the page's top left. A line runs from the
+    ''' top left to the bottom right of its box; a box is filled with BackColor and framed in ForeColor.</summary>
+    Public Class PageItem
+        Public Property Kind As PageItemKind
+        Public Property Left As Single
+        Public Property Top As Single
+        Public Property Width As Single
+        Public Property Height As Single
+        Public Property Text As String = ""
+        Public Property Font As Font
+        Public Property ForeColor As Color = Color.Black
+        Public Property BackColor As Color = Color.Transparent
+        Public Property Alignment As Section.TextAlignment
+        Public Property Image As Image
+    End Class
+
+    Public Class Page
+        Public Property Width As Single
+        Public Property Height As Single
+        Public ReadOnly Property Items As New List(Of PageItem)
+    End Class
+
+    ''' <summary>The pages of a run, or of a document file (.rdf: the stand-in's own XML of pages and items).</summary>
+    Public Class SectionDocument
+        Private _printer As Section.Printer
+
+        Public Property Name As String
+        Public ReadOnly Property Pages As New List(Of Page)
+        ''' <summary>Raised when a run or Load has replaced the pages.</summary>
+        Public Event PagesChanged As EventHandler
+
+        Public Sub New(name As String)
+            Me.Name = name
+        End Sub
+
+        Public ReadOnly Property Printer As Section.Printer
+            Get
+                If _printer Is Nothing Then _printer = New Section.Printer(Me)
+                Return _printer
+            End Get
+        End Property
+
+        Friend Sub SetPages(pages As IEnumerable(Of Page))
+            Me.Pages.Clear()
+            Me.Pages.AddRange(pages)
+            RaiseEvent PagesChanged(Me, EventArgs.Empty)
+        End Sub
+
+        Public Sub Save(fileName As String)
+            Dim root As New XElement("Document", New XAttribute("Name", If(Name, "")))
+            For Each page In Pages
+                Dim pageElement = Layout.Attributes(New XElement("Page"), page)
+                For Each item In page.Items
+                    pageElement.Add(Layout.Attributes(New XElement("Item"), item))
+                Next
+                root.Add(pageElement)
+            Next
+            root.Save(fileName)
+        End Sub
+
+        Public Sub Load(fileName As String)
+            Dim root = XElement.Load(fileName)
+            Name = CStr(root.Attribute("Name"))
+            SetPages(root.Elements("Page").Select(Function(pageElement)
+                                                      Dim page = Layout.SetFrom(pageElement, New Page)
+                                                      page.Items.AddRange(pageElement.Elements("Item").Select(Function(e) Layout.SetFrom(e, New PageItem)))
+                                                      Return page
+                                                  End Function).ToList())
+        End Sub
+    End Class
+
+    Friend Module PageDrawing
+        ''' <summary>Draws a page's items; the graphics must measure in inches (PageUnit Inch).</summary>
+        Friend Sub Draw(g As Graphics, page As Page)
+            For Each item In page.Items
+                Dim box As New RectangleF(item.Left, item.Top, item.Width, item.Height)
+                If item.BackColor.A > 0 AndAlso item.Kind <> PageItemKind.Line Then
+                    Using brush As New SolidBrush(item.BackColor)
+                        g.FillRectangle(brush, box)
+                    End Using
+                End If
+                Using pen As New Pen(item.ForeColor, 0), brush As New SolidBrush(item.ForeColor)
+                    Select Case item.Kind
+                        Case PageItemKind.Text
+                            Using format As New StringFormat With {.Alignment = Aligned(item.Alignment), .Trimming = StringTrimming.Character}
+                                g.DrawString(item.Text, If(item.Font, SystemFonts.DefaultFont), brush, box, format)
+                            End Using
+                        Case PageItemKind.Line
+                            g.DrawLine(pen, box.Left, box.Top, box.Right, box.Bottom)
+                        Case PageItemKind.Box
+                            If item.ForeColor.A > 0 Then g.DrawRectangle(pen, box.X, box.Y, box.Width, box.Height)
+                        Case PageItemKind.Image
+                            If item.Image IsNot Nothing Then
+                                Dim scale = Math.Min(box.Width / item.Image.Width, box.Height / item.Image.Height)
+                                g.DrawImage(item.Image, box.X, box.Y, item.Image.Width * scale, item.Image.Height * scale)
+                            End If
+                    End Select
+                End Using
+            Next
+        End Sub
+
+        Private Function Aligned(alignment As Section.TextAlignment) As StringAlignment
+            Select Case alignment
+                Case Section.TextAlignment.Center : Return StringAlignment.Center
+                Case Section.TextAlignment.Right : Return StringAlignment.Far
+                Case Else : Return StringAlignment.Near
+            End Select
+        End Function
+    End Module
+End Namespace
+
+Namespace GrapeCity.ActiveReports.Document.Section
+    ''' <summary>The document's printer: a PrintDocument that prints its pages, each turned as it was laid out.</summary>
+    Public Class Printer
+        Inherits PrintDocument
+        Private ReadOnly _document As SectionDocument
+        Private _next As Integer
+
+        Friend Sub New(document As SectionDocument)
+            _document = document
+            DocumentName = If(document.Name, "")
+        End Sub
+
+        Public Property PrinterName As String
+            Get
+                Return PrinterSettings.PrinterName
+            End Get
+            Set(value As String)
+                PrinterSettings.PrinterName = value
+            End Set
+        End Property
+
+        Public ReadOnly Property PaperSizes As PrinterSettings.PaperSizeCollection
+            Get
+                Return PrinterSettings.PaperSizes
+            End Get
+        End Property
+
+        Protected Overrides Sub OnBeginPrint(e As PrintEventArgs)
+            MyBase.OnBeginPrint(e)
+            _next = 0
+            e.Cancel = e.Cancel OrElse _document.Pages.Count = 0
+        End Sub
+
+        Protected Overrides Sub OnQueryPageSettings(e As QueryPageSettingsEventArgs)
+            MyBase.OnQueryPageSettings(e)
+            Dim page = _document.Pages(_next)
+            e.PageSettings.Landscape = page.Width > page.Height
+        End Sub
+
+        Protected Overrides Sub OnPrintPage(e As PrintPageEventArgs)
+            MyBase.OnPrintPage(e)
+            e.Graphics.PageUnit = GraphicsUnit.Inch
+            e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX / 100.0F, -e.PageSettings.HardMarginY / 100.0F)
+            PageDrawing.Draw(e.Graphics, _document.Pages(_next))
+            _next += 1
+            e.HasMorePages = _next < _document.Pages.Count
+        End Sub
+    End Class
+End Namespace
