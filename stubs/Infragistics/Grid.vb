@@ -45,6 +45,7 @@ Namespace Infragistics.Win.UltraWinGrid
     Public Enum ColumnStyle
         [Default] = 0
         TriStateCheckBox = 1
+        CheckBox = 2
     End Enum
     Public Enum FilterClearButtonLocation
         [Default] = 0
