@@ -178,37 +178,36 @@ Namespace GrapeCity.ActiveReports.Design
             MyBase.OnPaint(e)
             If _report Is Nothing Then Return
             Dim g = e.Graphics
-            g.PageUnit = GraphicsUnit.Inch
-            g.PageScale = _zoom
-            g.TranslateTransform(AutoScrollPosition.X / (g.DpiX * _zoom) + Edge, AutoScrollPosition.Y / (g.DpiY * _zoom))
-            Using band As New Font("Arial", 7), pen As New Pen(Color.Gray, 0), selected As New Pen(Color.Blue, 0), grid As New Pen(Color.Gainsboro, 0)
+            Dim scale = g.DpiX * _zoom
+            Dim at = Function(x As Single, y As Single, w As Single, h As Single) New RectangleF(AutoScrollPosition.X + (Edge + x) * scale, AutoScrollPosition.Y + y * scale, w * scale, h * scale)
+            Using band As New Font("Arial", 7 * _zoom), grid As New Pen(Color.Gainsboro), selected As New Pen(Color.Blue, 2)
                 For Each area In Areas()
                     Dim section = area.Key
                     Dim top = area.Value
-                    g.FillRectangle(If(Selection.Items.Contains(section), Brushes.LightSteelBlue, Brushes.Silver), 0, top - BandHeight, _report.PrintWidth, BandHeight)
-                    g.DrawString(section.Name, band, Brushes.Black, 0, top - BandHeight)
+                    Dim bar = at(0, top - BandHeight, _report.PrintWidth, BandHeight)
+                    g.FillRectangle(If(Selection.Items.Contains(section), Brushes.LightSteelBlue, Brushes.Silver), bar)
+                    g.DrawString(section.Name, band, Brushes.Black, bar.Location)
                     Using back As New SolidBrush(If(section.BackColor.A > 0, section.BackColor, Color.White))
-                        g.FillRectangle(back, 0, top, _report.PrintWidth, section.Height)
+                        g.FillRectangle(back, at(0, top, _report.PrintWidth, section.Height))
                     End Using
                     If _showGrid Then
                         For gridX = 0.25F To _report.PrintWidth Step 0.25F
-                            g.DrawLine(grid, gridX, top, gridX, top + section.Height)
+                            Dim line = at(gridX, top, 0, section.Height)
+                            g.DrawLine(grid, line.Left, line.Top, line.Left, line.Bottom)
                         Next
                     End If
                     For Each control In section.Controls
-                        Dim box As New RectangleF(control.Left, top + control.Top, control.Width, control.Height)
+                        Dim box = at(control.Left, top + control.Top, control.Width, control.Height)
                         Dim text = TryCast(control, TextControl)
                         Dim picture = TryCast(control, Picture)
                         If text IsNot Nothing Then
-                            Using brush As New SolidBrush(text.ForeColor)
-                                g.DrawString(text.Text, text.Font, brush, box)
-                            End Using
+                            Document.PageDrawing.DrawText(g, text.Text, text.Font, text.ForeColor, box, Document.Section.TextAlignment.Left, _zoom)
                         ElseIf picture IsNot Nothing AndAlso picture.Image IsNot Nothing Then
                             g.DrawImage(picture.Image, box)
                         ElseIf TypeOf control Is Line Then
-                            g.DrawLine(pen, box.Left, box.Top, box.Right, box.Bottom)
+                            g.DrawLine(Pens.Gray, box.Left, box.Top, box.Right, box.Bottom)
                         End If
-                        g.DrawRectangle(If(Selection.Items.Contains(control), selected, pen), box.X, box.Y, box.Width, box.Height)
+                        g.DrawRectangle(If(Selection.Items.Contains(control), selected, Pens.Gray), box.X, box.Y, box.Width, box.Height)
                     Next
                 Next
             End Using

@@ -85,35 +85,44 @@ Namespace GrapeCity.ActiveReports.Document
     End Class
 
     Friend Module PageDrawing
-        ''' <summary>Draws a page's items; the graphics must measure in inches (PageUnit Inch).</summary>
-        Friend Sub Draw(g As Graphics, page As Page)
+        ''' <summary>
+        ''' Draws a page's items with its top left at origin, scale graphics units an inch (pixels
+        ''' times the zoom on screen, hundredths of an inch on a printer); texts keep their point size
+        ''' times zoom.
+        ''' </summary>
+        Friend Sub Draw(g As Graphics, page As Page, origin As PointF, scale As Single, zoom As Single)
             For Each item In page.Items
-                Dim box As New RectangleF(item.Left, item.Top, item.Width, item.Height)
+                Dim box As New RectangleF(origin.X + item.Left * scale, origin.Y + item.Top * scale, item.Width * scale, item.Height * scale)
                 If item.BackColor.A > 0 AndAlso item.Kind <> PageItemKind.Line Then
                     Using brush As New SolidBrush(item.BackColor)
                         g.FillRectangle(brush, box)
                     End Using
                 End If
-                Using pen As New Pen(item.ForeColor, 0), brush As New SolidBrush(item.ForeColor)
+                Using pen As New Pen(item.ForeColor)
                     Select Case item.Kind
                         Case PageItemKind.Text
-                            Using format As New StringFormat With {.Alignment = Aligned(item.Alignment), .Trimming = StringTrimming.Character}
-                                g.DrawString(item.Text, If(item.Font, SystemFonts.DefaultFont), brush, box, format)
-                            End Using
+                            DrawText(g, item.Text, item.Font, item.ForeColor, box, item.Alignment, zoom)
                         Case PageItemKind.Line
                             g.DrawLine(pen, box.Left, box.Top, box.Right, box.Bottom)
                         Case PageItemKind.Box
                             If item.ForeColor.A > 0 Then g.DrawRectangle(pen, box.X, box.Y, box.Width, box.Height)
                         Case PageItemKind.Image
                             If item.Image IsNot Nothing Then
-                                Dim scale = Math.Min(box.Width / item.Image.Width, box.Height / item.Image.Height)
-                                g.DrawImage(item.Image, box.X, box.Y, item.Image.Width * scale, item.Image.Height * scale)
+                                Dim fit = Math.Min(box.Width / item.Image.Width, box.Height / item.Image.Height)
+                                g.DrawImage(item.Image, box.X, box.Y, item.Image.Width * fit, item.Image.Height * fit)
                             End If
                     End Select
                 End Using
             Next
         End Sub
 
+        Friend Sub DrawText(g As Graphics, text As String, font As Font, color As Color, box As RectangleF, alignment As Section.TextAlignment, zoom As Single)
+            Dim source = If(font, SystemFonts.DefaultFont)
+            Using sized As New Font(source.FontFamily, source.SizeInPoints * zoom, source.Style, GraphicsUnit.Point), brush As New SolidBrush(color),
+                  format As New StringFormat With {.Alignment = Aligned(alignment), .Trimming = StringTrimming.Character}
+                g.DrawString(text, sized, brush, box, format)
+            End Using
+        End Sub
         Private Function Aligned(alignment As Section.TextAlignment) As StringAlignment
             Select Case alignment
                 Case Section.TextAlignment.Center : Return StringAlignment.Center
@@ -165,9 +174,8 @@ Namespace GrapeCity.ActiveReports.Document.Section
 
         Protected Overrides Sub OnPrintPage(e As PrintPageEventArgs)
             MyBase.OnPrintPage(e)
-            e.Graphics.PageUnit = GraphicsUnit.Inch
-            e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX / 100.0F, -e.PageSettings.HardMarginY / 100.0F)
-            PageDrawing.Draw(e.Graphics, _document.Pages(_next))
+            e.Graphics.PageUnit = GraphicsUnit.Display
+            PageDrawing.Draw(e.Graphics, _document.Pages(_next), New PointF(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY), 100, 1)
             _next += 1
             e.HasMorePages = _next < _document.Pages.Count
         End Sub

@@ -108,6 +108,7 @@ Namespace GrapeCity.ActiveReports
                     Return Convert.ToBase64String(stream.ToArray())
                 End Using
             End If
+            If type.IsEnum Then Return value.ToString()
             Dim converter = TypeDescriptor.GetConverter(type)
             If type Is GetType(Object) OrElse Not converter.CanConvertFrom(GetType(String)) Then Return Nothing
             Return converter.ConvertToInvariantString(value)

@@ -122,15 +122,14 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
             MyBase.OnPaint(e)
             If _document Is Nothing Then Return
             Dim g = e.Graphics
-            g.PageUnit = GraphicsUnit.Inch
-            g.TranslateTransform(AutoScrollPosition.X / g.DpiX + Gap, AutoScrollPosition.Y / g.DpiY + Gap)
+            Dim dpi = g.DpiX
+            Dim top = AutoScrollPosition.Y + Gap * dpi
             For Each page In _document.Pages
-                g.FillRectangle(Brushes.White, 0, 0, page.Width, page.Height)
-                Using pen As New Pen(Color.Gray, 0)
-                    g.DrawRectangle(pen, 0, 0, page.Width, page.Height)
-                End Using
-                PageDrawing.Draw(g, page)
-                g.TranslateTransform(0, page.Height + Gap)
+                Dim origin As New PointF(AutoScrollPosition.X + Gap * dpi, top)
+                g.FillRectangle(Brushes.White, origin.X, origin.Y, page.Width * dpi, page.Height * dpi)
+                g.DrawRectangle(Pens.Gray, origin.X, origin.Y, page.Width * dpi, page.Height * dpi)
+                PageDrawing.Draw(g, page, origin, dpi, 1)
+                top += (page.Height + Gap) * dpi
             Next
         End Sub
     End Class
