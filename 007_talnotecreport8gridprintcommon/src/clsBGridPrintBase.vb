@@ -1685,9 +1685,9 @@ Public MustInherit Class clsBGridPrintBase(Of GridType)
                     vObject = Nothing
                 End Try
             Else
-                ' When the column type accepts an Image, the value is stored as a clone, so
-                ' the row holds its own image instance rather than the grid's.
-                If voExpectedType.IsAssignableFrom(GetType(System.Drawing.Image)) Then
+                ' An Image value is stored as a clone, so the row holds its own image
+                ' instance rather than the grid's.
+                If TypeOf vObject Is System.Drawing.Image Then
                     vObject = DirectCast(vObject, System.Drawing.Image).Clone
                 End If
             End If

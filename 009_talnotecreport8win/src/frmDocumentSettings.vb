@@ -118,8 +118,9 @@ Public Class frmDocumentSettings
         If Not IsNothing(Me.cboPaperSize.SelectedItem) Then
             Dim selectedPage As System.Drawing.Printing.PaperSize = CType(Me.cboPaperSize.SelectedItem, System.Drawing.Printing.PaperSize)
             proActiveReport.PageSettings.PaperKind = selectedPage.Kind
-            proActiveReport.PageSettings.PaperHeight = selectedPage.Height
-            proActiveReport.PageSettings.PaperWidth = selectedPage.Width
+            ' PaperSize is in hundredths of an inch and the report in inches, so 850 becomes 8.5.
+            proActiveReport.PageSettings.PaperHeight = selectedPage.Height / 100
+            proActiveReport.PageSettings.PaperWidth = selectedPage.Width / 100
         End If
         ' Re-runs the report so the new page settings take effect.
         proActiveReport.Run()

@@ -193,7 +193,7 @@ Public Class SBReportCommon
         ' FromHwnd(IntPtr.Zero) measures the whole screen. For example, at 96 DPI, 192 pixels is 2
         ' inches.
         Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromHwnd(IntPtr.Zero)
-            HaeDpiX = g.DpiY
+            HaeDpiX = g.DpiX
         End Using
     End Function
     Public Shared Function ConvertScreenPixelsToInchY(ByVal vPix As Integer) As Single
