@@ -87,8 +87,8 @@ Namespace GrapeCity.ActiveReports.Document
     Friend Module PageDrawing
         ''' <summary>
         ''' Draws a page's items with its top left at origin, scale graphics units an inch (pixels
-        ''' times the zoom on screen, hundredths of an inch on a printer); texts keep their point size
-        ''' times zoom.
+        ''' times the zoom on screen, points on a printer); texts keep their point size times zoom.
+        ''' Texts aren't clipped to their box (Mono's printing graphics would clip them all away).
         ''' </summary>
         Friend Sub Draw(g As Graphics, page As Page, origin As PointF, scale As Single, zoom As Single)
             For Each item In page.Items
@@ -119,7 +119,7 @@ Namespace GrapeCity.ActiveReports.Document
         Friend Sub DrawText(g As Graphics, text As String, font As Font, color As Color, box As RectangleF, alignment As Section.TextAlignment, zoom As Single)
             Dim source = If(font, SystemFonts.DefaultFont)
             Using sized As New Font(source.FontFamily, source.SizeInPoints * zoom, source.Style, GraphicsUnit.Point), brush As New SolidBrush(color),
-                  format As New StringFormat With {.Alignment = Aligned(alignment), .Trimming = StringTrimming.Character}
+                  format As New StringFormat With {.Alignment = Aligned(alignment), .Trimming = StringTrimming.Character, .FormatFlags = StringFormatFlags.NoClip}
                 g.DrawString(text, sized, brush, box, format)
             End Using
         End Sub
@@ -134,7 +134,8 @@ Namespace GrapeCity.ActiveReports.Document
 End Namespace
 
 Namespace GrapeCity.ActiveReports.Document.Section
-    ''' <summary>The document's printer: a PrintDocument that prints its pages, each turned as it was laid out.</summary>
+    ''' <summary>The document's printer: a PrintDocument that prints its pages, each turned as it was
+    ''' laid out, on the printer's paper of the first page's size where it has one.</summary>
     Public Class Printer
         Inherits PrintDocument
         Private ReadOnly _document As SectionDocument
@@ -164,6 +165,12 @@ Namespace GrapeCity.ActiveReports.Document.Section
             MyBase.OnBeginPrint(e)
             _next = 0
             e.Cancel = e.Cancel OrElse _document.Pages.Count = 0
+            If e.Cancel Then Return
+            Dim page = _document.Pages(0)
+            Dim sides = {Math.Min(page.Width, page.Height) * 100, Math.Max(page.Width, page.Height) * 100}
+            Dim paper = PrinterSettings.PaperSizes.Cast(Of PaperSize)().FirstOrDefault(Function(p) Math.Abs(Math.Min(p.Width, p.Height) - sides(0)) <= 2 AndAlso Math.Abs(Math.Max(p.Width, p.Height) - sides(1)) <= 2)
+            If paper IsNot Nothing Then DefaultPageSettings.PaperSize = paper
+            DefaultPageSettings.Landscape = page.Width > page.Height
         End Sub
 
         Protected Overrides Sub OnQueryPageSettings(e As QueryPageSettingsEventArgs)
@@ -174,8 +181,9 @@ Namespace GrapeCity.ActiveReports.Document.Section
 
         Protected Overrides Sub OnPrintPage(e As PrintPageEventArgs)
             MyBase.OnPrintPage(e)
-            e.Graphics.PageUnit = GraphicsUnit.Display
-            PageDrawing.Draw(e.Graphics, _document.Pages(_next), New PointF(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY), 100, 1)
+            ' In points: Mono's printing graphics measure in points whatever the PageUnit.
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            PageDrawing.Draw(e.Graphics, _document.Pages(_next), New PointF(-e.PageSettings.HardMarginX * 0.72F, -e.PageSettings.HardMarginY * 0.72F), 72, 1)
             _next += 1
             e.HasMorePages = _next < _document.Pages.Count
         End Sub
