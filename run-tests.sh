@@ -21,6 +21,13 @@ for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/25) 2>/dev/null && break; sl
 export LOCKSERVER_STANDIN_PORT=18080
 mono stubs/LockServer/bin/Release/LockServerStandIn.exe --port $LOCKSERVER_STANDIN_PORT --client-keys reader-key-16byt,writer-key-16byt,init-vector-16by & PIDS+=($!)
 for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/$LOCKSERVER_STANDIN_PORT) 2>/dev/null && break; sleep 0.2; done
+# Printer for the report parts: Debian's cupsd (started only if none runs) with a CUPS-PDF queue "PDF" as the
+# default printer; a printed job lands as a PDF file in the user's ~/PDF
+lpstat -r 2>/dev/null | grep -qx "scheduler is running" || { /usr/sbin/cupsd -f & PIDS+=($!); }
+for i in $(seq 100); do lpstat -r 2>/dev/null | grep -qx "scheduler is running" && break; sleep 0.2; done
+lpstat -v PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd -E
+lpadmin -d PDF
+for i in $(seq 100); do lpstat -a PDF 2>/dev/null | grep -q accepting && break; sleep 0.2; done
 # --- end of hosts ---
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 mkdir -p out
