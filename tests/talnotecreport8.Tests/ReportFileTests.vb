@@ -56,11 +56,12 @@ Public Class ReportFileTests
         report.PageSettings.PaperKind = PaperKind.JapanesePostcard
         Assert.False(SBReportCommon.IsSupportedPaperKind(printer.PrinterSettings, PaperKind.JapanesePostcard))
         Dim messages = 0
-        WhenShown(Of Form)(Sub(f)
-                               messages += 1
-                               f.Controls.OfType(Of Button)().First().PerformClick()
-                           End Sub)
-        Assert.True(SBReportUICommon.ARRunWithCheckPaperSize(report))
+        Using WhenShown(Of Form)(Sub(f)
+                                     messages += 1
+                                     f.Controls.OfType(Of Button)().First().PerformClick()
+                                 End Sub)
+            Assert.True(SBReportUICommon.ARRunWithCheckPaperSize(report))
+        End Using
         Assert.Equal(1, messages)
         Assert.True(report.PageSettings.DefaultPaperSize)
         Assert.Equal(printer.DefaultPageSettings.PaperSize.Kind, report.PageSettings.PaperKind)
