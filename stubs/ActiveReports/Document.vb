@@ -135,11 +135,13 @@ End Namespace
 
 Namespace GrapeCity.ActiveReports.Document.Section
     ''' <summary>The document's printer: a PrintDocument that prints its pages, each turned as it was
-    ''' laid out, on the printer's paper of the first page's size where it has one.</summary>
+    ''' laid out, on the printer's paper of the first page's size where it has one (Mono takes the
+    ''' paper of a print from DefaultPageSettings alone; they are given back at its end).</summary>
     Public Class Printer
         Inherits PrintDocument
         Private ReadOnly _document As SectionDocument
         Private _next As Integer
+        Private _defaults As System.Drawing.Printing.PageSettings
 
         Friend Sub New(document As SectionDocument)
             _document = document
@@ -166,11 +168,18 @@ Namespace GrapeCity.ActiveReports.Document.Section
             _next = 0
             e.Cancel = e.Cancel OrElse _document.Pages.Count = 0
             If e.Cancel Then Return
+            _defaults = DirectCast(DefaultPageSettings.Clone(), System.Drawing.Printing.PageSettings)
             Dim page = _document.Pages(0)
             Dim sides = {Math.Min(page.Width, page.Height) * 100, Math.Max(page.Width, page.Height) * 100}
             Dim paper = PrinterSettings.PaperSizes.Cast(Of PaperSize)().FirstOrDefault(Function(p) Math.Abs(Math.Min(p.Width, p.Height) - sides(0)) <= 2 AndAlso Math.Abs(Math.Max(p.Width, p.Height) - sides(1)) <= 2)
             If paper IsNot Nothing Then DefaultPageSettings.PaperSize = paper
             DefaultPageSettings.Landscape = page.Width > page.Height
+        End Sub
+
+        Protected Overrides Sub OnEndPrint(e As PrintEventArgs)
+            MyBase.OnEndPrint(e)
+            If _defaults IsNot Nothing Then DefaultPageSettings = _defaults
+            _defaults = Nothing
         End Sub
 
         Protected Overrides Sub OnQueryPageSettings(e As QueryPageSettingsEventArgs)
