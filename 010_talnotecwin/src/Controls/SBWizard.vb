@@ -181,8 +181,8 @@ Public Class SBWizard
                                      ByVal voActiveControlList As Dictionary(Of Integer, Control)) As Boolean
         proTabs = voTabs
         _ActiveControlList = voActiveControlList
-        ' The wizard starts on the first point of the given route.
-        Return SetRoute(vRoute) And PageSelect(prRoute(0).RoutePoint, True)
+        ' The wizard starts on the first point of the given route; an empty route has none: False.
+        Return SetRoute(vRoute) AndAlso prRoute.Count > 0 AndAlso PageSelect(prRoute(0).RoutePoint, True)
     End Function
 
 

@@ -146,8 +146,9 @@ Namespace Controls
         ''' Remove all selected object (all selected list is added to value list)
         ''' </summary>
         Public Sub RemoveAllSelected() Implements ISelectorManager.RemoveAllSelected
-            For i As Integer = 0 To _SelectedListDataSource.Count - 1
-                _SelectedListDataSource.MoveToOtherList(_ValueListDataSource, _SelectedListDataSource.Item(i))
+            ' A copy is walked, because each move takes the item out of the selected list.
+            For Each item As T In _SelectedListDataSource.ToList()
+                _SelectedListDataSource.MoveToOtherList(_ValueListDataSource, item)
             Next
         End Sub
 

@@ -87,10 +87,10 @@ Public Class SBUltraGrid
             Select Case True
                 Case TypeOf voGrid.DataSource Is DataView
                     ' DataView.Find matches against the view's Sort columns and throws when no
-                    ' Sort is set.
+                    ' Sort is set. The index it gives is a place in the view.
                     Dim oIndex As Integer = CType(voGrid.DataSource, DataView).Find(oDR(vFindKey))
                     If oIndex > -1 Then
-                        oFoundRow = CType(voGrid.DataSource, DataView).Table.Rows(oIndex)
+                        oFoundRow = CType(voGrid.DataSource, DataView)(oIndex).Row
                     Else
                         oFoundRow = Nothing
                     End If

@@ -261,7 +261,7 @@ Public Class SBUltraGridIns
     End Sub
 
     Public Overridable Sub AllowErrorProvider(ByVal vLayout As UltraGridLayout, ByVal vAllowErrorProvider As Boolean)
-        If Me.prInitAllowErrorProvider Then
+        If vAllowErrorProvider Then
             ' This is set on the grid, not on vLayout. A cancelled row update keeps the entered
             ' values and the active row.
             Me.prUltraGrid.RowUpdateCancelAction = Infragistics.Win.UltraWinGrid.RowUpdateCancelAction.RetainDataAndActivation
