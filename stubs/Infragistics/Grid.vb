@@ -205,8 +205,21 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property Key As String
         Public ReadOnly Property Header As ColumnHeader
         Public Property DataType As Type
-        Public Property Style As ColumnStyle
         Public Property FilterOperatorDefaultValue As FilterOperatorDefaultValue
+        ''' <summary>True for a column added by key alone (Insert): it has no data field and the
+        ''' rows keep its values.</summary>
+        Friend Property Unbound As Boolean
+        Private _style As ColumnStyle
+
+        Public Property Style As ColumnStyle
+            Get
+                Return _style
+            End Get
+            Set(value As ColumnStyle)
+                _style = value
+                _grid.ApplyColumn(Me)
+            End Set
+        End Property
 
         Friend Sub New(grid As UltraGridBase, key As String)
             _grid = grid
@@ -242,7 +255,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Public Overloads Function Insert(index As Integer, key As String) As UltraGridColumn
-            Dim column As New UltraGridColumn(_grid, key)
+            Dim column As New UltraGridColumn(_grid, key) With {.Unbound = True}
             MyBase.Insert(index, column)
             Return column
         End Function
@@ -311,10 +324,16 @@ Namespace Infragistics.Win.UltraWinGrid
             Bands.Add(New UltraGridBand(grid, ""))
         End Sub
 
-        ''' <summary>The grid's whole client area, for hit tests.</summary>
+        ''' <summary>The grid's whole client area, for hit tests. With the filter row on, the corner
+        ''' above the row selectors stands for the filter row's selector and its clear button.</summary>
         Public ReadOnly Property UIElement As UIElement
             Get
-                Return New UIElement With {.RectInsideBorders = _grid.ClientRectangle}
+                Dim root As New UIElement With {.RectInsideBorders = _grid.ClientRectangle}
+                If _grid.FilterRowShown Then
+                    Dim corner = _grid.GetCellDisplayRectangle(-1, -1, False)
+                    root.AddChild(New FilterRowSelectorUIElement With {.RectInsideBorders = corner}).AddChild(New FilterClearButtonUIElement With {.RectInsideBorders = corner})
+                End If
+                Return root
             End Get
         End Property
 
@@ -380,14 +399,17 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim d = Descriptor
                 If d Is Nothing Then
                     Row.UnboundValue(Column.Key) = value
+                    Row.Grid.ShowUnboundValue(Row, Column)
                 Else
                     d.SetValue(Row.ListObject, If(value, DBNull.Value))
                 End If
             End Set
         End Property
 
+        ''' <summary>The value as text; while the cell is edited, the text in its editor.</summary>
         Public ReadOnly Property Text As String
             Get
+                If IsInEditMode AndAlso TypeOf Row.Grid.EditingControl Is TextBox Then Return Row.Grid.EditingControl.Text
                 Return Convert.ToString(Value)
             End Get
         End Property
@@ -396,7 +418,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Get
                 Dim grid = Row.Grid
                 Return grid.IsCurrentCellInEditMode AndAlso grid.CurrentCell IsNot Nothing AndAlso
-                    grid.CurrentCell.RowIndex = Row.ListIndex AndAlso grid.CurrentCell.OwningColumn.DataPropertyName = Column.Key
+                    grid.CurrentCell.RowIndex = Row.ListIndex AndAlso String.Equals(UltraGridBase.KeyOf(grid.CurrentCell.OwningColumn), Column.Key, StringComparison.OrdinalIgnoreCase)
             End Get
         End Property
     End Class
@@ -625,6 +647,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property DisplayLayout As UltraGridLayout
         Public Property StyleSetName As String Implements UltraControlBase.StyleSetName
         Public Property StyleLibraryName As String Implements UltraControlBase.StyleLibraryName
+        ''' <summary>Asked before each column header is drawn (see OnCellPainting).</summary>
+        Public Property DrawFilter As IUIElementDrawFilter
 
         Public Sub New()
             DisplayLayout = New UltraGridLayout(Me)
@@ -638,14 +662,55 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        ''' <summary>Shows a column's caption, visibility and order in the grid view.</summary>
+        ''' <summary>The band column key a view column shows: its data field, or its name when it has none.</summary>
+        Friend Shared Function KeyOf(viewColumn As DataGridViewColumn) As String
+            Return If(viewColumn.DataPropertyName = "", viewColumn.Name, viewColumn.DataPropertyName)
+        End Function
+
+        ''' <summary>Shows a column's caption, visibility and order in the grid view. A column with no
+        ''' data field gets a view column of its own once the grid is bound (a tri-state check box
+        ''' for that style).</summary>
         Friend Sub ApplyColumn(column As UltraGridColumn)
-            For Each viewColumn As DataGridViewColumn In Columns
-                If String.Equals(viewColumn.DataPropertyName, column.Key, StringComparison.OrdinalIgnoreCase) Then
-                    viewColumn.Visible = Not column.Hidden
-                    viewColumn.HeaderText = column.Header.Caption
-                End If
+            Dim viewColumn = Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) String.Equals(KeyOf(c), column.Key, StringComparison.OrdinalIgnoreCase))
+            Dim checkBox = column.Style = ColumnStyle.TriStateCheckBox
+            If column.Unbound AndAlso DataSource IsNot Nothing AndAlso (viewColumn Is Nothing OrElse TypeOf viewColumn Is DataGridViewCheckBoxColumn <> checkBox) Then
+                If viewColumn IsNot Nothing Then Columns.Remove(viewColumn)
+                viewColumn = If(checkBox, New DataGridViewCheckBoxColumn With {.ThreeState = True}, CType(New DataGridViewTextBoxColumn, DataGridViewColumn))
+                viewColumn.Name = column.Key
+                Columns.Insert(Math.Min(Math.Max(DisplayLayout.Bands(0).Columns.IndexOf(column), 0), Columns.Count), viewColumn)
+            End If
+            If viewColumn Is Nothing Then Return
+            viewColumn.Visible = Not column.Hidden
+            viewColumn.HeaderText = column.Header.Caption
+            Dim position = DisplayLayout.Bands(0).Columns.IndexOf(column)
+            If position >= 0 Then viewColumn.DisplayIndex = Math.Min(position, Columns.Count - 1)
+        End Sub
+
+        ''' <summary>True when the layout or band 0 asks for the filter row.</summary>
+        Friend ReadOnly Property FilterRowShown As Boolean
+            Get
+                Return DisplayLayout.Override.FilterUIType = FilterUIType.FilterRow OrElse DisplayLayout.Bands(0).Override.FilterUIType = FilterUIType.FilterRow
+            End Get
+        End Property
+
+        ''' <summary>With a DrawFilter, a column header is drawn as a header element holding a text
+        ''' element: the background first, then the filter is asked for each element in the phases
+        ''' it filters; when it answers True for either, the caption is not drawn by the grid.</summary>
+        Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
+            MyBase.OnCellPainting(e)
+            If DrawFilter Is Nothing OrElse e.Handled OrElse e.RowIndex <> -1 OrElse e.ColumnIndex < 0 Then Return
+            Dim key = KeyOf(Columns(e.ColumnIndex))
+            Dim header As New HeaderUIElement With {.RectInsideBorders = Rectangle.Inflate(e.CellBounds, -1, -1)}
+            If DisplayLayout.Bands(0).Columns.Exists(key) Then header.SelectableItem = DisplayLayout.Bands(0).Columns(key).Header
+            Dim text = header.AddChild(New TextUIElement With {.RectInsideBorders = header.RectInsideBorders})
+            e.PaintBackground(e.ClipBounds, False)
+            Dim drawn = False
+            For Each element In {header, text}
+                Dim params As New UIElementDrawParams With {.Element = element, .DrawPhase = DrawPhase.BeforeDrawElement, .Graphics = e.Graphics}
+                If (DrawFilter.GetPhasesToFilter(params) And DrawPhase.BeforeDrawElement) <> 0 AndAlso DrawFilter.DrawElement(DrawPhase.BeforeDrawElement, params) Then drawn = True
             Next
+            If Not drawn Then e.PaintContent(e.ClipBounds)
+            e.Handled = True
         End Sub
 
         Protected Overrides Sub OnDataBindingComplete(e As DataGridViewBindingCompleteEventArgs)
@@ -666,6 +731,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _activeRow As UltraGridRow
         Private _syncing As Boolean
         Private _dragStart As Point?
+        Private _showingValue As Boolean
+        Private _editor As Control
 
         Public ReadOnly Property Selected As New Selected(Me)
         Public Property RowUpdateCancelAction As RowUpdateCancelAction
@@ -701,6 +768,35 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
             _rowsStale = True
             RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout))
+            ApplyLayout()
+        End Sub
+
+        ''' <summary>The setting of band 0's Override, else of the layout's.</summary>
+        Private Function Setting(Of T)(pick As Func(Of UltraGridOverride, T), unset As T) As T
+            Dim value = pick(DisplayLayout.Bands(0).Override)
+            Return If(Object.Equals(value, unset), pick(DisplayLayout.Override), value)
+        End Function
+
+        ''' <summary>Shows the layout's edit rights, row selection, row selectors and colours in the
+        ''' grid view. The filter row, group-by box, sorting and card view stay settings only.</summary>
+        Private Sub ApplyLayout()
+            Me.ReadOnly = Setting(Function(o) o.AllowUpdate, DefaultableBoolean.Default) = DefaultableBoolean.False
+            AllowUserToDeleteRows = Setting(Function(o) o.AllowDelete, DefaultableBoolean.Default) <> DefaultableBoolean.False
+            MultiSelect = Setting(Function(o) o.SelectTypeRow, SelectType.Default) <> SelectType.Single
+            RowHeadersVisible = Setting(Function(o) o.RowSelectors, DefaultableBoolean.Default) <> DefaultableBoolean.False
+            Dim opaque = Function(c As Color) c.A = 255
+            Dim look = DisplayLayout.Override
+            If opaque(look.RowAppearance.BackColor) Then DefaultCellStyle.BackColor = look.RowAppearance.BackColor
+            If opaque(look.RowAppearance.ForeColor) Then DefaultCellStyle.ForeColor = look.RowAppearance.ForeColor
+            If opaque(look.SelectedRowAppearance.BackColor) Then DefaultCellStyle.SelectionBackColor = look.SelectedRowAppearance.BackColor
+            If opaque(look.SelectedRowAppearance.ForeColor) Then DefaultCellStyle.SelectionForeColor = look.SelectedRowAppearance.ForeColor
+            If opaque(look.HeaderAppearance.BackColor) Then
+                EnableHeadersVisualStyles = False
+                ColumnHeadersDefaultCellStyle.BackColor = look.HeaderAppearance.BackColor
+                RowHeadersDefaultCellStyle.BackColor = look.RowSelectorAppearance.BackColor
+            End If
+            If opaque(DisplayLayout.Appearance.BackColor) Then BackgroundColor = DisplayLayout.Appearance.BackColor
+            TopLeftHeaderCell.Value = If(FilterRowShown, "x", Nothing)
         End Sub
 
         ''' <summary>The fields of the list's items: a typed list's own, else those of its item type.</summary>
@@ -738,7 +834,10 @@ Namespace Infragistics.Win.UltraWinGrid
                     For Each row In Selected.Rows.Except(_rows).ToList()
                         Selected.Rows.Remove(row)
                     Next
-                    If _activeRow IsNot Nothing AndAlso Not _rows.Contains(_activeRow) Then _activeRow = Nothing
+                    ' As the grid follows its list's position, the active row is the view's current row.
+                    If _activeRow Is Nothing OrElse Not _rows.Contains(_activeRow) Then
+                        _activeRow = If(CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex < _rows.Count, _rows(CurrentCell.RowIndex), Nothing)
+                    End If
                 End If
                 Return _rows
             End Get
@@ -756,13 +855,14 @@ Namespace Infragistics.Win.UltraWinGrid
                 _syncing = True
                 If firstCell IsNot Nothing Then CurrentCell = firstCell
                 _syncing = False
+                ShowSelection()
             End Set
         End Property
 
         Public ReadOnly Property ActiveCell As UltraGridCell
             Get
                 If CurrentCell Is Nothing OrElse _activeRow Is Nothing Then Return Nothing
-                Return _activeRow.Cells(CurrentCell.OwningColumn.DataPropertyName)
+                Return _activeRow.Cells(KeyOf(CurrentCell.OwningColumn))
             End Get
         End Property
 
@@ -824,21 +924,72 @@ Namespace Infragistics.Win.UltraWinGrid
             If Not _syncing AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex < Rows.Count Then _activeRow = Rows(CurrentCell.RowIndex)
         End Sub
 
-        Protected Overrides Sub OnCellDoubleClick(e As DataGridViewCellEventArgs)
-            MyBase.OnCellDoubleClick(e)
-            If e.RowIndex >= 0 AndAlso e.RowIndex < Rows.Count Then RaiseEvent DoubleClickRow(Me, New DoubleClickRowEventArgs(Rows(e.RowIndex)))
+        ''' <summary>A double click on a row raises DoubleClickRow.</summary>
+        Protected Overrides Sub OnMouseDoubleClick(e As MouseEventArgs)
+            MyBase.OnMouseDoubleClick(e)
+            Dim hit = HitTest(e.X, e.Y)
+            If hit.RowIndex >= 0 AndAlso hit.RowIndex < Rows.Count Then RaiseEvent DoubleClickRow(Me, New DoubleClickRowEventArgs(Rows(hit.RowIndex)))
         End Sub
 
+        ''' <summary>A value the user changed raises CellChange; a column with no data field keeps it
+        ''' in the row (a tri-state check box as True, False or Nothing).</summary>
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
             MyBase.OnCellValueChanged(e)
-            If e.RowIndex >= 0 AndAlso e.RowIndex < Rows.Count AndAlso e.ColumnIndex >= 0 Then
-                RaiseEvent CellChange(Me, New CellEventArgs(Rows(e.RowIndex).Cells(Columns(e.ColumnIndex).DataPropertyName)))
+            If _showingValue OrElse e.RowIndex < 0 OrElse e.RowIndex >= Rows.Count OrElse e.ColumnIndex < 0 Then Return
+            Dim cell = Rows(e.RowIndex).Cells(KeyOf(Columns(e.ColumnIndex)))
+            If cell.Column.Unbound Then
+                Dim value = MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+                If TypeOf value Is CheckState Then value = If(CType(value, CheckState) = CheckState.Indeterminate, Nothing, CObj(CType(value, CheckState) = CheckState.Checked))
+                cell.Row.UnboundValue(cell.Column.Key) = value
             End If
+            RaiseEvent CellChange(Me, New CellEventArgs(cell))
         End Sub
+
+        ''' <summary>Shows a value set in code in a column with no data field.</summary>
+        Friend Sub ShowUnboundValue(row As UltraGridRow, column As UltraGridColumn)
+            Dim viewColumn = Columns(column.Key)
+            If viewColumn Is Nothing OrElse row.ListIndex >= MyBase.Rows.Count Then Return
+            Dim value = row.UnboundValue(column.Key)
+            If TypeOf viewColumn Is DataGridViewCheckBoxColumn Then value = If(value Is Nothing OrElse IsDBNull(value), CheckState.Indeterminate, If(CBool(value), CheckState.Checked, CheckState.Unchecked))
+            _showingValue = True
+            MyBase.Rows(row.ListIndex).Cells(viewColumn.Index).Value = value
+            _showingValue = False
+        End Sub
+
+        ''' <summary>A click on a check box counts at once, as the grid's own check boxes do.</summary>
+        Protected Overrides Sub OnCurrentCellDirtyStateChanged(e As EventArgs)
+            MyBase.OnCurrentCellDirtyStateChanged(e)
+            If IsCurrentCellDirty AndAlso TypeOf CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End Sub
+
+        ''' <summary>Each change of the text being edited raises CellChange.</summary>
+        Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
+            MyBase.OnEditingControlShowing(e)
+            If _editor IsNot Nothing Then RemoveHandler _editor.TextChanged, AddressOf OnEditorTextChanged
+            _editor = e.Control
+            AddHandler _editor.TextChanged, AddressOf OnEditorTextChanged
+        End Sub
+
+        Private Sub OnEditorTextChanged(sender As Object, e As EventArgs)
+            If IsCurrentCellInEditMode AndAlso ActiveCell IsNot Nothing Then RaiseEvent CellChange(Me, New CellEventArgs(ActiveCell))
+        End Sub
+
+        ''' <summary>While a cell is edited its editor gets the keys; the grid raises KeyDown for each
+        ''' first, and a key its handler marks handled goes no further.</summary>
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+            If IsCurrentCellInEditMode Then
+                Dim e As New KeyEventArgs(keyData)
+                OnKeyDown(e)
+                If e.Handled Then Return True
+            End If
+            Return MyBase.ProcessCmdKey(msg, keyData)
+        End Function
 
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             MyBase.OnMouseDown(e)
             Dim hit = HitTest(e.X, e.Y)
+            ' A clicked row becomes the active row, also when it already is the current one.
+            If hit.RowIndex >= 0 AndAlso hit.RowIndex < Rows.Count Then _activeRow = Rows(hit.RowIndex)
             _dragStart = If(e.Button = MouseButtons.Left AndAlso hit.RowIndex >= 0 AndAlso MyBase.Rows(hit.RowIndex).Selected, e.Location, CType(Nothing, Point?))
         End Sub
 
@@ -853,10 +1004,41 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
     End Class
 
+    ''' <summary>Lists the columns of its source grid's band 0, one row each with a check box that is
+    ''' ticked while the column is shown; changing a tick shows or hides that column at once.</summary>
     Public Class UltraGridColumnChooser
         Inherits UltraGridBase
 
+        Private _sourceGrid As UltraGridBase
+
         Public Property SourceGrid As UltraGridBase
+            Get
+                Return _sourceGrid
+            End Get
+            Set(value As UltraGridBase)
+                _sourceGrid = value
+                Rows.Clear()
+                Columns.Clear()
+                If value Is Nothing Then Return
+                ColumnHeadersVisible = False
+                RowHeadersVisible = False
+                Columns.Add(New DataGridViewCheckBoxColumn With {.Name = "Shown", .Width = 24})
+                Columns.Add(New DataGridViewTextBoxColumn With {.Name = "Caption", .ReadOnly = True, .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill})
+                For Each column In value.DisplayLayout.Bands(0).Columns
+                    Rows(Rows.Add(Not column.Hidden, column.Header.Caption)).Tag = column
+                Next
+            End Set
+        End Property
+
+        Protected Overrides Sub OnCurrentCellDirtyStateChanged(e As EventArgs)
+            MyBase.OnCurrentCellDirtyStateChanged(e)
+            If IsCurrentCellDirty Then CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End Sub
+
+        Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
+            MyBase.OnCellValueChanged(e)
+            If e.RowIndex >= 0 AndAlso e.ColumnIndex = 0 Then DirectCast(Rows(e.RowIndex).Tag, UltraGridColumn).Hidden = Not CBool(Rows(e.RowIndex).Cells(0).Value)
+        End Sub
     End Class
 #End Region
 

@@ -175,13 +175,26 @@ Namespace Infragistics.Win
         End Function
     End Class
 
-    ''' <summary>A rectangle of a drawn control, with its parent, for hit tests.</summary>
+    ''' <summary>A rectangle of a drawn control, with its parent and the elements inside it, for hit tests.</summary>
     Public Class UIElement
         Public Property Parent As UIElement
         Public Property RectInsideBorders As Rectangle
+        Friend ReadOnly ChildElements As New List(Of UIElement)
 
+        ''' <summary>The innermost element at the point, or Nothing outside this one.</summary>
         Public Function ElementFromPoint(point As Point) As UIElement
-            Return If(RectInsideBorders.Contains(point), Me, Nothing)
+            If Not RectInsideBorders.Contains(point) Then Return Nothing
+            For Each child In ChildElements
+                Dim hit = child.ElementFromPoint(point)
+                If hit IsNot Nothing Then Return hit
+            Next
+            Return Me
+        End Function
+
+        Friend Function AddChild(child As UIElement) As UIElement
+            child.Parent = Me
+            ChildElements.Add(child)
+            Return child
         End Function
 
         Public Function GetAncestor(type As Type) As UIElement
