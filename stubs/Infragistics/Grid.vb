@@ -393,7 +393,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property Value As Object
             Get
                 Dim d = Descriptor
-                Return If(d Is Nothing, Row.UnboundValue(Column.Key), d.GetValue(Row.ListObject))
+                Return If(d Is Nothing, Row.UnboundValueOf(Column.Key), d.GetValue(Row.ListObject))
             End Get
             Set(value As Object)
                 Dim d = Descriptor
@@ -459,6 +459,13 @@ Namespace Infragistics.Win.UltraWinGrid
     Public Class UltraGridRow
         Friend ReadOnly Grid As UltraGrid
         Friend ReadOnly UnboundValue As New Dictionary(Of String, Object)
+
+        ''' <summary>The value kept for a column with no data field; Nothing until one is set.</summary>
+        Friend Function UnboundValueOf(key As String) As Object
+            Dim value As Object = Nothing
+            UnboundValue.TryGetValue(key, value)
+            Return value
+        End Function
 
         Public Property ListIndex As Integer
         Public ReadOnly Property ListObject As Object
@@ -675,7 +682,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim checkBox = column.Style = ColumnStyle.TriStateCheckBox
             If column.Unbound AndAlso DataSource IsNot Nothing AndAlso (viewColumn Is Nothing OrElse TypeOf viewColumn Is DataGridViewCheckBoxColumn <> checkBox) Then
                 If viewColumn IsNot Nothing Then Columns.Remove(viewColumn)
-                viewColumn = If(checkBox, New DataGridViewCheckBoxColumn With {.ThreeState = True}, CType(New DataGridViewTextBoxColumn, DataGridViewColumn))
+                viewColumn = If(checkBox, New DataGridViewCheckBoxColumn With {.ThreeState = True, .ReadOnly = True}, CType(New DataGridViewTextBoxColumn, DataGridViewColumn))
                 viewColumn.Name = column.Key
                 Columns.Insert(Math.Min(Math.Max(DisplayLayout.Bands(0).Columns.IndexOf(column), 0), Columns.Count), viewColumn)
             End If
@@ -700,7 +707,8 @@ Namespace Infragistics.Win.UltraWinGrid
             MyBase.OnCellPainting(e)
             If DrawFilter Is Nothing OrElse e.Handled OrElse e.RowIndex <> -1 OrElse e.ColumnIndex < 0 Then Return
             Dim key = KeyOf(Columns(e.ColumnIndex))
-            Dim header As New HeaderUIElement With {.RectInsideBorders = Rectangle.Inflate(e.CellBounds, -1, -1)}
+            Dim area As New UIElement With {.RectInsideBorders = ClientRectangle}
+            Dim header = DirectCast(area.AddChild(New HeaderUIElement With {.RectInsideBorders = Rectangle.Inflate(e.CellBounds, -1, -1)}), HeaderUIElement)
             If DisplayLayout.Bands(0).Columns.Exists(key) Then header.SelectableItem = DisplayLayout.Bands(0).Columns(key).Header
             Dim text = header.AddChild(New TextUIElement With {.RectInsideBorders = header.RectInsideBorders})
             e.PaintBackground(e.ClipBounds, False)
@@ -845,6 +853,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public Property ActiveRow As UltraGridRow
             Get
+                Dim upToDate = Rows ' a stale row list is rebuilt first, and with it the active row
                 Return _activeRow
             End Get
             Set(value As UltraGridRow)
@@ -932,16 +941,23 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         ''' <summary>A value the user changed raises CellChange; a column with no data field keeps it
-        ''' in the row (a tri-state check box as True, False or Nothing).</summary>
+        ''' in the row.</summary>
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
             MyBase.OnCellValueChanged(e)
             If _showingValue OrElse e.RowIndex < 0 OrElse e.RowIndex >= Rows.Count OrElse e.ColumnIndex < 0 Then Return
             Dim cell = Rows(e.RowIndex).Cells(KeyOf(Columns(e.ColumnIndex)))
-            If cell.Column.Unbound Then
-                Dim value = MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
-                If TypeOf value Is CheckState Then value = If(CType(value, CheckState) = CheckState.Indeterminate, Nothing, CObj(CType(value, CheckState) = CheckState.Checked))
-                cell.Row.UnboundValue(cell.Column.Key) = value
-            End If
+            If cell.Column.Unbound Then cell.Row.UnboundValue(cell.Column.Key) = MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+            RaiseEvent CellChange(Me, New CellEventArgs(cell))
+        End Sub
+
+        ''' <summary>One click moves a tri-state box of a column with no data field on (empty, ticked,
+        ''' cleared, empty) and raises CellChange; the grid view leaves those boxes to the grid.</summary>
+        Protected Overrides Sub OnCellMouseClick(e As DataGridViewCellMouseEventArgs)
+            MyBase.OnCellMouseClick(e)
+            If Me.ReadOnly OrElse e.Button <> MouseButtons.Left OrElse e.RowIndex < 0 OrElse e.RowIndex >= Rows.Count OrElse e.ColumnIndex < 0 OrElse Not TypeOf Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then Return
+            Dim cell = Rows(e.RowIndex).Cells(KeyOf(Columns(e.ColumnIndex)))
+            If Not cell.Column.Unbound Then Return
+            cell.Value = If(cell.Value Is Nothing, CObj(True), If(CBool(cell.Value), CObj(False), Nothing))
             RaiseEvent CellChange(Me, New CellEventArgs(cell))
         End Sub
 
@@ -949,7 +965,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub ShowUnboundValue(row As UltraGridRow, column As UltraGridColumn)
             Dim viewColumn = Columns(column.Key)
             If viewColumn Is Nothing OrElse row.ListIndex >= MyBase.Rows.Count Then Return
-            Dim value = row.UnboundValue(column.Key)
+            Dim value = row.UnboundValueOf(column.Key)
             If TypeOf viewColumn Is DataGridViewCheckBoxColumn Then value = If(value Is Nothing OrElse IsDBNull(value), CheckState.Indeterminate, If(CBool(value), CheckState.Checked, CheckState.Unchecked))
             _showingValue = True
             MyBase.Rows(row.ListIndex).Cells(viewColumn.Index).Value = value
@@ -975,19 +991,20 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         ''' <summary>While a cell is edited its editor gets the keys; the grid raises KeyDown for each
-        ''' first, and a key its handler marks handled goes no further.</summary>
-        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-            If IsCurrentCellInEditMode Then
-                Dim e As New KeyEventArgs(keyData)
+        ''' key pressed first, and a key its handler marks handled goes no further.</summary>
+        Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
+            Const WM_KEYDOWN = &H100, WM_SYSKEYDOWN = &H104
+            If IsCurrentCellInEditMode AndAlso (m.Msg = WM_KEYDOWN OrElse m.Msg = WM_SYSKEYDOWN) Then
+                Dim e As New KeyEventArgs(CType(m.WParam.ToInt32(), Keys) Or ModifierKeys)
                 OnKeyDown(e)
                 If e.Handled Then Return True
             End If
-            Return MyBase.ProcessCmdKey(msg, keyData)
+            Return MyBase.ProcessKeyPreview(m)
         End Function
 
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
-            MyBase.OnMouseDown(e)
             Dim hit = HitTest(e.X, e.Y)
+            MyBase.OnMouseDown(e)
             ' A clicked row becomes the active row, also when it already is the current one.
             If hit.RowIndex >= 0 AndAlso hit.RowIndex < Rows.Count Then _activeRow = Rows(hit.RowIndex)
             _dragStart = If(e.Button = MouseButtons.Left AndAlso hit.RowIndex >= 0 AndAlso MyBase.Rows(hit.RowIndex).Selected, e.Location, CType(Nothing, Point?))

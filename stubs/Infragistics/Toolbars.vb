@@ -156,10 +156,29 @@ Namespace Infragistics.Win.UltraWinToolbars
 
     Public Class UltraToolbar
         Public ReadOnly Property Settings As New ToolbarSettings
+        Public Property Key As String
+        ''' <summary>The toolbar's own tools: instances of the manager's tools (AddTool).</summary>
+        Public Property Tools As ToolsCollection
     End Class
 
     Public Class ToolbarsCollection
         Inherits System.Collections.ObjectModel.Collection(Of UltraToolbar)
+
+        Private ReadOnly _root As ToolsCollection
+
+        Public Sub New()
+        End Sub
+
+        Friend Sub New(root As ToolsCollection)
+            _root = root
+        End Sub
+
+        ''' <summary>Adds a toolbar whose Tools place the manager's tools.</summary>
+        Public Function AddToolbar(key As String) As UltraToolbar
+            Dim toolbar As New UltraToolbar With {.Key = key, .Tools = New ToolsCollection(_root)}
+            Add(toolbar)
+            Return toolbar
+        End Function
 
         Public Shadows Function GetEnumerator() As ToolbarEnumerator
             Return New ToolbarEnumerator(Me)
@@ -249,7 +268,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         Inherits UltraStylableComponent
 
         Public ReadOnly Property Tools As New ToolsCollection(Nothing)
-        Public ReadOnly Property Toolbars As New ToolbarsCollection
+        Public ReadOnly Property Toolbars As New ToolbarsCollection(Tools)
         Public ReadOnly Property Ribbon As Ribbon
         Public Property RuntimeCustomizationOptions As RuntimeCustomizationOptions = RuntimeCustomizationOptions.AllowAll
         Public Property LockToolbars As Boolean
