@@ -30,6 +30,9 @@ Module Program
         AlertAndText()
         Language()
         ExamplePart2.Run()
+        Dim folder = IO.Path.GetFullPath(If(Environment.GetCommandLineArgs().Skip(1).FirstOrDefault(), "out/talnotecwin-example"))
+        IO.Directory.CreateDirectory(folder)
+        ExamplePart3.Run(folder)
     End Sub
 
     Private Sub Messages()

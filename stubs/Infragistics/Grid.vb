@@ -1054,7 +1054,8 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
             MyBase.OnCellValueChanged(e)
-            If e.RowIndex >= 0 AndAlso e.ColumnIndex = 0 Then DirectCast(Rows(e.RowIndex).Tag, UltraGridColumn).Hidden = Not CBool(Rows(e.RowIndex).Cells(0).Value)
+            Dim column = If(e.RowIndex >= 0 AndAlso e.ColumnIndex = 0, TryCast(Rows(e.RowIndex).Tag, UltraGridColumn), Nothing)
+            If column IsNot Nothing Then column.Hidden = Not CBool(Rows(e.RowIndex).Cells(0).Value)
         End Sub
     End Class
 #End Region
