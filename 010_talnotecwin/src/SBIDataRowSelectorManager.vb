@@ -62,7 +62,8 @@ Public Class SBIDataRowSelectorManager
     End Sub
 
     Public Sub RemoveAllSelected() Implements ISelectorManager.RemoveAllSelected
-        For Each loDR As DataRow In DirectCast(moEnumSelectedListDataSource, DataView).Table.Rows
+        ' A copy is walked, because deleting a row added since the last AcceptChanges takes it out.
+        For Each loDR As DataRow In DirectCast(moEnumSelectedListDataSource, DataView).Table.Rows.Cast(Of DataRow)().ToArray()
 
             ' Rows already marked Deleted are skipped, so each row is deleted only once.
             If loDR.RowState <> DataRowState.Deleted Then

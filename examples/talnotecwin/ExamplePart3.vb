@@ -5,7 +5,6 @@ Imports System.Windows.Forms
 Imports Infragistics.Win.UltraWinExplorerBar
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinToolbars
-Imports NPOI.HSSF.UserModel
 Imports talnotec.win
 Imports talnotec.win.Controls
 Imports talnotec.win.UI
@@ -225,13 +224,9 @@ Module ExamplePart3
         End Using
     End Sub
 
-    ''' <summary>Each sheet of an .xls file with its rows, read back with NPOI.</summary>
     Private Function Sheets(file As String) As String
         Using stream = IO.File.OpenRead(file)
-            Dim book As New HSSFWorkbook(stream)
-            Return String.Join(" ", Enumerable.Range(0, book.NumberOfSheets).Select(Function(i) book.GetSheetAt(i)).Select(
-                Function(sheet) sheet.SheetName & " [" & String.Join(" / ", Enumerable.Range(0, sheet.LastRowNum + 1).Select(
-                    Function(r) String.Join(", ", sheet.GetRow(r).Cells.Select(Function(c) c.ToString())))) & "]"))
+            Return XlsText.Sheets(stream)
         End Using
     End Function
 

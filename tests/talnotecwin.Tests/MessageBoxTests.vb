@@ -120,4 +120,16 @@ Public Class MessageBoxTests
         SBWinFormUIZalrorio.ZalrorioShowMessageWithDoNotShow("Hi", "T", hide)
         Assert.True(hide)
     End Sub
+
+    <Fact>
+    Public Sub ANarrowBoxKeepsItsTextInside()
+        Dim text As Control = Nothing, table As Control = Nothing
+        WhenShown(Of SBOffice2013MessageBox)(Sub(f)
+                                                 text = Find(Of TextBox)(f, "UltraTextEditor1")
+                                                 table = Find(Of TableLayoutPanel)(f, "TableLayoutPanel1")
+                                                 Click(f, "cmdOk")
+                                             End Sub)
+        SBWinFormUIZalrorio.ZalrorioShowMessage(New String("x"c, 300), "T", Style.eniOffice2013Form, New SBOffice2013MessageBoxSettings With {.MessageBoxWidth = 520})
+        Assert.InRange(text.Right, table.Width - 10, table.Width)
+    End Sub
 End Class

@@ -100,6 +100,13 @@ Public Class Part2Tests
     End Sub
 
     <Fact>
+    Public Sub WizardDoesNotStartOnAnEmptyRoute()
+        Using host As New WizardHost
+            Assert.False(host.Wizard.InitializeWizard(host.Tabs, New List(Of Integer), Nothing))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WizardDisposeRunsTheDisposingPath()
         Dim wizard As New SBWizard
         Dim disposedRaised As Boolean
