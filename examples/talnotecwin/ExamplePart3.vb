@@ -58,7 +58,7 @@ Module ExamplePart3
     End Sub
 
     Private Sub Selectors(form As Form)
-        Console.WriteLine("Job 1, two-list selectors:")
+        Console.WriteLine("== Two-list selectors")
         Dim values = Table("Products", {1, "Bolt", 0.2}, {2, "Nut", 0.1}, {3, "Washer", 0.05}, {4, "Screw", 0.15})
         Dim chosen = Table("Products", {2, "Nut", 0.1})
         chosen.AcceptChanges()
@@ -127,7 +127,7 @@ Module ExamplePart3
     End Function
 
     Private Sub GridSetup(form As Form, folder As String)
-        Console.WriteLine("Job 2, standard grid setup (SBUltraGridIns):")
+        Console.WriteLine("== Standard grid setup (SBUltraGridIns)")
         Dim grid = OrdersGrid(form)
         Dim layoutFile = Path.Combine(folder, "orders-layout.xml")
         Dim saved As New UltraGrid
@@ -155,7 +155,7 @@ Module ExamplePart3
     End Sub
 
     Private Sub ReadAndSelect(form As Form)
-        Console.WriteLine("Job 3, read and select rows by their data (SBUltraGrid):")
+        Console.WriteLine("== Read and select rows by their data (SBUltraGrid)")
         Dim grid = OrdersGrid(form)
         Dim orders = Table("Orders", {1, "Bolt", 0.2}, {2, "Nut", 0.1}, {3, "Washer", 0.05})
         grid.SetDataBinding(orders, "")
@@ -172,7 +172,7 @@ Module ExamplePart3
     End Sub
 
     Private Sub Layouts(form As Form, folder As String)
-        Console.WriteLine("Job 4, save, load and choose a column layout:")
+        Console.WriteLine("== Save, load and choose a column layout")
         Dim grid = OrdersGrid(form)
         grid.SetDataBinding(Table("Orders", {1, "Bolt", 0.2}), "")
         Dim layoutFile = SBUltraGrid.GenerateLayoutFileName(grid, "", folder, 1)
@@ -196,7 +196,7 @@ Module ExamplePart3
     End Sub
 
     Private Sub Excel(form As Form, folder As String)
-        Console.WriteLine("Job 5, Excel files:")
+        Console.WriteLine("== Excel files")
         Dim grid = OrdersGrid(form)
         grid.SetDataBinding(Table("Orders", {1, "Bolt", 0.2}, {2, "Nut", 0.1}), "")
         grid.DisplayLayout.Bands(0).Columns("Id").Hidden = True
@@ -231,7 +231,7 @@ Module ExamplePart3
     End Function
 
     Private Sub FilterAndHeaders(form As Form)
-        Console.WriteLine("Job 6, column filter from a search row and turned headers:")
+        Console.WriteLine("== Column filter from a search row and turned headers")
         Dim rights As New DataTable
         rights.Columns.Add("User")
         For Each column In {"Read", "Write", "Admin"}
@@ -278,7 +278,7 @@ Module ExamplePart3
     End Function
 
     Private Sub Toolbars()
-        Console.WriteLine("Job 7, toolbar, ribbon and explorer bar commands:")
+        Console.WriteLine("== Toolbar, ribbon and explorer bar commands")
         Dim manager As New UltraToolbarsManager(New System.ComponentModel.Container)
         Dim main = manager.Toolbars.AddToolbar("Main")
         Dim fileMenu = SBInfragisticsToolbar.ToolBarAddPopUpTool(manager, main.Tools, "File", "&File", Nothing, Nothing, False)
