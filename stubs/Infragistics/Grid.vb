@@ -1,6 +1,7 @@
 ' Stand-in for the Infragistics WinForms controls (namespace Infragistics.Win.UltraWinGrid): the
 ' grid is a DataGridView; its rows, bands, columns, cells, selection and active row are an object
-' model over the bound list. The layout settings (Override, GroupByBox, card view) are kept.
+' model over the bound list. The layout settings (Override, GroupByBox, card view) are kept; the
+' edit rights, row selection and colours are shown in the grid view (see ApplyLayout).
 
 Imports System.Data
 Imports System.Xml.Linq
@@ -680,7 +681,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub ApplyColumn(column As UltraGridColumn)
             Dim viewColumn = Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) String.Equals(KeyOf(c), column.Key, StringComparison.OrdinalIgnoreCase))
             Dim checkBox = column.Style = ColumnStyle.TriStateCheckBox
-            If column.Unbound AndAlso DataSource IsNot Nothing AndAlso (viewColumn Is Nothing OrElse TypeOf viewColumn Is DataGridViewCheckBoxColumn <> checkBox) Then
+            If column.Unbound AndAlso DataSource IsNot Nothing AndAlso (viewColumn Is Nothing OrElse (TypeOf viewColumn Is DataGridViewCheckBoxColumn) <> checkBox) Then
                 If viewColumn IsNot Nothing Then Columns.Remove(viewColumn)
                 viewColumn = If(checkBox, New DataGridViewCheckBoxColumn With {.ThreeState = True, .ReadOnly = True}, CType(New DataGridViewTextBoxColumn, DataGridViewColumn))
                 viewColumn.Name = column.Key
