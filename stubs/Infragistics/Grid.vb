@@ -412,6 +412,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property Text As String
             Get
                 If IsInEditMode AndAlso TypeOf Row.Grid.EditingControl Is TextBox Then Return Row.Grid.EditingControl.Text
+                ' A value list shows the display text of the item whose data value the cell holds.
+                Dim item = TryCast(Column.ValueList, ValueList)?.FindByDataValue(Value)
+                If item IsNot Nothing Then Return item.DisplayText
                 Return Convert.ToString(Value)
             End Get
         End Property

@@ -64,4 +64,22 @@ Public Class GridPrintTests
             Assert.Equal({"Value", "abc", "5"}, PageTexts(GridReport(grid)))
         End Using
     End Sub
+
+    ''' <summary>A value-list column prints the display text of each value.</summary>
+    <Fact>
+    Public Sub AValueListColumnPrintsItsDisplayTexts()
+        Dim table As New DataTable("States")
+        table.Columns.Add("State", GetType(Integer))
+        table.Rows.Add(2)
+        table.Rows.Add(1)
+        Using grid As New UltraGrid
+            grid.SetDataBinding(table, "")
+            Dim states As New Infragistics.Win.ValueList
+            states.ValueListItems.Add(New Infragistics.Win.ValueListItem(1, "Open"))
+            states.ValueListItems.Add(New Infragistics.Win.ValueListItem(2, "Closed"))
+            grid.DisplayLayout.ValueLists.Add(states)
+            grid.DisplayLayout.Bands(0).Columns("State").ValueList = states
+            Assert.Equal({"State", "Closed", "Open"}, PageTexts(GridReport(grid)))
+        End Using
+    End Sub
 End Class
