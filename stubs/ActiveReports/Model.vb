@@ -83,8 +83,12 @@ Namespace GrapeCity.ActiveReports
             NamedItems(name) = item
         End Sub
 
+        ''' <summary>Raised after LoadLayout has replaced the report's contents (a designer showing it starts over).</summary>
+        Friend Event LayoutLoaded As EventHandler
+
         Public Sub LoadLayout(reader As XmlReader)
             Layout.Load(Me, XElement.Load(reader))
+            RaiseEvent LayoutLoaded(Me, EventArgs.Empty)
         End Sub
 
         Public Sub SaveLayout(writer As XmlWriter)

@@ -3,6 +3,7 @@
 
 Imports System.Data
 Imports System.Globalization
+Imports System.Xml.Linq
 Imports GrapeCity.ActiveReports.Document
 Imports GrapeCity.ActiveReports.Document.Section
 Imports GrapeCity.ActiveReports.SectionReportModel
@@ -38,9 +39,16 @@ Namespace GrapeCity.ActiveReports
             _report = report
         End Sub
 
+        ''' <summary>The bound controls hold each row's values in turn; afterwards they get back
+        ''' what they held before the run (their field names, in a designer).</summary>
         Friend Shared Sub Run(report As SectionReport)
             Dim run As New ReportRun(report)
+            Dim bound = report.Sections.SelectMany(Function(s) s.Controls).Where(Function(c) c.DataField <> "").ToDictionary(Function(c) c, Function(c) Layout.Attributes(New XElement("Control"), c))
             run.Lay()
+            For Each control In bound
+                If TypeOf control.Key Is Picture AndAlso control.Value.Attribute("Image") Is Nothing Then DirectCast(control.Key, Picture).Image = Nothing
+                Layout.SetFrom(control.Value, control.Key)
+            Next
             report.Document.SetPages(run._pages)
         End Sub
 
