@@ -25,6 +25,9 @@ Partial Class FrmDesigner
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmDesigner))
         Me.ActiveReportsDesigner1 = New talnotec.report8.gridprint.ultrawingrid.Designer.ActiveReportsDesigner()
         Me.ActiveReport31 = New GrapeCity.ActiveReports.SectionReport()
+        Me.PageHeader1 = New GrapeCity.ActiveReports.SectionReportModel.PageHeader()
+        Me.Detail1 = New GrapeCity.ActiveReports.SectionReportModel.Detail()
+        Me.PageFooter1 = New GrapeCity.ActiveReports.SectionReportModel.PageFooter()
         CType(Me.ActiveReport31, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -36,6 +39,12 @@ Partial Class FrmDesigner
         Me.ActiveReport31.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold; ", "Heading1", "Normal"))
         Me.ActiveReport31.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-size: 14pt; font-weight: bold; font-style: italic; ", "Heading2", "Normal"))
         Me.ActiveReport31.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold; ", "Heading3", "Normal"))
+        Me.ActiveReport31.Sections.Add(Me.PageHeader1)
+        Me.ActiveReport31.Sections.Add(Me.Detail1)
+        Me.ActiveReport31.Sections.Add(Me.PageFooter1)
+        Me.PageHeader1.Name = "PageHeader1"
+        Me.Detail1.Name = "Detail1"
+        Me.PageFooter1.Name = "PageFooter1"
         '
         'ActiveReportsDesigner1
         '

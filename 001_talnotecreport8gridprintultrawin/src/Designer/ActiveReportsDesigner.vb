@@ -138,7 +138,8 @@ Public Class ActiveReportsDesigner
         UpdateSubreport()
     End Sub
     Private Sub UpdateZoom()
-        If Designer1.Zoom >= ZOOM_OUT_MAX Then
+        ' At ZOOM_OUT_MAX and below there is no zooming out (ZoomOut steps only above it).
+        If Designer1.Zoom <= ZOOM_OUT_MAX Then
             tbbZoomActual.Enabled = False
             tbbZoomOut.Enabled = False
         ElseIf Designer1.Zoom >= ZOOM_IN_MAX Then
@@ -329,9 +330,9 @@ Public Class ActiveReportsDesigner
 
             vAlignment = clsBUltraWinGridPrintTools.GetAlignment(vContainer)
 
-            ' Any value that tests False here ends the sub after ResetTextAlignments, so no
+            ' A value outside the four alignments ends the sub after ResetTextAlignments, so no
             ' alignment button stays pushed.
-            If vAlignment Then
+            If [Enum].IsDefined(GetType(TextAlignment), vAlignment) Then
                 Select Case vAlignment
                     Case 0
                         vValue += 1

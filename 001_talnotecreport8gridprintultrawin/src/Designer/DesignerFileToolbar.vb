@@ -59,10 +59,9 @@ Friend Class DesignerFileToolbar
                     Using vXmlWriter As New XmlTextWriter(vIOStream, Nothing)
                         proDesigner.Designer1.Report.SaveLayout(vXmlWriter)
                     End Using
-                    ' The writer leaves the stream at its end; rewinding lets the reader start
-                    ' from the first byte.
-                    vIOStream.Seek(0, SeekOrigin.Begin)
-                    Using vXmlReader = New XmlTextReader(vIOStream)
+                    ' Closing the writer closes the stream as well, so the reader starts from a
+                    ' copy of the bytes written.
+                    Using vXmlReader = New XmlTextReader(New MemoryStream(vIOStream.ToArray()))
                         vReport.LoadLayout(vXmlReader)
                     End Using
                     ' Data binding, parameters, script references and named items are set on the
@@ -81,9 +80,14 @@ Friend Class DesignerFileToolbar
                         vReport.AddNamedItem(item.Key, item.Value)
                     Next
 
-                    ' A failing run is shown as a message instead of leaving the handler.
+                    ' A failing run is shown as a message instead of leaving the handler. The run's
+                    ' pages are shown in a viewer window.
                     Try
                         vReport.Run()
+                        Using vForm As New Form With {.Text = vReport.Name, .Size = New Size(900, 700)}
+                            vForm.Controls.Add(New GrapeCity.ActiveReports.Viewer.Win.Viewer With {.Dock = DockStyle.Fill, .Document = vReport.Document})
+                            vForm.ShowDialog(Me)
+                        End Using
                     Catch ex As Exception
                         MsgBox(ex.ToString)
                     End Try
@@ -135,7 +139,7 @@ Friend Class DesignerFileToolbar
 
 
                 If File.Exists(prFileName) Then
-                    SBFileAccessCheck.CanReadFile(prFileName, vErr)
+                    SBFileAccessCheck.CanWriteFile(prFileName, vErr)
                 Else
                     SBFileAccessCheck.CanCreateFile(prFileName, vErr)
                 End If

@@ -48,10 +48,12 @@ Friend Class FrmSummaryFunctions
 
         lstSummaries.Items.Add(prTotalRowCount)
 
-        ' The item count is treated as a Boolean, so any nonzero count passes. The group summaries
-        ' are offered only when the report has a group header and the text box sits in a group
-        ' header or footer.
+        ' The item count is treated as a Boolean, so any nonzero count passes. The group count and
+        ' numbering are offered when the report has a group header; the rows in a group only when
+        ' the text box also sits in a group header or footer.
         If ComboGroup.Items.Count Then
+            lstSummaries.Items.Add(prTotalGroupCount)
+            lstSummaries.Items.Add(prRunningGroupNumbering)
             If proControlPosition = SectionType.GroupFooter Then
                 lstSummaries.Items.Add(prTotalRowsInGroupFooter)
             ElseIf proControlPosition = SectionType.GroupHeader Then
