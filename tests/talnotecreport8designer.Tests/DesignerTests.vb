@@ -13,7 +13,7 @@ Public Class DesignerTests
     Public Sub AnOpenedLayoutIsEditedFromTheToolbarsAndSavedToAFileThatLoadsBackTheSame()
         Dim rpx = TempFile(".rpx"), saved = TempFile(".rpx")
         Using writer = XmlWriter.Create(rpx)
-            OrdersReport().SaveLayout(writer)
+            CityOrdersReport().SaveLayout(writer)
         End Using
         Using form = OpenDesigner()
             Assert.Equal({"PageHeader1", "Detail1", "PageFooter1"}, form.ActiveReport.Sections.Select(Function(s) s.Name))
@@ -22,7 +22,7 @@ Public Class DesignerTests
             Dim report = form.ActiveReport
             Assert.Equal("Orders", report.DataMember)
             Pick(form, "txtName")
-            Assert.True(Button(form, "tbbAlignLeft").Pushed)
+            Assert.True(ToolButton(form, "tbbAlignLeft").Pushed)
             Dim fonts = Find(Of ComboBox)(form, "cmbFonts")
             Dim family = fonts.Items(fonts.Items.Count - 1).ToString()
             fonts.SelectedItem = family
@@ -40,7 +40,7 @@ Public Class DesignerTests
             Dim name = DirectCast(report.Sections("Detail1").Controls("txtName"), AR.TextBox)
             Assert.Equal({"Customer", family, "12", "Bold, Italic, Underline, Strikeout", "Center", "Red", "Yellow"},
                          {name.Text, name.Font.Name, name.Font.Size.ToString(), name.Font.Style.ToString(), name.Alignment.ToString(), name.ForeColor.Name, name.BackColor.Name})
-            Assert.True(Button(form, "tbbAlignCenter").Pushed)
+            Assert.True(ToolButton(form, "tbbAlignCenter").Pushed)
             WhenFileChosen(saved)
             Press(form, "tbbSaveAs")
             Dim loaded As New SectionReport
@@ -53,10 +53,10 @@ Public Class DesignerTests
 
     <Fact>
     Public Sub CutCopyPasteAndDeleteAreUndoneAndRedone()
-        Using form = OpenDesigner(OrdersReport())
+        Using form = OpenDesigner(CityOrdersReport())
             Dim report = form.ActiveReport
             Dim names = Function(section As String) String.Join(" ", report.Sections(section).Controls.Select(Function(c) c.Name))
-            Assert.False(Button(form, "tbbUndo").Enabled)
+            Assert.False(ToolButton(form, "tbbUndo").Enabled)
             Pick(form, "txtAmount")
             Press(form, "tbbCopy")
             Press(form, "tbbPaste")
@@ -73,7 +73,7 @@ Public Class DesignerTests
             Assert.Equal("txtName txtAmount chkPaid picLogo", names("Detail1"))
             Press(form, "tbbUndo")
             Assert.Equal("lblTitle", names("PageHeader1"))
-            Assert.True(Button(form, "tbbRedo").Enabled)
+            Assert.True(ToolButton(form, "tbbRedo").Enabled)
             Press(form, "tbbRedo")
             Assert.Equal("lblTitle txtAmount1", names("PageHeader1"))
             ' A change the toolbar makes to a control is a step of its own.
@@ -86,15 +86,15 @@ Public Class DesignerTests
 
     <Fact>
     Public Sub ZoomStaysWithinItsLimitsAndDraggedControlsSnapToTheGridWhileSnapIsOn()
-        Using form = OpenDesigner(OrdersReport())
+        Using form = OpenDesigner(CityOrdersReport())
             Dim designer = Surface(form)
             Press(form, "tbbZoomIn")
-            Assert.True(Button(form, "tbbZoomOut").Enabled AndAlso Button(form, "tbbZoomActual").Enabled)
+            Assert.True(ToolButton(form, "tbbZoomOut").Enabled AndAlso ToolButton(form, "tbbZoomActual").Enabled)
             Press(form, "tbbZoomActual")
             Assert.Equal(1.0F, designer.Zoom)
-            Assert.False(Button(form, "tbbZoomOut").Enabled)
+            Assert.False(ToolButton(form, "tbbZoomOut").Enabled)
             Dim presses = 0
-            While Button(form, "tbbZoomIn").Enabled AndAlso presses < 100
+            While ToolButton(form, "tbbZoomIn").Enabled AndAlso presses < 100
                 Press(form, "tbbZoomIn")
                 presses += 1
             End While
@@ -117,7 +117,7 @@ Public Class DesignerTests
 
     <Fact>
     Public Sub PreviewShowsTheReportRunOverTheDataAndLeavesTheDesignAsItWas()
-        Using form = OpenDesigner(OrdersReport())
+        Using form = OpenDesigner(CityOrdersReport())
             Dim texts = Preview(form)
             Assert.Equal({"Orders", "Oulu", "Anna", "12.5", "[X] Paid"}, texts.Take(5))
             Assert.Contains("Cai", texts)
@@ -128,7 +128,7 @@ Public Class DesignerTests
     <Fact>
     Public Sub SavingOverAFileThatCannotBeWrittenShowsWhyAndLeavesTheFile()
         Dim rpx = TempFile(".rpx")
-        Using form = OpenDesigner(OrdersReport())
+        Using form = OpenDesigner(CityOrdersReport())
             WhenFileChosen(rpx)
             Press(form, "tbbSaveAs")
             Dim before = File.ReadAllText(rpx)

@@ -14,7 +14,7 @@ Imports AR = GrapeCity.ActiveReports.SectionReportModel
 ''' message boxes answered from a timer (Mono's own dialogs keep their parts in private fields).
 ''' The example (examples/talnotecreport8/Designer.vb) uses it too.</summary>
 Public Module Designing
-    Public Function Orders() As DataTable
+    Public Function CityOrders() As DataTable
         Dim table As New DataTable("Orders")
         table.Columns.Add("City")
         table.Columns.Add("Name")
@@ -27,7 +27,7 @@ Public Module Designing
     End Function
 
     ''' <summary>The orders by city: title, a group on City, the order's fields, a total in the group footer.</summary>
-    Public Function OrdersReport() As SectionReport
+    Public Function CityOrdersReport() As SectionReport
         Dim report As New SectionReport With {.Name = "Orders"}
         For Each section In {Filled(New AR.PageHeader, "PageHeader1", New AR.Label With {.Name = "lblTitle", .Text = "Orders", .Width = 2, .Height = 0.3F}),
                              Filled(New AR.GroupHeader With {.DataField = "City"}, "GroupHeader1", New AR.TextBox With {.Name = "txtCity", .DataField = "City", .Text = "City"}),
@@ -52,7 +52,7 @@ Public Module Designing
     Public Function OpenDesigner(Optional report As SectionReport = Nothing) As FrmDesigner
         Dim form As New FrmDesigner With {.Size = New Size(1200, 800)}
         If report IsNot Nothing Then form.ActiveReport = report
-        form.DataTable = Orders()
+        form.DataTable = CityOrders()
         form.Show()
         Application.DoEvents()
         Return form
@@ -71,27 +71,28 @@ Public Module Designing
         Return Find(Of Designer)(form, "Designer1")
     End Function
 
-    Public Function Button(form As Form, name As String) As ToolBarButton
+    Public Function ToolButton(form As Form, name As String) As ToolBarButton
         Return Descendants(form).OfType(Of ToolBar)().Select(Function(bar) bar.Buttons(name)).Single(Function(b) b IsNot Nothing)
     End Function
 
     ''' <summary>Clicks a toolbar button as the mouse does (a toggle button flips first).</summary>
     Public Sub Press(form As Form, name As String)
-        Dim pressed = Button(form, name)
-        Call Invoke(pressed.Parent, "UIAPerformClick", pressed)
+        Dim pressed = ToolButton(form, name)
+        Perform(pressed.Parent, "UIAPerformClick", pressed)
     End Sub
 
-    Private Function Invoke(target As Object, method As String, ParamArray arguments As Object()) As Object
-        Return target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, arguments)
-    End Function
+    ''' <summary>Runs a control's protected handler of what the mouse or the window system does.</summary>
+    Public Sub Perform(target As Object, method As String, ParamArray arguments As Object())
+        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, arguments)
+    End Sub
 
     ''' <summary>Clicks the section or control of that name in the report explorer's tree.</summary>
     Public Sub Pick(form As Form, name As String)
         Dim tree = Descendants(Find(Of Control)(form, "ReportExplorer1")).OfType(Of TreeView)().Single()
         Dim node = AllNodes(tree.Nodes).First(Function(n) n.Text = name)
         Dim at = New Point(node.Bounds.Left + 2, node.Bounds.Top + node.Bounds.Height \ 2)
-        Call Invoke(tree, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0))
-        Call Invoke(tree, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0))
+        Perform(tree, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0))
+        Perform(tree, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0))
     End Sub
 
     Private Iterator Function AllNodes(nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
@@ -108,8 +109,8 @@ Public Module Designing
     Public Sub Drag(form As Form, fromX As Single, fromY As Single, toX As Single, toY As Single)
         Dim designer = Surface(form)
         Dim dpi = designer.CreateGraphics().DpiX * designer.Zoom
-        Call Invoke(designer, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, CInt((fromX + 0.25F) * dpi), CInt(fromY * dpi), 0))
-        Call Invoke(designer, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, CInt((toX + 0.25F) * dpi), CInt(toY * dpi), 0))
+        Perform(designer, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, CInt((fromX + 0.25F) * dpi), CInt(fromY * dpi), 0))
+        Perform(designer, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, CInt((toX + 0.25F) * dpi), CInt(toY * dpi), 0))
     End Sub
 
     Private Function OwnerOf(form As Form) As Object
