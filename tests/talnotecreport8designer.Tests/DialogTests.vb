@@ -28,7 +28,8 @@ Public Class DialogTests
                                                                           If choice(0) = "picLogo" Then middleLeftForPicture = Find(Of Button)(f, "BtnMiddleLeft").Enabled
                                                                           Click(f, choice(1))
                                                                       End Sub)
-                While Application.OpenForms.Count > 1
+                Dim until = Date.Now.AddSeconds(10)
+                While Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Name = "FrmAlignmentChooser") AndAlso Date.Now < until
                     Application.DoEvents()
                 End While
                 Perform(form, "OnActivated", EventArgs.Empty)
