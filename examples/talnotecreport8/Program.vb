@@ -29,7 +29,7 @@ Module Program
             PrintToQueue(report)
             ViewAndExport(report, folder)
             RpxReport(folder)
-            Designer(grid, report)
+            Designer(grid, report, folder)
         End Using
     End Sub
 
@@ -104,6 +104,7 @@ Module Program
     End Sub
 
     ''' <summary>The report designer's part (001 FrmDesigner on the grid's report) comes here.</summary>
-    Private Sub Designer(grid As UltraGrid, report As SectionReport)
+    Private Sub Designer(grid As UltraGrid, report As SectionReport, folder As String)
+        ExampleDesigner.Run(report, DirectCast(report.DataSource, DataSet).Tables(0), folder)
     End Sub
 End Module
