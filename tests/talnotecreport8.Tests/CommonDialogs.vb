@@ -13,8 +13,8 @@ Public Module CommonDialogs
         Return form.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(form)
     End Function
 
-    ''' <summary>The dialog's control held in the private field of that name.</summary>
-    Public Function Part(Of T)(dialog As CommonDialog, name As String) As T
+    ''' <summary>The dialog's (or form's) control or value held in the private field of that name.</summary>
+    Public Function Part(Of T)(dialog As Object, name As String) As T
         Dim type = dialog.GetType()
         While type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance) Is Nothing
             type = type.BaseType

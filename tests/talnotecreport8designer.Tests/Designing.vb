@@ -113,39 +113,27 @@ Public Module Designing
         Perform(designer, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, CInt((toX + 0.25F) * dpi), CInt(toY * dpi), 0))
     End Sub
 
-    Private Function OwnerOf(form As Form) As Object
-        Return form.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(form)
-    End Function
-
-    Private Function Field(Of T)(dialog As Object, name As String) As T
-        Dim type = dialog.GetType()
-        While type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance) Is Nothing
-            type = type.BaseType
-        End While
-        Return DirectCast(type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), T)
-    End Function
-
     ''' <summary>Answers the next dialog of type T: fills it in and presses the named button.</summary>
-    Private Sub WhenAnswered(Of T)(fill As Action(Of Object), button As String)
-        WhenShown(Of Form)(Sub(f)
-                               fill(OwnerOf(f))
-                               Field(Of Windows.Forms.Button)(OwnerOf(f), button).PerformClick()
-                           End Sub, which:=Function(f) TypeOf OwnerOf(f) Is T)
+    Private Sub WhenAnswered(Of T As CommonDialog)(fill As Action(Of T), button As String)
+        WhenDialogShown(Of T)(Sub(d)
+                                  fill(d)
+                                  Part(Of Windows.Forms.Button)(d, button).PerformClick()
+                              End Sub)
     End Sub
 
     Public Sub WhenFileChosen(fileName As String)
-        WhenAnswered(Of FileDialog)(Sub(d) Field(Of ComboBox)(d, "fileNameComboBox").Text = fileName, "openSaveButton")
+        WhenAnswered(Of FileDialog)(Sub(d) Part(Of ComboBox)(d, "fileNameComboBox").Text = fileName, "openSaveButton")
     End Sub
 
     Public Sub WhenColourChosen(colour As Color)
-        WhenAnswered(Of ColorDialog)(Sub(d) Field(Of Panel)(d, "selectedColorPanel").BackColor = colour, "okButton")
+        WhenAnswered(Of ColorDialog)(Sub(d) Part(Of Panel)(d, "selectedColorPanel").BackColor = colour, "okButton")
     End Sub
 
     ''' <summary>Answers the next message box with OK and keeps its text here.</summary>
     Public Function WhenMessageShown() As List(Of String)
         Dim texts As New List(Of String)
         WhenShown(Of Form)(Sub(f)
-                               texts.Add(Field(Of String)(f, "msgbox_text"))
+                               texts.Add(Part(Of String)(f, "msgbox_text"))
                                f.Controls.OfType(Of Windows.Forms.Button)().First().PerformClick()
                            End Sub, which:=Function(f) f.GetType().Name = "MessageBoxForm")
         Return texts
