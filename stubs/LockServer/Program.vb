@@ -59,7 +59,8 @@ Module Program
         Dim status = HttpStatusCode.OK
         Dim answerBody As XElement
         Try
-            If encoded AndAlso Encoder Is Nothing Then Throw New SoapFault("Client", "the stand-in was started without --client-keys")
+            ' Without the keys the fault goes out plain, like one for a body that can't be read.
+            If encoded AndAlso Encoder Is Nothing Then encoded = False : Throw New SoapFault("Client", "the stand-in was started without --client-keys")
             If encoded AndAlso request.Headers("Talnotec-senttime") Is Nothing Then Throw New SoapFault("Client", "an encoded body comes with Talnotec-senttime")
             Dim envelope As XDocument
             Try

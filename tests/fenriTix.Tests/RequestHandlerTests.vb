@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Text
 Imports System.Threading.Tasks
 Imports System.Web.Services.Protocols
@@ -9,9 +10,9 @@ Public Class RequestHandlerTests
 
     Private Const ReaderKey = "reader-key-16byt", WriterKey = "writer-key-16byt", IV = "init-vector-16by"
 
-    Private Shared Function Encoded(session As String, writerKey As String) As KeyService.KeyService
+    Private Shared Function Encoded(session As String, writerKey As String, Optional readerKey As String = RequestHandlerTests.ReaderKey) As KeyService.KeyService
         Dim keys = LockServerTests.At(New KeyService.KeyService(), session)
-        keys.ContentEncodingProvider = New HttpContentEncodingProviderSydeto("2026-12-15 07:00", Encoding.ASCII.GetBytes(ReaderKey), Encoding.ASCII.GetBytes(writerKey), Encoding.ASCII.GetBytes(IV))
+        keys.ContentEncodingProvider = New HttpContentEncodingProviderSydeto("2026-12-15 07:00", Encoding.ASCII.GetBytes(readerKey), Encoding.ASCII.GetBytes(writerKey), Encoding.ASCII.GetBytes(IV))
         Return keys
     End Function
 
@@ -43,6 +44,37 @@ Public Class RequestHandlerTests
     Public Sub BodyEncodedWithAnotherKeyIsAFault()
         Dim keys = Encoded(LockServerTests.OpenSession(), "other-key-16byte")
         Assert.Contains("can't be read", Assert.Throws(Of SoapException)(Function() keys.GetZones(New KeyService.GetZonesParam())).Message)
+    End Sub
+
+    ' A call whose answer can't be decoded (a wrong reader key) or whose body can't be encoded (a key of a wrong
+    ' size) gives its error and gives its connection back: the host allows a client two at a time.
+    <Fact>
+    Public Sub CallsThatCannotBeDecodedOrEncodedLeaveTheNextCallWorking()
+        Dim session = LockServerTests.OpenSession()
+        For Each keys In {Encoded(session, WriterKey, "other-key-16byte"), Encoded(session, WriterKey, "other-key-16byte"), Encoded(session, "short"), Encoded(session, "short")}
+            Assert.ThrowsAny(Of Exception)(Function() keys.GetZones(New KeyService.GetZonesParam()))
+        Next
+        Dim working = Encoded(session, WriterKey)
+        working.Timeout = 10000
+        Assert.Empty(working.GetZones(New KeyService.GetZonesParam() With {.KeyIds = {Guid.NewGuid()}}).ZoneIds)
+    End Sub
+
+    ' Started without --client-keys, the stand-in answers an encoded call with a fault and keeps running.
+    <Fact>
+    Public Sub StandInWithoutKeysAnswersAnEncodedCallWithAFault()
+        Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/LockServer/bin/Release/LockServerStandIn.exe")
+        Dim url = "http://127.0.0.1:" & (New Uri(LockServerTests.At(New KeyService.KeyService()).Url).Port + 1) & "/ws/"
+        Using server = Process.Start(New ProcessStartInfo("mono", """" & exe & """ --port " & New Uri(url).Port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            server.StandardOutput.ReadLine()
+            Try
+                Dim keys = Encoded("any", WriterKey)
+                keys.Url = url & "KeyService.asmx"
+                Assert.Contains("--client-keys", Assert.Throws(Of SoapException)(Function() keys.GetZones(New KeyService.GetZonesParam())).Message)
+                Assert.False(New talveVio.obriLia() With {.Url = url & "App.asmx"}.IsSessionValid("any"))
+            Finally
+                server.Kill()
+            End Try
+        End Using
     End Sub
 
 End Class

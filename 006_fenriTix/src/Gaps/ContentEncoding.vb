@@ -151,7 +151,13 @@ Namespace bus.ws
 
         Private Function EncodeBody(body As IO.Stream) As IO.Stream
             If _Provider Is Nothing Then Return body
-            Return _Provider.CreateWriterStream(body)
+            Try
+                Return _Provider.CreateWriterStream(body)
+            Catch
+                ' The body can't be encoded (a key of a wrong size): the request is given up, which frees its connection.
+                _Request.Abort()
+                Throw
+            End Try
         End Function
 
         Private Function DecodeAnswer(response As Net.WebResponse) As Net.WebResponse
@@ -175,7 +181,13 @@ Namespace bus.ws
             End Sub
 
             Public Overrides Function GetResponseStream() As IO.Stream
-                Return _Provider.CreateReaderStream(_Response.GetResponseStream())
+                ' Decoded whole, so the HTTP body is closed and its connection freed even when it can't be decoded.
+                Using body = _Response.GetResponseStream()
+                    Dim decoded As New IO.MemoryStream()
+                    _Provider.CreateReaderStream(body).CopyTo(decoded)
+                    decoded.Position = 0
+                    Return decoded
+                End Using
             End Function
 
             Public Overrides Property ContentLength As Long
