@@ -63,10 +63,12 @@ Public Class SBIDataRowSelectorManager
 
     Public Sub RemoveAllSelected() Implements ISelectorManager.RemoveAllSelected
         ' A copy is walked, because deleting a row added since the last AcceptChanges takes it out.
+        ' As in CopySelectedRows, each row is added to the value list's table, then deleted.
         For Each loDR As DataRow In DirectCast(moEnumSelectedListDataSource, DataView).Table.Rows.Cast(Of DataRow)().ToArray()
 
-            ' Rows already marked Deleted are skipped, so each row is deleted only once.
+            ' Rows already marked Deleted are skipped, so each row is moved only once.
             If loDR.RowState <> DataRowState.Deleted Then
+                DirectCast(moEnumListDataSource, DataView).Table.Rows.Add(loDR.ItemArray)
                 loDR.Delete()
             End If
 

@@ -116,6 +116,7 @@ Public Class GridTests
             Assert.Null(manager.GetChangesDeleted)
             manager.RemoveAllSelected()
             Assert.Empty(order.Select())
+            Assert.Equal("Washer,Nut,Bolt", Names(selector.ugValueList))
             Assert.Equal(1, CType(manager.GetChangesDeleted, DataRowCollection).Count)
         End Using
     End Sub
