@@ -188,7 +188,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
 #Region "Bands and columns"
     Public Class HeaderBase
-        Public Property Caption As String
+        Public Overridable Property Caption As String
     End Class
 
     Public Class ColumnHeader
@@ -198,6 +198,17 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub New(column As UltraGridColumn)
             Me.Column = column
         End Sub
+
+        ''' <summary>A caption set on a column the grid view shows is its header text at once.</summary>
+        Public Overrides Property Caption As String
+            Get
+                Return MyBase.Caption
+            End Get
+            Set(value As String)
+                MyBase.Caption = value
+                Column.ShowCaption(value)
+            End Set
+        End Property
     End Class
 
     Public Class UltraGridColumn
@@ -238,6 +249,11 @@ Namespace Infragistics.Win.UltraWinGrid
                 _grid.ApplyColumn(Me)
             End Set
         End Property
+
+        Friend Sub ShowCaption(caption As String)
+            Dim viewColumn = _grid.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) String.Equals(UltraGridBase.KeyOf(c), Key, StringComparison.OrdinalIgnoreCase))
+            If viewColumn IsNot Nothing Then viewColumn.HeaderText = caption
+        End Sub
     End Class
 
     Public Class ColumnEnumerator

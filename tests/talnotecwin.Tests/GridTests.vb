@@ -203,7 +203,7 @@ Public Class GridTests
             Dim layout As New SBUltraGrid
             Assert.True(layout.LoadLayout(grid, file, True))
             Assert.True(columns("Id").Hidden)
-            Assert.Equal("Product", columns("Name").Header.Caption)
+            Assert.Equal("Product", grid.Columns("Name").HeaderText)
 
             WhenShown(Of SBUltraGridLayoutForm2013)(Sub(dialog) XInput.MouseClick(dialog.Controls.Find("Cancel_Button", True).Single()))
             Assert.Equal(DialogResult.Cancel, New SBUltraGridLayoutForm2013(Nothing, Nothing, False).ShowUltraGridLayout(grid, file))
