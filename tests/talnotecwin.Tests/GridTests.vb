@@ -153,12 +153,12 @@ Public Class GridTests
         Dim grid As New UltraGrid
         Using Host(grid)
             Dim setup As New SBUltraGridIns(grid, SBUltraGridIns.SBUltraGridBaseLayout.GridView, SBUltraGridIns.SBUltraGridColorSet.OrginalColorSet, True, "", False, False, True, True, "", False)
-            grid.SetDataBinding(Products({1, "Bolt"}, {2, "Nut"}), "")
+            grid.SetDataBinding(Products({1, "Bolt"}, {2, "Nut"}, {3, "Washer"}), "")
             Application.DoEvents()
-            XInput.MouseClick(grid, CellPoint(grid, 1, grid.Columns("Name").Index), 2)
+            XInput.MouseClick(grid, CellPoint(grid, 2, grid.Columns("Name").Index), 2)
             Assert.True(grid.ActiveCell.IsInEditMode)
             XInput.TypeKey(grid, XInput.KeyUp)
-            Assert.Equal(0, grid.ActiveRow.ListIndex)
+            Assert.Equal(1, grid.ActiveRow.ListIndex)
             Assert.True(grid.ActiveCell.IsInEditMode)
         End Using
     End Sub
