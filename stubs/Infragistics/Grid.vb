@@ -943,6 +943,13 @@ Namespace Infragistics.Win.UltraWinGrid
             MyBase.OnSelectionChanged(e)
             If _syncing OrElse _list Is Nothing Then Return
             _syncing = True
+            ' Mono's DataGridView selects a range on Shift+click even without MultiSelect: then only
+            ' the current row stays selected.
+            If Not MultiSelect AndAlso SelectedRows.Count > 1 Then
+                For Each viewRow In SelectedRows.Cast(Of DataGridViewRow)().Where(Function(r) r IsNot CurrentRow).ToList()
+                    viewRow.Selected = False
+                Next
+            End If
             Selected.Rows.Clear()
             For Each viewRow As DataGridViewRow In SelectedRows
                 If viewRow.Index < Rows.Count Then Selected.Rows.Add(Rows(viewRow.Index))

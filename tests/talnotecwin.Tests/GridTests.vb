@@ -141,6 +141,10 @@ Public Class GridTests
             Assert.Equal(SupportDataErrorInfo.RowsAndCells, o.SupportDataErrorInfo)
             Assert.True(grid.ReadOnly)
             Assert.False(grid.MultiSelect)
+            Application.DoEvents()
+            XInput.MouseClick(grid, CellPoint(grid, 0))
+            XInput.MouseClick(grid, CellPoint(grid, 1), modifier:=XInput.KeyShift)
+            Assert.Equal("Nut", grid.Selected.Rows.Single().Cells("Name").Text)
             Assert.Equal(Color.FromArgb(83, 83, 83), grid.DefaultCellStyle.SelectionBackColor)
             ' Its own parameter decides, not the value the grid was set up with.
             setup.AllowErrorProvider(grid.DisplayLayout, False)

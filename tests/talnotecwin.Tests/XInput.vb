@@ -15,7 +15,7 @@ Public Module XInput
     Private Declare Function XTestFakeButtonEvent Lib "libXtst.so.6" (display As IntPtr, button As UInteger, press As Boolean, delay As ULong) As Integer
     Private Declare Function XTestFakeKeyEvent Lib "libXtst.so.6" (display As IntPtr, keycode As UInteger, press As Boolean, delay As ULong) As Integer
 
-    Public Const KeyUp = &HFF52, KeyDown = &HFF54
+    Public Const KeyUp = &HFF52, KeyDown = &HFF54, KeyShift = &HFFE1
 
     Private Sub Send(steps As Action(Of IntPtr))
         Dim done = False
@@ -69,8 +69,8 @@ Public Module XInput
     Private _lastClick As Date
 
     ''' <summary>Clicks (twice: a double click) with the left button, a double-click time after the
-    ''' last click, so that separate clicks stay separate.</summary>
-    Public Sub MouseClick(control As Control, Optional point As Point? = Nothing, Optional times As Integer = 1)
+    ''' last click, so that separate clicks stay separate; a modifier key (keysym) is held meanwhile.</summary>
+    Public Sub MouseClick(control As Control, Optional point As Point? = Nothing, Optional times As Integer = 1, Optional modifier As Integer = 0)
         Dim target = OnScreen(control, point)
         While Date.Now < _lastClick.AddMilliseconds(SystemInformation.DoubleClickTime + 50)
             Application.DoEvents()
@@ -79,10 +79,12 @@ Public Module XInput
         _lastClick = Date.Now
         Send(Sub(d)
                  MoveTo(d, target)
+                 If modifier <> 0 Then XTestFakeKeyEvent(d, XKeysymToKeycode(d, New IntPtr(modifier)), True, 0)
                  For i = 1 To times
                      Button(d, True)
                      Button(d, False)
                  Next
+                 If modifier <> 0 Then XTestFakeKeyEvent(d, XKeysymToKeycode(d, New IntPtr(modifier)), False, 0)
              End Sub)
     End Sub
 
