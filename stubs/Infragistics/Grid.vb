@@ -188,7 +188,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
 #Region "Bands and columns"
     Public Class HeaderBase
-        Public Property Caption As String
+        Public Overridable Property Caption As String
     End Class
 
     Public Class ColumnHeader
@@ -198,6 +198,17 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub New(column As UltraGridColumn)
             Me.Column = column
         End Sub
+
+        ''' <summary>A caption set on a column the grid view shows is its header text at once.</summary>
+        Public Overrides Property Caption As String
+            Get
+                Return MyBase.Caption
+            End Get
+            Set(value As String)
+                MyBase.Caption = value
+                Column.ShowCaption(value)
+            End Set
+        End Property
     End Class
 
     Public Class UltraGridColumn
@@ -238,6 +249,11 @@ Namespace Infragistics.Win.UltraWinGrid
                 _grid.ApplyColumn(Me)
             End Set
         End Property
+
+        Friend Sub ShowCaption(caption As String)
+            Dim viewColumn = _grid.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) String.Equals(UltraGridBase.KeyOf(c), Key, StringComparison.OrdinalIgnoreCase))
+            If viewColumn IsNot Nothing Then viewColumn.HeaderText = caption
+        End Sub
     End Class
 
     Public Class ColumnEnumerator
@@ -746,6 +762,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _dragStart As Point?
         Private _showingValue As Boolean
         Private _editor As Control
+        Private _previewing As Boolean
 
         Public ReadOnly Property Selected As New Selected(Me)
         Public Property RowUpdateCancelAction As RowUpdateCancelAction
@@ -926,6 +943,13 @@ Namespace Infragistics.Win.UltraWinGrid
             MyBase.OnSelectionChanged(e)
             If _syncing OrElse _list Is Nothing Then Return
             _syncing = True
+            ' Mono's DataGridView selects a range on Shift+click even without MultiSelect: then only
+            ' the current row stays selected.
+            If Not MultiSelect AndAlso SelectedRows.Count > 1 Then
+                For Each viewRow In SelectedRows.Cast(Of DataGridViewRow)().Where(Function(r) r IsNot CurrentRow).ToList()
+                    viewRow.Selected = False
+                Next
+            End If
             Selected.Rows.Clear()
             For Each viewRow As DataGridViewRow In SelectedRows
                 If viewRow.Index < Rows.Count Then Selected.Rows.Add(Rows(viewRow.Index))
@@ -1001,10 +1025,18 @@ Namespace Infragistics.Win.UltraWinGrid
             Const WM_KEYDOWN = &H100, WM_SYSKEYDOWN = &H104
             If IsCurrentCellInEditMode AndAlso (m.Msg = WM_KEYDOWN OrElse m.Msg = WM_SYSKEYDOWN) Then
                 Dim e As New KeyEventArgs(CType(m.WParam.ToInt32(), Keys) Or ModifierKeys)
+                _previewing = True
                 OnKeyDown(e)
+                _previewing = False
                 If e.Handled Then Return True
             End If
             Return MyBase.ProcessKeyPreview(m)
+        End Function
+
+        ''' <summary>Mono's DataGridView.OnKeyDown moves on a key after raising KeyDown even when the
+        ''' handler marked it handled; a key previewed while editing and so marked is left alone.</summary>
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            Return (_previewing AndAlso e.Handled) OrElse MyBase.ProcessDataGridViewKey(e)
         End Function
 
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)

@@ -116,6 +116,7 @@ Public Class GridTests
             Assert.Null(manager.GetChangesDeleted)
             manager.RemoveAllSelected()
             Assert.Empty(order.Select())
+            Assert.Equal("Washer,Nut,Bolt", Names(selector.ugValueList))
             Assert.Equal(1, CType(manager.GetChangesDeleted, DataRowCollection).Count)
         End Using
     End Sub
@@ -140,6 +141,10 @@ Public Class GridTests
             Assert.Equal(SupportDataErrorInfo.RowsAndCells, o.SupportDataErrorInfo)
             Assert.True(grid.ReadOnly)
             Assert.False(grid.MultiSelect)
+            Application.DoEvents()
+            XInput.MouseClick(grid, CellPoint(grid, 0))
+            XInput.MouseClick(grid, CellPoint(grid, 1), modifier:=XInput.KeyShift)
+            Assert.Equal("Nut", grid.Selected.Rows.Single().Cells("Name").Text)
             Assert.Equal(Color.FromArgb(83, 83, 83), grid.DefaultCellStyle.SelectionBackColor)
             ' Its own parameter decides, not the value the grid was set up with.
             setup.AllowErrorProvider(grid.DisplayLayout, False)
@@ -152,12 +157,12 @@ Public Class GridTests
         Dim grid As New UltraGrid
         Using Host(grid)
             Dim setup As New SBUltraGridIns(grid, SBUltraGridIns.SBUltraGridBaseLayout.GridView, SBUltraGridIns.SBUltraGridColorSet.OrginalColorSet, True, "", False, False, True, True, "", False)
-            grid.SetDataBinding(Products({1, "Bolt"}, {2, "Nut"}), "")
+            grid.SetDataBinding(Products({1, "Bolt"}, {2, "Nut"}, {3, "Washer"}), "")
             Application.DoEvents()
-            XInput.MouseClick(grid, CellPoint(grid, 1, grid.Columns("Name").Index), 2)
+            XInput.MouseClick(grid, CellPoint(grid, 2, grid.Columns("Name").Index), 2)
             Assert.True(grid.ActiveCell.IsInEditMode)
             XInput.TypeKey(grid, XInput.KeyUp)
-            Assert.Equal(0, grid.ActiveRow.ListIndex)
+            Assert.Equal(1, grid.ActiveRow.ListIndex)
             Assert.True(grid.ActiveCell.IsInEditMode)
         End Using
     End Sub
@@ -202,7 +207,7 @@ Public Class GridTests
             Dim layout As New SBUltraGrid
             Assert.True(layout.LoadLayout(grid, file, True))
             Assert.True(columns("Id").Hidden)
-            Assert.Equal("Product", columns("Name").Header.Caption)
+            Assert.Equal("Product", grid.Columns("Name").HeaderText)
 
             WhenShown(Of SBUltraGridLayoutForm2013)(Sub(dialog) XInput.MouseClick(dialog.Controls.Find("Cancel_Button", True).Single()))
             Assert.Equal(DialogResult.Cancel, New SBUltraGridLayoutForm2013(Nothing, Nothing, False).ShowUltraGridLayout(grid, file))
