@@ -31,11 +31,11 @@ Public Class PageSetupTests
     <Fact>
     Public Sub PageSetupAndPrinterDialogs()
         Dim report = LetterReport()
-        ' Mono's dialog shows the margins in millimetres in a metric region, else in hundredths of an inch.
+        ' Mono's dialog shows the margins in millimetres in a metric region, else in tenths of an inch.
         WhenDialogShown(Of PageSetupDialog)(Sub(d)
                                                 Part(Of RadioButton)(d, "radio_landscape").Checked = True
                                                 Part(Of ComboBox)(d, "combobox_size").SelectedItem = "US Legal"
-                                                Part(Of TextBox)(d, "textbox_left").Text = If(RegionInfo.CurrentRegion.IsMetric, "38.1", "150")
+                                                Part(Of TextBox)(d, "textbox_left").Text = If(RegionInfo.CurrentRegion.IsMetric, "38.1", "15")
                                                 Part(Of Button)(d, "button_ok").PerformClick()
                                             End Sub)
         Assert.Equal(DialogResult.OK, SBReportPageSetupDialog.ShowDocumentSettingsForAR(report))
@@ -47,6 +47,24 @@ Public Class PageSetupTests
                                         End Sub)
         Assert.Equal(DialogResult.OK, SBReportPageSetupDialog.ShowPrinterSettingsForAR(report))
         Assert.Equal("PDF", report.Document.Printer.PrinterName)
+    End Sub
+
+    ''' <summary>Where the region isn't metric the dialog is given hundredths of an inch: OK keeps the 1 inch margins.</summary>
+    <Fact>
+    Public Sub PageSetupMarginsWhereTheRegionIsNotMetric()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
+        culture.ClearCachedData()
+        Try
+            Dim report = LetterReport()
+            WhenDialogShown(Of PageSetupDialog)(Sub(d) Part(Of Button)(d, "button_ok").PerformClick())
+            Assert.Equal(DialogResult.OK, SBReportPageSetupDialog.ShowDocumentSettingsForAR(report))
+            Dim text = report.Document.Pages.Single().Items.Single()
+            Assert.Equal({1.0F, 1.0F}, {text.Left, text.Top})
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            culture.ClearCachedData()
+        End Try
     End Sub
 
     ''' <summary>frmDocumentSettings takes the margins in the region's unit (cm or inches) and the printer's papers.</summary>
