@@ -626,8 +626,8 @@ Public MustInherit Class clsBGridPrintBase(Of GridType)
         Else
             vActiveReport.PageSettings.PaperKind = vActiveReport.Document.Printer.DefaultPageSettings.PaperSize.Kind
         End If
-        ' page orientation
-        If proPageOrientation <> GrapeCity.ActiveReports.Document.Section.PageOrientation.Default Then
+        ' page orientation, unless not set (-1)
+        If proPageOrientation <> CType(-1, GrapeCity.ActiveReports.Document.Section.PageOrientation) Then
             vActiveReport.PageSettings.Orientation = proPageOrientation
         End If
         ' page margins

@@ -30,6 +30,14 @@ Public Class GridPrintTests
         End Using
     End Sub
 
+    ''' <summary>A grid report made without an orientation leaves it to the printer (it was written as -1).</summary>
+    <Fact>
+    Public Sub AnUnsetOrientationIsNotWritten()
+        Using grid = OrdersGrid()
+            Assert.Equal(Document.Section.PageOrientation.Default, GridReport(grid).PageSettings.Orientation)
+        End Using
+    End Sub
+
     ''' <summary>A hidden column is in the data but not printed, unless it is also kept out of the
     ''' column chooser (then it is left out); a group-by column heads a group for each of its values.</summary>
     <Fact>
