@@ -401,7 +401,8 @@ End Namespace
 
 Namespace GrapeCity.ActiveReports.Design.ReportExplorer
     ''' <summary>A tree of the report's sections and their controls; picking one selects it in the
-    ''' designer. It follows the designer's report when that one is replaced.</summary>
+    ''' designer. It follows the designer's report when that one is replaced, and shows the
+    ''' designer's (first) selected section or control however it was picked.</summary>
     Public Class ReportExplorer
         Inherits UserControl
         Private ReadOnly _tree As New TreeView With {.Dock = DockStyle.Fill, .HideSelection = False}
@@ -441,13 +442,22 @@ Namespace GrapeCity.ActiveReports.Design.ReportExplorer
             End Get
             Set(value As Designer)
                 If _designer IsNot Nothing Then RemoveHandler _designer.StatusChanged, AddressOf OnDesignerChanged
+                If _designer IsNot Nothing Then RemoveHandler _designer.SelectionChanged, AddressOf OnSelectionChanged
                 _designer = value
                 If value IsNot Nothing Then AddHandler value.StatusChanged, AddressOf OnDesignerChanged
+                If value IsNot Nothing Then AddHandler value.SelectionChanged, AddressOf OnSelectionChanged
             End Set
         End Property
 
         Private Sub OnDesignerChanged(sender As Object, e As EventArgs)
             Report = _designer.Report
+            OnSelectionChanged(sender, e)
+        End Sub
+
+        Private Sub OnSelectionChanged(sender As Object, e As EventArgs)
+            Dim selected = _designer.Selection.Items.FirstOrDefault()
+            Dim nodes = _tree.Nodes.Cast(Of TreeNode)().SelectMany(Function(root) root.Nodes.Cast(Of TreeNode)()).SelectMany(Function(s) {s}.Concat(s.Nodes.Cast(Of TreeNode)()))
+            _tree.SelectedNode = nodes.FirstOrDefault(Function(n) selected IsNot Nothing AndAlso n.Tag Is selected)
         End Sub
     End Class
 End Namespace

@@ -120,7 +120,10 @@ Namespace GrapeCity.ActiveReports
                     Return New Bitmap(image)
                 End Using
             End If
-            Return TypeDescriptor.GetConverter(type).ConvertFromInvariantString(text)
+            Dim value = TypeDescriptor.GetConverter(type).ConvertFromInvariantString(text)
+            ' Mono reads "0, 100, 0" as the named DarkGreen, which isn't equal to the colour written.
+            If TypeOf value Is Color AndAlso text.Contains(",") Then Return Color.FromArgb(DirectCast(value, Color).ToArgb())
+            Return value
         End Function
     End Module
 End Namespace

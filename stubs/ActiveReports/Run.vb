@@ -43,7 +43,7 @@ Namespace GrapeCity.ActiveReports
         ''' what they held before the run (their field names, in a designer).</summary>
         Friend Shared Sub Run(report As SectionReport)
             Dim run As New ReportRun(report)
-            Dim bound = report.Sections.SelectMany(Function(s) s.Controls).Where(Function(c) c.DataField <> "").ToDictionary(Function(c) c, Function(c) Layout.Attributes(New XElement("Control"), c))
+            Dim bound = report.Sections.SelectMany(Function(s) s.Controls).Where(Function(c) c.DataField <> "" OrElse TypeOf c Is TextBox AndAlso DirectCast(c, TextBox).SummaryType <> SummaryType.None).ToDictionary(Function(c) c, Function(c) Layout.Attributes(New XElement("Control"), c))
             run.Lay()
             For Each control In bound
                 If TypeOf control.Key Is Picture AndAlso control.Value.Attribute("Image") Is Nothing Then DirectCast(control.Key, Picture).Image = Nothing
@@ -244,6 +244,10 @@ Namespace GrapeCity.ActiveReports
 #Region "Binding and summaries"
         Private Sub Bind(section As Section)
             For Each control In section.Controls
+                Dim box = TryCast(control, TextBox)
+                Dim summarised = box IsNot Nothing AndAlso box.SummaryType <> SummaryType.None
+                ' A summary needs no DataField (Count over none counts the rows, PageCount the pages).
+                If String.IsNullOrEmpty(control.DataField) AndAlso summarised Then SetValue(control, Summary(box))
                 If String.IsNullOrEmpty(control.DataField) Then Continue For
                 Dim value As Object = Nothing
                 If control.DataField.StartsWith("param:", StringComparison.OrdinalIgnoreCase) Then
@@ -253,8 +257,7 @@ Namespace GrapeCity.ActiveReports
                 ElseIf Not TryField(_row, control.DataField, value) Then
                     Continue For
                 End If
-                Dim box = TryCast(control, TextBox)
-                If box IsNot Nothing AndAlso box.SummaryType <> SummaryType.None Then value = Summary(box)
+                If summarised Then value = Summary(box)
                 SetValue(control, value)
             Next
         End Sub
@@ -278,7 +281,8 @@ Namespace GrapeCity.ActiveReports
         ''' The summary of the text box's DataField over its rows: the whole data (GrandTotal), its
         ''' group (SubTotal, the group header named SummaryGroup, else the innermost) or its page
         ''' (PageTotal); running summaries stop at the current row. PageCount counts pages. The D
-        ''' functions take one row per distinct value of DistinctField.
+        ''' functions take one row per distinct value of DistinctField. Without a DataField, Count
+        ''' counts the rows.
         ''' </summary>
         Private Function Summary(box As TextBox) As Object
             If box.SummaryType = SummaryType.PageCount Then Return If(box.SummaryRunning = SummaryRunning.None, "{PageCount}", _pages.Count.ToString())
@@ -301,6 +305,7 @@ Namespace GrapeCity.ActiveReports
             If box.SummaryFunc.ToString().StartsWith("D") Then
                 rows = rows.GroupBy(Function(r) Field(r, box.DistinctField)).Select(Function(g) g.First())
             End If
+            If box.DataField = "" AndAlso box.SummaryFunc.ToString().EndsWith("Count") Then Return rows.Count()
             Dim values = rows.Select(Function(r) Field(r, box.DataField)).Where(Function(v) v IsNot Nothing AndAlso Not IsDBNull(v)).ToList()
             Return Aggregate(box.SummaryFunc.ToString().TrimStart("D"c), values)
         End Function

@@ -85,6 +85,31 @@ Public Class DesignerTests
     End Sub
 
     <Fact>
+    Public Sub AnUndoAfterAColourWasSetLeavesRedo()
+        Using form = OpenDesigner(CityOrdersReport())
+            Pick(form, "txtName")
+            WhenColourChosen(Color.FromArgb(0, 100, 0))
+            Press(form, "tbbFontColor")
+            Press(form, "tbbBold")
+            Press(form, "tbbUndo")
+            Assert.True(ToolButton(form, "tbbRedo").Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheExplorerShowsTheControlPickedOnTheSurface()
+        Using form = OpenDesigner(CityOrdersReport())
+            Dim tree = Descendants(Find(Of Control)(form, "ReportExplorer1")).OfType(Of TreeView)().Single()
+            Pick(form, "txtName")
+            Dim y = 0.25F + 3 * 0.2F + 2 * 0.25F + 0.1F
+            Drag(form, 2.1F, y, 2.1F, y)
+            Assert.Equal("txtAmount", tree.SelectedNode.Text)
+            Pick(form, "txtName")
+            Assert.Equal("txtName", DirectCast(Surface(form).Selection(0), AR.ARControl).Name)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ZoomStaysWithinItsLimitsAndDraggedControlsSnapToTheGridWhileSnapIsOn()
         Using form = OpenDesigner(CityOrdersReport())
             Dim designer = Surface(form)
@@ -100,6 +125,7 @@ Public Class DesignerTests
             End While
             Assert.InRange(designer.Zoom, 5.0F, 5.2F)
             Press(form, "tbbZoomActual")
+            Assert.True(ToolButton(form, "tbbZoomIn").Enabled)
 
             Press(form, "tbbShowGrid")
             Assert.False(designer.QueryActionChecked(DesignerAction.ViewGrid))

@@ -95,7 +95,6 @@ Public Class DialogTests
         Dim offered As String() = Nothing, helpShown As Boolean
         Dim total = Summarised(Sub(f)
                                    Find(Of ListBox)(f, "lstSummaries").SelectedItem = "Total row count"
-                                   Choose(f, "ComboDataField", "Amount")
                                End Sub, offered, helpShown)
         Assert.Equal("3", total)
         Assert.True(helpShown)

@@ -138,12 +138,16 @@ Public Class ActiveReportsDesigner
         UpdateSubreport()
     End Sub
     Private Sub UpdateZoom()
-        ' At ZOOM_OUT_MAX and below there is no zooming out (ZoomOut steps only above it).
+        ' At ZOOM_OUT_MAX and below there is no zooming out (ZoomOut steps only above it). Each
+        ' branch enables the buttons it doesn't disable, as the last zoom may have disabled them.
         If Designer1.Zoom <= ZOOM_OUT_MAX Then
             tbbZoomActual.Enabled = False
+            tbbZoomIn.Enabled = True
             tbbZoomOut.Enabled = False
         ElseIf Designer1.Zoom >= ZOOM_IN_MAX Then
+            tbbZoomActual.Enabled = True
             tbbZoomIn.Enabled = False
+            tbbZoomOut.Enabled = True
         Else
             tbbZoomActual.Enabled = True
             tbbZoomIn.Enabled = True
