@@ -762,7 +762,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _dragStart As Point?
         Private _showingValue As Boolean
         Private _editor As Control
-        Private _previewing As Boolean
 
         Public ReadOnly Property Selected As New Selected(Me)
         Public Property RowUpdateCancelAction As RowUpdateCancelAction
@@ -1025,18 +1024,16 @@ Namespace Infragistics.Win.UltraWinGrid
             Const WM_KEYDOWN = &H100, WM_SYSKEYDOWN = &H104
             If IsCurrentCellInEditMode AndAlso (m.Msg = WM_KEYDOWN OrElse m.Msg = WM_SYSKEYDOWN) Then
                 Dim e As New KeyEventArgs(CType(m.WParam.ToInt32(), Keys) Or ModifierKeys)
-                _previewing = True
                 OnKeyDown(e)
-                _previewing = False
                 If e.Handled Then Return True
             End If
             Return MyBase.ProcessKeyPreview(m)
         End Function
 
         ''' <summary>Mono's DataGridView.OnKeyDown moves on a key after raising KeyDown even when the
-        ''' handler marked it handled; a key previewed while editing and so marked is left alone.</summary>
+        ''' handler marked it handled; a key so marked is left alone.</summary>
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
-            Return (_previewing AndAlso e.Handled) OrElse MyBase.ProcessDataGridViewKey(e)
+            Return e.Handled OrElse MyBase.ProcessDataGridViewKey(e)
         End Function
 
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
