@@ -441,11 +441,15 @@ Namespace GrapeCity.ActiveReports.Design.ReportExplorer
                 Return _designer
             End Get
             Set(value As Designer)
-                If _designer IsNot Nothing Then RemoveHandler _designer.StatusChanged, AddressOf OnDesignerChanged
-                If _designer IsNot Nothing Then RemoveHandler _designer.SelectionChanged, AddressOf OnSelectionChanged
+                If _designer IsNot Nothing Then
+                    RemoveHandler _designer.StatusChanged, AddressOf OnDesignerChanged
+                    RemoveHandler _designer.SelectionChanged, AddressOf OnSelectionChanged
+                End If
                 _designer = value
-                If value IsNot Nothing Then AddHandler value.StatusChanged, AddressOf OnDesignerChanged
-                If value IsNot Nothing Then AddHandler value.SelectionChanged, AddressOf OnSelectionChanged
+                If value IsNot Nothing Then
+                    AddHandler value.StatusChanged, AddressOf OnDesignerChanged
+                    AddHandler value.SelectionChanged, AddressOf OnSelectionChanged
+                End If
             End Set
         End Property
 

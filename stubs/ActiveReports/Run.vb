@@ -246,9 +246,11 @@ Namespace GrapeCity.ActiveReports
             For Each control In section.Controls
                 Dim box = TryCast(control, TextBox)
                 Dim summarised = box IsNot Nothing AndAlso box.SummaryType <> SummaryType.None
-                ' A summary needs no DataField (Count over none counts the rows, PageCount the pages).
-                If String.IsNullOrEmpty(control.DataField) AndAlso summarised Then SetValue(control, Summary(box))
-                If String.IsNullOrEmpty(control.DataField) Then Continue For
+                If String.IsNullOrEmpty(control.DataField) Then
+                    ' A summary needs no DataField (Count over none counts the rows, PageCount the pages).
+                    If summarised Then SetValue(control, Summary(box))
+                    Continue For
+                End If
                 Dim value As Object = Nothing
                 If control.DataField.StartsWith("param:", StringComparison.OrdinalIgnoreCase) Then
                     Dim parameter = _report.Parameters(control.DataField.Substring(6))

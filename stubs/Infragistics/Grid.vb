@@ -251,7 +251,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
 
         Friend Sub ShowCaption(caption As String)
-            Dim viewColumn = _grid.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) String.Equals(UltraGridBase.KeyOf(c), Key, StringComparison.OrdinalIgnoreCase))
+            Dim viewColumn = _grid.ViewColumnOf(Key)
             If viewColumn IsNot Nothing Then viewColumn.HeaderText = caption
         End Sub
     End Class
@@ -695,11 +695,16 @@ Namespace Infragistics.Win.UltraWinGrid
             Return If(viewColumn.DataPropertyName = "", viewColumn.Name, viewColumn.DataPropertyName)
         End Function
 
+        ''' <summary>The view column that shows the band column with this key, or Nothing.</summary>
+        Friend Function ViewColumnOf(key As String) As DataGridViewColumn
+            Return Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) String.Equals(KeyOf(c), key, StringComparison.OrdinalIgnoreCase))
+        End Function
+
         ''' <summary>Shows a column's caption, visibility and order in the grid view. A column with no
         ''' data field gets a view column of its own once the grid is bound (a tri-state check box
         ''' for that style).</summary>
         Friend Sub ApplyColumn(column As UltraGridColumn)
-            Dim viewColumn = Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) String.Equals(KeyOf(c), column.Key, StringComparison.OrdinalIgnoreCase))
+            Dim viewColumn = ViewColumnOf(column.Key)
             Dim checkBox = column.Style = ColumnStyle.TriStateCheckBox
             If column.Unbound AndAlso DataSource IsNot Nothing AndAlso (viewColumn Is Nothing OrElse (TypeOf viewColumn Is DataGridViewCheckBoxColumn) <> checkBox) Then
                 If viewColumn IsNot Nothing Then Columns.Remove(viewColumn)
