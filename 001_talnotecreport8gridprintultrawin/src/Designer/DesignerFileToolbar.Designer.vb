@@ -23,13 +23,14 @@ Partial Class DesignerFileToolbar
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(DesignerFileToolbar))
         Me.ToolBar = New System.Windows.Forms.ToolBar()
         Me.tbbSave = New System.Windows.Forms.ToolBarButton()
         Me.tbbSaveAs = New System.Windows.Forms.ToolBarButton()
         Me.tbbOpen = New System.Windows.Forms.ToolBarButton()
         Me.tbbPreview = New System.Windows.Forms.ToolBarButton()
-        Me.ImageList1 = New System.Windows.Forms.ImageList()
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.SuspendLayout()
