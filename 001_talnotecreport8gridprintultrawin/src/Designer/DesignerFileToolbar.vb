@@ -104,7 +104,6 @@ Friend Class DesignerFileToolbar
         Try
             If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
                 Dim vFileName As String = OpenFileDialog1.FileName
-                prFileName = vFileName
 
                 If SBFileAccessCheck.CanReadFile(vFileName, vErr) Then
                     ' The data source and member are kept before the report is replaced and put
@@ -118,6 +117,7 @@ Friend Class DesignerFileToolbar
                     End Using
                     proDesigner.Designer1.Report.DataSource = vDS
                     proDesigner.Designer1.Report.DataMember = vDM
+                    prFileName = vFileName
                 Else
                     SBWinFormUIZalrorio.ZalrorioShowError(vErr, Application.ProductName, SBWinFormUIZalrorio.pnuMessageFormStyle.zalrorioMessageStyleClassic)
                 End If
