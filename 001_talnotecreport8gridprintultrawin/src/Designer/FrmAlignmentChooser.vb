@@ -112,7 +112,8 @@ Friend Class FrmAlignmentChooser
     Private Sub BtnMiddleLeft_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnMiddleLeft.Click
         proContentAlignment = ContentAlignment.MiddleLeft
 
-        proImage = My.Resources.layout_east_png16x16_16x16_16x16_plain
+        proImage = New System.Drawing.Bitmap(My.Resources.layout_east_png16x16_16x16_16x16_plain)
+        proImage.RotateFlip(System.Drawing.RotateFlipType.RotateNoneFlipX)
         prImageTag = "left_16"
 
         CloseForm()
