@@ -271,7 +271,9 @@ Friend Class FrmConditionalFormatting
 		proListOperators = New List(Of String)
 
 		' Visible gets no operators, since it is never offered as a condition property.
-		If voProperty.Type = PropertyType.BackColor Then
+		If voProperty Is Nothing Then
+			' No property is selected, so no operators are offered.
+		ElseIf voProperty.Type = PropertyType.BackColor Then
 			proListOperators.Add(OP_EQUALS)
 		ElseIf voProperty.Type = PropertyType.Checked Then
 			proListOperators.Add(OP_EQUALS)
@@ -331,10 +333,12 @@ Friend Class FrmConditionalFormatting
 		Dim vConditionValue As String = GetConditionValue() 'value for condition 
 
 		' type is needed for comparition
-		If vChosenControlProperty.Type = PropertyType.Text Then
+		If vChosenControlProperty Is Nothing Then
+			' No condition property is selected, so no datatype is chosen.
+		ElseIf vChosenControlProperty.Type = PropertyType.Text Then
 			' Equals and not-equal compare as decimal only when the value parses. For example,
 			' "12.5" becomes a decimal test, while "abc" becomes a quoted string test. Ordering
-			' operators always compare as decimal.
+			' operators do the same.
 			If vOperator = OP_EQUALS Or vOperator = OP_NOT_EQUAL Then
 				Dim vDecimalDEC As Decimal = 0
 				If Decimal.TryParse(vConditionValue, vDecimalDEC) Then
@@ -346,8 +350,13 @@ Friend Class FrmConditionalFormatting
 				End If
 			Else
 				' For ordering operators the generated script runs Decimal.Parse on the control's
-				' Text. This applies even when the typed value is not numeric.
-				vCompareDatatype = "decimal"
+				' Text when the typed value is numeric, and compares as string otherwise.
+				Dim vOrderDEC As Decimal = 0
+				If Decimal.TryParse(vConditionValue, vOrderDEC) Then
+					vCompareDatatype = "decimal"
+				Else
+					vCompareDatatype = "string"
+				End If
 			End If
 		ElseIf vChosenControlProperty.Type = PropertyType.Checked Then
 			vCompareDatatype = "bool"
@@ -361,6 +370,13 @@ Friend Class FrmConditionalFormatting
 		' vSectionString is the SectionType name, for example "Detail", and becomes the cast
 		' target type.
 		vCondition &= "  Dim vSection As DataDynamics.ActiveReports." & vSectionString & " = CType(rpt.Sections(""" & vSectionName & """), DataDynamics.ActiveReports." & vSectionString & ")" & Environment.NewLine
+
+		If vCompareDatatype = "" OrElse comboControl.SelectedItem Is Nothing Then
+			' Without a condition control or property there is nothing to compare, so the routine gets
+			' no If block.
+			RichTextBox1.Text = vCondition & "End Sub" & Environment.NewLine
+			Return
+		End If
 
 		vCastString = GetCastedString(comboControl)
 
@@ -383,7 +399,7 @@ Friend Class FrmConditionalFormatting
 			vCondition &= "  If (vVar " & vOperator & " " & vConditionValue.ToLower() & ")" & " Then" & Environment.NewLine
 		ElseIf vCompareDatatype = "decimal" Then
 			' The value goes into the script unquoted, as a numeric literal.
-			vCondition &= "  If (vVar " & vOperator & " " & vConditionValue & ")" & " Then" & Environment.NewLine
+			vCondition &= "  If (vVar " & vOperator & " " & Decimal.Parse(vConditionValue).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")" & " Then" & Environment.NewLine
 		End If
 
 		' vCondition is passed ByRef, so the True assignment is appended before "Else" and the
@@ -497,7 +513,8 @@ Friend Class FrmConditionalFormatting
 	End Sub
 
 	Private Sub comboControl_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboControl.SelectedIndexChanged
-		FillProperties(CType(comboControl.SelectedItem, MyControl).Control)
+		Dim vMyControl As MyControl = CType(comboControl.SelectedItem, MyControl)
+		FillProperties(If(vMyControl Is Nothing, Nothing, vMyControl.Control))
 	End Sub
 
 	Private Sub comboProperty_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboProperty.SelectedIndexChanged
@@ -520,9 +537,14 @@ Friend Class FrmConditionalFormatting
 #Region "Panels"
 	Private Sub FillPanelCondition(ByVal voProperty As MyProperty)
 		' The panel holds at most one input control, which GetConditionValue reads as Controls(0).
+		While PanelCondition.Controls.Count > 0
+			PanelCondition.Controls(0).Dispose()
+		End While
 		PanelCondition.Controls.Clear()
 
-		If voProperty.Type = PropertyType.Checked Then
+		If voProperty Is Nothing Then
+			' No property is selected, so the panel stays empty.
+		ElseIf voProperty.Type = PropertyType.Checked Then
 			Dim vCheckbox As New System.Windows.Forms.CheckBox
 			vCheckbox.Width = PanelCondition.Width
 			vCheckbox.Height = PanelCondition.Height
@@ -539,6 +561,9 @@ Friend Class FrmConditionalFormatting
 
 	Private Sub FillPanelResult(ByVal voComboProperty As ComboBox, ByVal voPanelResult As Panel)
 		' The panel holds at most one input control, which CreateIfStatement reads as Controls(0).
+		While voPanelResult.Controls.Count > 0
+			voPanelResult.Controls(0).Dispose()
+		End While
 		voPanelResult.Controls.Clear()
 
 		Dim vProperty As MyProperty = CType(voComboProperty.SelectedItem, MyProperty)
