@@ -280,17 +280,15 @@ Public Class clsBUltraWinGridPrint
                 ReturnValue = vRow.Cells(vColumnIndex).Text
             Else
                 If vRow.Cells(vColumnIndex).ValueListResolved.ShouldDisplayImage Then
-                    ' The image is taken from the grid layout's value list collection, found by
-                    ' position of the column's value list. It is not taken from the resolved list
-                    ' checked above.
-                    Dim vCurrentValueListIndex As Integer = proGrid.DisplayLayout.ValueLists.IndexOf(vRow.Cells(vColumnIndex).Column.ValueList)
+                    ' The image is taken from the resolved value list checked above.
+                    Dim oCurrentValueList As Infragistics.Win.ValueList = TryCast(vRow.Cells(vColumnIndex).ValueListResolved, Infragistics.Win.ValueList)
                     Dim OriginalValue As Object = vRow.Cells(vColumnIndex).Value
 
-                    If Not (OriginalValue Is Nothing) Then
+                    If Not (OriginalValue Is Nothing) AndAlso oCurrentValueList IsNot Nothing Then
                         Dim oValueListItem As Infragistics.Win.ValueListItem
                         Dim oValueListItemEnum As Infragistics.Win.ValueListItemEnumerator
 
-                        oValueListItemEnum = proGrid.DisplayLayout.ValueLists(vCurrentValueListIndex).ValueListItems.GetEnumerator
+                        oValueListItemEnum = oCurrentValueList.ValueListItems.GetEnumerator
                         While oValueListItemEnum.MoveNext()
                             oValueListItem = oValueListItemEnum.Current()
                             ' Values are compared as strings, and the first matching item wins.
@@ -542,19 +540,19 @@ Public Class clsBUltraWinGridPrint
                 If vGroupByRow.Column.ValueList.ShouldDisplayText Then
                     ReturnValue = vGroupByRow.ValueAsDisplayText
                 Else
-                    Dim vCurrentValueListIndex As Integer = proGrid.DisplayLayout.ValueLists.IndexOf(vGroupByRow.Column.ValueList)
+                    Dim oCurrentValueList As Infragistics.Win.ValueList = TryCast(vGroupByRow.Column.ValueList, Infragistics.Win.ValueList)
                     Dim OriginalValue As Object = vGroupByRow.Value
 
-                    If Not (OriginalValue Is Nothing) Then
+                    If Not (OriginalValue Is Nothing) AndAlso oCurrentValueList IsNot Nothing Then
                         Dim oValueListItem As Infragistics.Win.ValueListItem
                         Dim oValueListItemEnum As Infragistics.Win.ValueListItemEnumerator
 
-                        oValueListItemEnum = proGrid.DisplayLayout.ValueLists(vCurrentValueListIndex).ValueListItems.GetEnumerator
+                        oValueListItemEnum = oCurrentValueList.ValueListItems.GetEnumerator
                         While oValueListItemEnum.MoveNext()
                             oValueListItem = oValueListItemEnum.Current()
                             ' Matching works the same way as for cells: string comparison, the
                             ' first match wins, and no match gives Nothing.
-                            If oValueListItem.DataValue.ToString = OriginalValue.ToString Then
+                            If Convert.ToString(oValueListItem.DataValue) = OriginalValue.ToString Then
                                 ReturnValue = oValueListItem.Appearance.Image
                                 Exit While
                             End If
