@@ -29,10 +29,7 @@ Module Module1
         vPDFTiedosto = ZALRORIOPalautaKaynnistysParametri(vCommand, "PDF")
 
         vKuvakeAnto = ZALRORIOPalautaKaynnistysParametri(vCommand, "JPG")
-        ' An absent switch returns Nothing, which converts to 0 here and for the page.
-        vResoluutio = ZALRORIOPalautaKaynnistysParametri(vCommand, "RES")
         vKansioAnto = ZALRORIOPalautaKaynnistysParametri(vCommand, "RET")
-        vSivu = ZALRORIOPalautaKaynnistysParametri(vCommand, "PAGE")
         vFortmaatti = ZALRORIOPalautaKaynnistysParametri(vCommand, "FORMAT")
 
         'Tulos tiedosto
@@ -49,6 +46,10 @@ Module Module1
                                 FileAccess.Write, FileShare.None)
                 End If
             End If
+
+            ' An absent switch returns Nothing, which converts to 0 here and for the page.
+            vResoluutio = ZALRORIOPalautaKaynnistysParametri(vCommand, "RES")
+            vSivu = ZALRORIOPalautaKaynnistysParametri(vCommand, "PAGE")
 
             'Vedostusluokan toteutus
             Dim objBPDFConvert As Talnotec.PDF.clsBPDFConvert
