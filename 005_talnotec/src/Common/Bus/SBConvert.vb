@@ -129,8 +129,9 @@ Namespace Common.Bus
             'Change:06.2012 as Static Function
             '--------------------------------------------
             Dim oResult As New SBFunctionResult(Of Boolean)
+            Dim f As FileStream = Nothing
             Try
-                Dim f As FileStream = New FileStream(vSourceFileName, FileMode.Open)
+                f = New FileStream(vSourceFileName, FileMode.Open)
                 Dim fileData() As Byte = New Byte(CInt(f.Length) - 1) {}
                 f.Read(fileData, 0, CInt(f.Length))
                 f.Close()
@@ -143,6 +144,8 @@ Namespace Common.Bus
             Catch ex As Exception
                 oResult.ReturnValue = False
                 oResult.SBErr.SetError(ex)
+            Finally
+                If f IsNot Nothing Then f.Close()
             End Try
             Return oResult
         End Function
@@ -205,8 +208,9 @@ Namespace Common.Bus
         Public Shared Function UncomporessFile(ByVal vSourceFileName As String, ByVal vDestFileName As String) As SBFunctionResult(Of Boolean)
             'Change 06.2012 as Static Function
             Dim oResult As New SBFunctionResult(Of Boolean)
+            Dim f As FileStream = Nothing
             Try
-                Dim f As FileStream = New FileStream(vSourceFileName, FileMode.Open)
+                f = New FileStream(vSourceFileName, FileMode.Open)
                 Dim zipstream = New IO.Compression.GZipStream(f, System.IO.Compression.CompressionMode.Decompress)
 
                 Dim buffer As Byte() = New Byte(3) {}
@@ -237,18 +241,27 @@ Namespace Common.Bus
             Catch ex As Exception
                 oResult.ReturnValue = False
                 oResult.SBErr.SetError(ex)
+            Finally
+                If f IsNot Nothing Then f.Close()
             End Try
             Return oResult
         End Function
 
         Public Shared Function WriteByteArrayToFile(ByVal vByteArray As Byte(), ByVal vFileName As String) As SBFunctionResult(Of Boolean)
             Dim oResult As New SBFunctionResult(Of Boolean)
-            Dim oStream As New System.IO.FileStream(vFileName, System.IO.FileMode.Create)
-            oStream.Write(vByteArray, 0, vByteArray.Length)
-            oStream.Flush()
-            oStream.Close()
-            oResult.ReturnValue = True
-            oStream.Dispose()
+            Dim oStream As System.IO.FileStream = Nothing
+            Try
+                oStream = New System.IO.FileStream(vFileName, System.IO.FileMode.Create)
+                oStream.Write(vByteArray, 0, vByteArray.Length)
+                oStream.Flush()
+                oStream.Close()
+                oResult.ReturnValue = True
+            Catch ex As Exception
+                oResult.ReturnValue = False
+                oResult.SBErr.SetError(ex)
+            Finally
+                If oStream IsNot Nothing Then oStream.Dispose()
+            End Try
             Return oResult
         End Function
 
@@ -256,12 +269,15 @@ Namespace Common.Bus
         Public Shared Function WriteMemoryStreamToFile(ByVal voStream As MemoryStream, ByVal vFileName As String) As SBFunctionResult(Of Boolean)
             Dim oResult As New SBFunctionResult(Of Boolean)
             Dim oStream As New System.IO.FileStream(vFileName, System.IO.FileMode.Create)
-            Dim bytes() As Byte = voStream.ToArray
-            oStream.Write(bytes, 0, bytes.Length)
-            oStream.Flush()
-            oStream.Close()
-            oResult.ReturnValue = True
-            oStream.Dispose()
+            Try
+                Dim bytes() As Byte = voStream.ToArray
+                oStream.Write(bytes, 0, bytes.Length)
+                oStream.Flush()
+                oStream.Close()
+                oResult.ReturnValue = True
+            Finally
+                oStream.Dispose()
+            End Try
             Return oResult
         End Function
 
