@@ -138,9 +138,10 @@ Public Class SBDatasetToXml
 
         If SBDatasetWriter.IsMyCommandLineValue(commandLineValue) Then
             ' Expects a value such as "DataSet,xml", compared case-insensitively. A value with no
-            ' comma passes the base check, but Split then gives one element and index 1 throws
-            ' IndexOutOfRangeException.
-            rValue = (commandLineValue.Split(","c)(1).ToUpper = "XML")
+            ' comma passes the base check, but Split then gives one element and the value is
+            ' not accepted.
+            Dim strParts As String() = commandLineValue.Split(","c)
+            rValue = (strParts.Length > 1 AndAlso strParts(1).ToUpper = "XML")
         End If
 
         Return rValue
