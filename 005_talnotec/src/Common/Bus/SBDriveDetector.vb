@@ -46,12 +46,14 @@ Public Class SBDriveDetector
             ' does nothing.
             RemoveHandler proInsertW.EventArrived, AddressOf USBInserted
             proInsertW.Stop()
+            proInsertW.Dispose()
             proInsertW = Nothing
         End If
 
         If Not IsNothing(proRemoveW) Then
             RemoveHandler proRemoveW.EventArrived, AddressOf USBRemoved
             proRemoveW.Stop()
+            proRemoveW.Dispose()
             proRemoveW = Nothing
         End If
     End Sub
