@@ -75,8 +75,8 @@ Public NotInheritable Class SBWinFormUIZalrorio
     Public Shared Sub ZalrorioShowError(ByVal vUserFriendlyMessageText As String, ByVal voSoapEx As System.Web.Services.Protocols.SoapException, ByVal vTitle As String, ByVal vMessageFormStyle As pnuMessageFormStyle, ByVal settings As SBOffice2013MessageBoxSettings)
         Dim lsErrorText As String
         ' Example: a first detail child with Code "E1" and Message "Not found" gives "E1 Not
-        ' found".
-        lsErrorText = System.Convert.ToString(If(voSoapEx.Detail.ChildNodes.Count > 0, voSoapEx.Detail.ChildNodes(0).Attributes("Code").Value & " " & voSoapEx.Detail.ChildNodes(0).Attributes("Message").Value, voSoapEx.Message))
+        ' found". Without a detail, or with an empty one, the exception's message is shown.
+        lsErrorText = System.Convert.ToString(If(voSoapEx.Detail IsNot Nothing AndAlso voSoapEx.Detail.ChildNodes.Count > 0, voSoapEx.Detail.ChildNodes(0).Attributes("Code").Value & " " & voSoapEx.Detail.ChildNodes(0).Attributes("Message").Value, voSoapEx.Message))
 
         Call ZalrorioShowError(vUserFriendlyMessageText, lsErrorText, vTitle, vMessageFormStyle, settings)
     End Sub

@@ -139,7 +139,7 @@ Public Class SBErr : Implements IDisposable
         Dim vVirheTeksti As String
         ' Reads the Code and Message attributes of the first detail node, so Code "42" and Message
         ' "Bad input" give "42 Bad input".
-        If (voSoapEx.Detail.ChildNodes.Count > 0) Then
+        If (voSoapEx.Detail IsNot Nothing AndAlso voSoapEx.Detail.ChildNodes.Count > 0 AndAlso voSoapEx.Detail.ChildNodes.Item(0).Attributes IsNot Nothing AndAlso voSoapEx.Detail.ChildNodes.Item(0).Attributes("Code") IsNot Nothing AndAlso voSoapEx.Detail.ChildNodes.Item(0).Attributes("Message") IsNot Nothing) Then
             vVirheTeksti = voSoapEx.Detail.ChildNodes.Item(0).Attributes("Code").Value & " " & voSoapEx.Detail.ChildNodes.Item(0).Attributes("Message").Value
         Else
             vVirheTeksti = voSoapEx.Message
