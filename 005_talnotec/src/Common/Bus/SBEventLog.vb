@@ -45,21 +45,24 @@ Public NotInheritable Class SBEventLog
 
     Private Shared Function WriteToEventLog_pr(ByVal vEntry As String, ByVal vAppName As String, ByVal vEventType As EventLogEntryType, ByVal vLogName As String) As Boolean
         Dim loLogObj As New EventLog
+        Try
 
-        ' Create the source, if it does not exist.
-        If Not EventLog.SourceExists(vAppName) Then
-            ' A source already registered to another log keeps writing to that log, not to
-            ' vLogName.
-            EventLog.CreateEventSource(vAppName, vLogName)
-        End If
+            ' Create the source, if it does not exist.
+            If Not EventLog.SourceExists(vAppName) Then
+                ' A source already registered to another log keeps writing to that log, not to
+                ' vLogName.
+                EventLog.CreateEventSource(vAppName, vLogName)
+            End If
 
-        ' Create an EventLog instance and assign its source.
-        loLogObj.Source = vAppName
+            ' Create an EventLog instance and assign its source.
+            loLogObj.Source = vAppName
 
-        ' Write an informational entry to the event log.    
-        loLogObj.WriteEntry(vEntry, vEventType)
+            ' Write an informational entry to the event log.    
+            loLogObj.WriteEntry(vEntry, vEventType)
 
-        loLogObj.Dispose()
+        Finally
+            loLogObj.Dispose()
+        End Try
         Return True
     End Function
 
