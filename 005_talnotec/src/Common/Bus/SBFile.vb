@@ -88,15 +88,16 @@ Public Class SBFile
     Public Shared Function WriteFileToByteArray(vFileName As String) As SBFunctionResult(Of Byte())
         Dim vReturnValue = New SBFunctionResult(Of Byte())
         Try
-            Dim vFileStream As IO.FileStream = File.OpenRead(vFileName)
-            ' A file of 2 GB or more overflows Integer here and ends in the catch with ReturnValue
-            ' Nothing. A zero-length file gives vArray(-1), an empty array.
-            Dim vLuku As Integer = CType(vFileStream.Length, Integer)
-            Dim vArray(vLuku - 1) As Byte
-            vFileStream.Read(vArray, 0, vLuku)
-            vReturnValue.ReturnValue = vArray
-            vFileStream.Close()
-            vFileStream.Dispose()
+            Using vFileStream As IO.FileStream = File.OpenRead(vFileName)
+                ' A file of 2 GB or more overflows Integer here and ends in the catch with
+                ' ReturnValue Nothing. A zero-length file gives vArray(-1), an empty array.
+                Dim vLuku As Integer = CType(vFileStream.Length, Integer)
+                Dim vArray(vLuku - 1) As Byte
+                vFileStream.Read(vArray, 0, vLuku)
+                vReturnValue.ReturnValue = vArray
+                vFileStream.Close()
+                vFileStream.Dispose()
+            End Using
         Catch ex As Exception
             vReturnValue.ReturnValue = Nothing
             vReturnValue.SBErr.SetError(ex)
@@ -118,27 +119,27 @@ Public Class SBFile
         ' Replacement is plain substring replacement applied in this order. A listed folder that
         ' lies under another listed folder is tagged only if it is replaced before its parent, so
         ' CommonProgramFiles comes ahead of ProgramFiles and moving lines changes the result.
-        Pathstring = Workstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData)), CreatePathTag(System.Environment.SpecialFolder.ApplicationData.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData)), CreatePathTag(System.Environment.SpecialFolder.CommonApplicationData.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.CommonProgramFiles)), CreatePathTag(System.Environment.SpecialFolder.CommonProgramFiles.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Cookies)), CreatePathTag(System.Environment.SpecialFolder.Cookies.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.DesktopDirectory)), CreatePathTag(System.Environment.SpecialFolder.DesktopDirectory.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Favorites)), CreatePathTag(System.Environment.SpecialFolder.Favorites.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.History)), CreatePathTag(System.Environment.SpecialFolder.History.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.InternetCache)), CreatePathTag(System.Environment.SpecialFolder.InternetCache.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData)), CreatePathTag(System.Environment.SpecialFolder.LocalApplicationData.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyMusic)), CreatePathTag(System.Environment.SpecialFolder.MyMusic.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyPictures)), CreatePathTag(System.Environment.SpecialFolder.MyPictures.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal)), CreatePathTag(System.Environment.SpecialFolder.Personal.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles)), CreatePathTag(System.Environment.SpecialFolder.ProgramFiles.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Programs)), CreatePathTag(System.Environment.SpecialFolder.Programs.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Recent)), CreatePathTag(System.Environment.SpecialFolder.Recent.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.SendTo)), CreatePathTag(System.Environment.SpecialFolder.SendTo.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Startup)), CreatePathTag(System.Environment.SpecialFolder.Startup.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.System)), CreatePathTag(System.Environment.SpecialFolder.System.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Templates)), CreatePathTag(System.Environment.SpecialFolder.Templates.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.StartMenu)), CreatePathTag(System.Environment.SpecialFolder.StartMenu.ToString))
-        Pathstring = Pathstring.Replace(LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal)), CreatePathTag(System.Environment.SpecialFolder.Personal.ToString))
+        Pathstring = ReplaceNonEmpty(Workstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData)), CreatePathTag(System.Environment.SpecialFolder.ApplicationData.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData)), CreatePathTag(System.Environment.SpecialFolder.CommonApplicationData.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.CommonProgramFiles)), CreatePathTag(System.Environment.SpecialFolder.CommonProgramFiles.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Cookies)), CreatePathTag(System.Environment.SpecialFolder.Cookies.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.DesktopDirectory)), CreatePathTag(System.Environment.SpecialFolder.DesktopDirectory.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Favorites)), CreatePathTag(System.Environment.SpecialFolder.Favorites.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.History)), CreatePathTag(System.Environment.SpecialFolder.History.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.InternetCache)), CreatePathTag(System.Environment.SpecialFolder.InternetCache.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData)), CreatePathTag(System.Environment.SpecialFolder.LocalApplicationData.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyMusic)), CreatePathTag(System.Environment.SpecialFolder.MyMusic.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyPictures)), CreatePathTag(System.Environment.SpecialFolder.MyPictures.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal)), CreatePathTag(System.Environment.SpecialFolder.Personal.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles)), CreatePathTag(System.Environment.SpecialFolder.ProgramFiles.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Programs)), CreatePathTag(System.Environment.SpecialFolder.Programs.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Recent)), CreatePathTag(System.Environment.SpecialFolder.Recent.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.SendTo)), CreatePathTag(System.Environment.SpecialFolder.SendTo.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Startup)), CreatePathTag(System.Environment.SpecialFolder.Startup.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.System)), CreatePathTag(System.Environment.SpecialFolder.System.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Templates)), CreatePathTag(System.Environment.SpecialFolder.Templates.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.StartMenu)), CreatePathTag(System.Environment.SpecialFolder.StartMenu.ToString))
+        Pathstring = ReplaceNonEmpty(Pathstring, LCase(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal)), CreatePathTag(System.Environment.SpecialFolder.Personal.ToString))
 
         Select Case vApplicationType
             Case SBConst.SBApplicationType.enuSBApplicationTypeWin
@@ -197,6 +198,13 @@ Public Class SBFile
 
     Private Shared Function CreatePathTag(vTagName As String) As String
         Return "${" + vTagName + "}"
+    End Function
+
+    Private Shared Function ReplaceNonEmpty(vText As String, vOldValue As String, vNewValue As String) As String
+        If String.IsNullOrEmpty(vOldValue) Then
+            Return vText
+        End If
+        Return vText.Replace(vOldValue, vNewValue)
     End Function
 
 
@@ -409,6 +417,7 @@ Public Class SBFile
                         vPalauttava = False
                     Catch e As ArgumentException
                         Me.SBErr.SetError(-999999, String.Format(UIString.FileNameIllegal, vFileName))
+                        vPalauttava = False
                     Catch e As Exception
                         Me.SBErr.SetError(e)
                         vPalauttava = False
@@ -428,6 +437,7 @@ Public Class SBFile
                         vPalauttava = False
                     Catch e As ArgumentException
                         Me.SBErr.SetError(-999999, String.Format(UIString.FileNameIllegal, vFileName))
+                        vPalauttava = False
                     Catch e As Exception
                         Me.SBErr.SetError(e)
                         vPalauttava = False
@@ -461,6 +471,7 @@ Public Class SBFile
                 vPalauttava = False
             Catch e As ArgumentException
                 Me.SBErr.SetError(-999999, String.Format(UIString.FileNameIllegal, vDirectoryName))
+                vPalauttava = False
             Catch e As Exception
                 Me.SBErr.SetError(e)
                 vPalauttava = False
@@ -501,13 +512,16 @@ Public Class SBFile
     Public Shared Function RunFile(vFileName As String) As SBFunctionResult(Of Boolean)
         Dim FuncResult = New SBFunctionResult(Of Boolean)
         Try
-            Dim vProcess = New Process With {
+            Using vProcess = New Process With {
                     .EnableRaisingEvents = False}
-            vProcess.StartInfo.FileName = vFileName
-            ' Process.Start with the default shell execute on .NET Framework, so a document opens
-            ' in its associated program. True means it started, not that it finished.
-            vProcess.Start()
-            FuncResult.ReturnValue = True
+                vProcess.StartInfo.FileName = vFileName
+                ' Process.Start with the default shell execute on .NET Framework, so a document
+                ' opens in its associated program. True means it started, not that it finished.
+                ' Disposing the Process object only releases its handle; the started program
+                ' keeps running.
+                vProcess.Start()
+                FuncResult.ReturnValue = True
+            End Using
         Catch ex As Exception
             FuncResult.ReturnValue = False
             FuncResult.SBErr.SetError(ex)
