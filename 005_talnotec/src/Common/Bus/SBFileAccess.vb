@@ -14,12 +14,13 @@ Public Class SBFileAccess
 
     ''' <summary>
     ''' An existing file can be created over only if it is writable; otherwise the parent
-    ''' directory's rights decide.
+    ''' directory's rights decide. A file whose attributes or rights could not be read (HasError)
+    ''' is not created over either.
     ''' </summary>
     Public ReadOnly Property CanCreateFile() As Boolean
         Get
             Dim result As Boolean
-            If _HasFile Then
+            If _HasFile OrElse HasError Then
                 If CanWrite() Then
                     result = True
                 Else
@@ -63,9 +64,9 @@ Public Class SBFileAccess
             ' Attributes and rights are built only for an existing file or folder and stay Nothing
             ' otherwise, so every check tests HasFile first.
             If File.Exists(vPath) OrElse Directory.Exists(vPath) Then
-                _HasFile = True
                 FileAccessAttributes = New SBFileAccessAttributes(vPath)
                 FileAccessUserRights = New SBFileAccessUserRights(vPath)
+                _HasFile = True
             Else
                 _HasFile = False
             End If
