@@ -64,9 +64,8 @@ Namespace DB.SQL
                 ' Len(Trim(...)) is True for any nonzero length, so blank parts, as in "1,,2", are
                 ' skipped.
                 If Len(Trim(laosat(li1))) Then
-                    ' Wrapping applies to every type. With a numeric type a part becomes e.g.
-                    ' "%5%", and SQLNumeroArvo then throws.
-                    If vLisaaTahdet Then
+                    ' Wrapping applies only to string parts that are not ranges.
+                    If vLisaaTahdet AndAlso vType = pnuTextType.enuString AndAlso InStr(laosat(li1), VMYDB_VALIEROTIN) = 0 Then
                         laosat(li1) = ZALRORIOLisaaYmparysMerkit(laosat(li1), "%")
                     End If
                     ' GUIDs contain '-', so they are never treated as ranges. Any other value with
@@ -199,6 +198,11 @@ Namespace DB.SQL
                 Throw New ArgumentException("Invalid numeric search value: " & vArvo)
             End If
             Return vArvo
+        End Function
+
+        Private Shared Function SQLOnkoNumeroArvo(ByVal vArvo As String) As Boolean
+            Dim ldArvo As Decimal
+            Return Decimal.TryParse(vArvo, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, ldArvo)
         End Function
 
         ''' <summary>
@@ -371,15 +375,15 @@ Namespace DB.SQL
         End Function
 
         ''' <summary>
-        ''' Swaps the two texts only when both convert with CLng and the second is smaller; any
-        ''' conversion error leaves them as they are. "10" and "2" are swapped because they are
-        ''' compared as numbers, not as text. CLng uses the current culture and rounds fractions, so
-        ''' 2.7 and 2.6 both become 3 and are not swapped.
+        ''' Swaps the two texts only when both parse as numbers, with the same invariant parse as
+        ''' SQLNumeroArvo, and the second is smaller; any conversion error leaves them as they
+        ''' are. "10" and "2" are swapped because they are compared as numbers, not as text, and
+        ''' so are "2.7" and "2.6".
         ''' </summary>
         Private Shared Sub SQLKaannaSuuruusJarjestys(ByRef valiTeksti1 As String, ByRef valiTeksti2 As String)
             Dim lctesti As String
             On Error GoTo PvdErr
-            If CLng(valiTeksti2) < CLng(valiTeksti1) Then
+            If Decimal.Parse(valiTeksti2, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture) < Decimal.Parse(valiTeksti1, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture) Then
                 lctesti = valiTeksti1
                 valiTeksti1 = valiTeksti2
                 valiTeksti2 = lctesti
@@ -414,12 +418,10 @@ PvdErr:
                         End If
                     Else
                         Select Case vType
-                            ' IsNumeric follows the current culture, while SQLNumeroArvo parses
-                            ' with the invariant culture, so the two do not accept exactly the
-                            ' same texts.
+                            ' Numbers are checked with the same invariant parse as SQLNumeroArvo.
                             Case pnuTextType.enuInteger, pnuTextType.enuDouble
                                 If llPalaute Then
-                                    llPalaute = IsNumeric(laosat(li1))
+                                    llPalaute = SQLOnkoNumeroArvo(laosat(li1))
                                 End If
                             Case pnuTextType.enuDate, pnuTextType.enuDateWithoutTime
                                 If llPalaute Then
@@ -436,8 +438,8 @@ PvdErr:
         End Function
 
         ''' <summary>
-        ''' A lone "-" ends in the last branch with an empty text, which IsNumeric rejects for
-        ''' numeric types.
+        ''' A lone "-" ends in the last branch with an empty text, which SQLOnkoNumeroArvo rejects
+        ''' for numeric types.
         ''' </summary>
         Private Shared Function SQLOnkoViivaKriteeri(ByVal valiKriteeri As String, vType As pnuTextType) As Boolean
             Dim lcPalaute As Boolean
@@ -453,7 +455,7 @@ PvdErr:
                 SQLKaannaSuuruusJarjestys(lctesti1, lctesti2)
                 Select Case vType
                     Case pnuTextType.enuInteger, pnuTextType.enuDouble
-                        llPalaute = (IsNumeric(lctesti1) And IsNumeric(lctesti2))
+                        llPalaute = (SQLOnkoNumeroArvo(lctesti1) And SQLOnkoNumeroArvo(lctesti2))
 
                     Case pnuTextType.enuDate, pnuTextType.enuDateWithoutTime
                         llPalaute = (Common.Bus.SBFormat.IsDate_String(lctesti1) And Common.Bus.SBFormat.IsDate_String(lctesti2))
@@ -463,7 +465,7 @@ PvdErr:
             ElseIf Len(Trim(lctesti1)) Then
                 Select Case vType
                     Case pnuTextType.enuInteger, pnuTextType.enuDouble
-                        llPalaute = IsNumeric(lctesti1)
+                        llPalaute = SQLOnkoNumeroArvo(lctesti1)
 
                     Case pnuTextType.enuDate, pnuTextType.enuDateWithoutTime
                         llPalaute = Common.Bus.SBFormat.IsDate_String(lctesti1)
@@ -472,7 +474,7 @@ PvdErr:
             Else
                 Select Case vType
                     Case pnuTextType.enuInteger, pnuTextType.enuDouble
-                        llPalaute = IsNumeric(lctesti2)
+                        llPalaute = SQLOnkoNumeroArvo(lctesti2)
 
                     Case pnuTextType.enuDate, pnuTextType.enuDateWithoutTime
                         llPalaute = Common.Bus.SBFormat.IsDate_String(lctesti2)
@@ -508,7 +510,7 @@ PvdErr:
                     Select Case vType
                         Case pnuTextType.enuInteger, pnuTextType.enuDouble
                             If llPalaute Then
-                                llPalaute = IsNumeric(lctesti1)
+                                llPalaute = SQLOnkoNumeroArvo(lctesti1)
                             End If
 
                         Case pnuTextType.enuDate, pnuTextType.enuDateWithoutTime
