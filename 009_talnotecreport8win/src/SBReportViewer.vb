@@ -40,8 +40,7 @@ Public Class SBReportViewer
     ' change it.
     proActiveReport = voReport
     Viewer1.Document = proActiveReport.Document
-    SBReportUICommon.ARRunWithCheckPaperSize(proActiveReport)
-    Return True
+    Return SBReportUICommon.ARRunWithCheckPaperSize(proActiveReport)
 
   End Function
 
