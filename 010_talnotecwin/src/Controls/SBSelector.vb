@@ -161,7 +161,9 @@ Public Class SBSelector
         If vSourceGrid.Selected.Rows.Count > 0 Then
             ' The position is saved before the delete so focus returns to the same place: if row 3
             ' was active, the new row 3 becomes active, or the last row if fewer remain.
-            ag = vSourceGrid.ActiveRow.ListIndex
+            If Not IsNothing(vSourceGrid.ActiveRow) Then
+                ag = vSourceGrid.ActiveRow.ListIndex
+            End If
             dt = CType(vSourceGrid.DataSource, DataTable)
             ddt = CType(vDestGrid.DataSource, DataTable)
             For Each dr As UltraGridRow In vSourceGrid.Selected.Rows
@@ -363,7 +365,7 @@ Public Class SBSelector
         cmdAdd.Top = CInt(vvVertMiddlePosition - cmdAdd.Height - 3)
         cmdAddAll.Top = cmdAdd.Top - cmdAddAll.Height - 6
         cmdRemove.Top = cmdAdd.Top + cmdAdd.Height + 6
-        cmdRemoveAll.Top = cmdRemove.Top + cmdRemoveAll.Height + 6
+        cmdRemoveAll.Top = cmdRemove.Top + cmdRemove.Height + 6
     End Sub
 
 #End Region

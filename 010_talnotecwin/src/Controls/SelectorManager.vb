@@ -90,7 +90,11 @@ Namespace Controls
 
             '-STORE LAST POS
             If vSourceGrid.Selected.Rows.Count > 0 Then
-                Dim lastIndex As Integer = vSourceGrid.ActiveRow.ListIndex
+                ' With no active row, as after Add All without a click, index 0 is used.
+                Dim lastIndex As Integer
+                If Not IsNothing(vSourceGrid.ActiveRow) Then
+                    lastIndex = vSourceGrid.ActiveRow.ListIndex
+                End If
 
                 ' The destination grid must be bound to a BindingList(Of T), as RefreshData does,
                 ' or this cast throws.
