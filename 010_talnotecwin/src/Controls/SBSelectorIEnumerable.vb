@@ -165,12 +165,12 @@ Public Class SBSelectorIEnumerable
     End Sub
 
     Private Sub ugSelectedList_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles ugSelectedList.InitializeLayout
-        ' A name that is not a column of band 0 raises an error that is swallowed. Names listed
-        ' after it are not hidden.
+        ' A name that is not a column of band 0 is skipped. Names listed after it are still
+        ' hidden.
         Try
             If Not IsNothing(SelectedListHideColumns) Then
                 For Each col As String In SelectedListHideColumns
-                    e.Layout.Bands(0).Columns(col).Hidden = True
+                    If e.Layout.Bands(0).Columns.Exists(col) Then e.Layout.Bands(0).Columns(col).Hidden = True
                 Next
             End If
         Catch ex As Exception
@@ -208,7 +208,7 @@ Public Class SBSelectorIEnumerable
         Try
             If Not IsNothing(ValueListHideColumns) Then
                 For Each col As String In ValueListHideColumns
-                    e.Layout.Bands(0).Columns(col).Hidden = True
+                    If e.Layout.Bands(0).Columns.Exists(col) Then e.Layout.Bands(0).Columns(col).Hidden = True
                 Next
             End If
         Catch ex As Exception
@@ -298,7 +298,7 @@ Public Class SBSelectorIEnumerable
         Me.cmdAdd.Top = lnCenter - Me.cmdAdd.Height - 3
         Me.cmdAddAll.Top = Me.cmdAdd.Top - Me.cmdAddAll.Height - 6
         Me.cmdRemove.Top = Me.cmdAdd.Top + Me.cmdAdd.Height + 6
-        Me.cmdRemoveAll.Top = Me.cmdRemove.Top + Me.cmdRemoveAll.Height + 6
+        Me.cmdRemoveAll.Top = Me.cmdRemove.Top + Me.cmdRemove.Height + 6
     End Sub
 
     Public Property TitleSelected() As String
