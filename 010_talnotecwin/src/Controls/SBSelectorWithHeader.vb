@@ -201,8 +201,11 @@ Public Class SBSelectorWithHeader
 
         If vSourceGrid.Selected.Rows.Count > 0 Then
             ' The active row is read before the deletion so the same position can be reactivated
-            ' afterwards. An active row must exist whenever rows are selected.
-            Dim liActiveIndex As Integer = vSourceGrid.ActiveRow.ListIndex
+            ' afterwards. With no active row, as after Add All without a click, index 0 is used.
+            Dim liActiveIndex As Integer
+            If Not IsNothing(vSourceGrid.ActiveRow) Then
+                liActiveIndex = vSourceGrid.ActiveRow.ListIndex
+            End If
             lvSourceDT = CType(vSourceGrid.DataSource, DataTable)
             lvDestDT = CType(vDestGrid.DataSource, DataTable)
 
@@ -400,7 +403,7 @@ Public Class SBSelectorWithHeader
         Me.cmdAdd.Top = CInt((lbHeight - Me.cmdAdd.Height) - 3)
         Me.cmdAddAll.Top = (Me.cmdAdd.Top - Me.cmdAddAll.Height - 6)
         Me.cmdRemove.Top = (Me.cmdAdd.Top + Me.cmdAdd.Height + 6)
-        Me.cmdRemoveAll.Top = (Me.cmdRemove.Top + Me.cmdRemoveAll.Height + 6)
+        Me.cmdRemoveAll.Top = (Me.cmdRemove.Top + Me.cmdRemove.Height + 6)
     End Sub
 
     Public Sub CopyToOtherSide(ByVal vSourceRow As DataRow, ByVal vDestDT As DataTable)
