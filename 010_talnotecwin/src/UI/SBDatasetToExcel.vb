@@ -91,7 +91,7 @@ Public Class SBDatasetToExcel
 				For vColIdx As Integer = 0 To vTbl.Columns.Count - 1
 					Dim vColumn As DataColumn = vTbl.Columns(vColIdx)
 
-					If vColumn.DataType.GetType Is GetType(Double) Then
+					If vColumn.DataType Is GetType(Double) Then
 						If IsNumeric(vRow.Item(vColumn.ColumnName)) Then
 							vSheetRow.Cells(vColIdx).Value = CDbl(vRow.Item(vColumn.ColumnName))
 						Else
@@ -161,8 +161,9 @@ Public Class SBDatasetToExcel
 		Dim vIsMyCommandLineValue As Boolean = False
 		If SBDatasetWriter.IsMyCommandLineValue(commandLineValue) Then
 			' The second comma-separated field must equal EXCEL, compared case-insensitively, so
-			' "excel" matches too. A value with no comma makes the indexing throw.
-			vIsMyCommandLineValue = commandLineValue.Split(",")(1).ToUpper = "EXCEL"
+			' "excel" matches too. A value with no comma is not accepted.
+			Dim strParts As String() = commandLineValue.Split(","c)
+			vIsMyCommandLineValue = (strParts.Length > 1 AndAlso strParts(1).ToUpper = "EXCEL")
 		End If
 		Return vIsMyCommandLineValue
 	End Function
