@@ -443,10 +443,12 @@ Namespace UI
                 vCheckKey = vKey
             End If
 
-            ' Runs on both paths, so the application menu gets an instance of the key whether the
-            ' tool was just created, already existed or is being hidden. Visibility comes from the
-            ' root tool's SharedProps.Visible set above.
-            vUltraManager.Ribbon.ApplicationMenu.ToolAreaLeft.Tools.AddTool(vCheckKey)
+            ' Runs on both paths, so the application menu gets one instance of the key once the
+            ' root tool is registered, whether it was just created, already existed or is being
+            ' hidden. Visibility comes from the root tool's SharedProps.Visible set above.
+            If vUltraManager.Tools.Exists(vCheckKey) AndAlso Not vUltraManager.Ribbon.ApplicationMenu.ToolAreaLeft.Tools.Exists(vCheckKey) Then
+                vUltraManager.Ribbon.ApplicationMenu.ToolAreaLeft.Tools.AddTool(vCheckKey)
+            End If
 
         End Sub
 
