@@ -161,7 +161,7 @@ Public Class SBOffice2007MessageBox
                 .MoreInfoText = ""
                 .UltraTextEditor1.Text = vErrorText
             Else
-                .MoreInfoText = vErrorText
+                .MoreInfoText = If(vErrorText, "")
                 .UltraTextEditor1.Text = vUserFriendlyMessageText
                 'set also the old style text to the info button thingie
             End If
@@ -316,8 +316,9 @@ Public Class SBOffice2007MessageBox
         ' The loop strips flag bits from 262144 down to 8, one power of two at a time, leaving the
         ' button set in the low three bits. Example: YesNo (4) + Question (32) + DefaultButton2
         ' (256) = 292; 256 and 32 are subtracted and 4 remains.
-        intReminder = CInt(vStyle)
         intDivider = 262144
+        ' Flag bits above the divider are dropped before the loop.
+        intReminder = CInt(vStyle) And (intDivider * 2 - 1)
 
         ' The loop runs until both the remainder and the divider are below 8; powers of two halve
         ' exactly down to 4, so the divider never skips a bit in that range.
