@@ -125,7 +125,7 @@ Public Class SBOffice2013MessageBox
                 lMessageBox.UltraTextEditor1.Text = vErrorText
             Else
                 ' The raw error is kept for the Info button, which opens it in a second box.
-                lMessageBox.MoreInfoText = vErrorText
+                lMessageBox.MoreInfoText = If(vErrorText, "")
                 lMessageBox.UltraTextEditor1.Text = vUserFriendlyMessageText
             End If
 
@@ -173,8 +173,8 @@ Public Class SBOffice2013MessageBox
 
         lIntVbButtons = vStyle
 
-        lIntResult = 262144
-        ' Strips every flag bit from 262144 down to 8, leaving only the button group in the low
+        lIntResult = MsgBoxStyle.MsgBoxRtlReading
+        ' Strips every flag bit from MsgBoxRtlReading down to 8, leaving only the button group in the low
         ' three bits. Example: YesNo (4) + Question (32) + DefaultButton2 (256) = 292; 256 and 32
         ' are removed, leaving 4.
         Do While Not (lIntVbButtons < 8 And lIntResult < 8)
