@@ -47,7 +47,7 @@ Public Class SBUltraGridColumnFiltter
         loColumn.Header.Caption = vCaption
         loColumn.DataType = vType
         loColumn.Style = ColumnStyle.TriStateCheckBox
-        proExcludeList.Add(loColumn.Key)
+        proExcludeList.Add(UCase(loColumn.Key))
     End Sub
 
 
