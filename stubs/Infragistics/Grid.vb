@@ -675,7 +675,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property DisplayLayout As UltraGridLayout
         Public Property StyleSetName As String Implements UltraControlBase.StyleSetName
         Public Property StyleLibraryName As String Implements UltraControlBase.StyleLibraryName
-        ''' <summary>Asked before each column header is drawn (see OnCellPainting).</summary>
+        ''' <summary>Asked while each column header is drawn (see OnCellPainting).</summary>
         Public Property DrawFilter As IUIElementDrawFilter
 
         Public Sub New()
@@ -727,8 +727,9 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
 
         ''' <summary>With a DrawFilter, a column header is drawn as a header element holding a text
-        ''' element: the background first, then the filter is asked for each element in the phases
-        ''' it filters; when it answers True for either, the caption is not drawn by the grid.</summary>
+        ''' element, each offered to the filter in the phases it filters. An answer True at
+        ''' BeforeDrawElement skips that element's own drawing: the header draws its background, then
+        ''' its text element the caption; AfterDrawElement is offered for the header last.</summary>
         Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
             MyBase.OnCellPainting(e)
             If DrawFilter Is Nothing OrElse e.Handled OrElse e.RowIndex <> -1 OrElse e.ColumnIndex < 0 Then Return
@@ -737,15 +738,20 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim header = DirectCast(area.AddChild(New HeaderUIElement With {.RectInsideBorders = Rectangle.Inflate(e.CellBounds, -1, -1)}), HeaderUIElement)
             If DisplayLayout.Bands(0).Columns.Exists(key) Then header.SelectableItem = DisplayLayout.Bands(0).Columns(key).Header
             Dim text = header.AddChild(New TextUIElement With {.RectInsideBorders = header.RectInsideBorders})
-            e.PaintBackground(e.ClipBounds, False)
-            Dim drawn = False
-            For Each element In {header, text}
-                Dim params As New UIElementDrawParams With {.Element = element, .DrawPhase = DrawPhase.BeforeDrawElement, .Graphics = e.Graphics}
-                If (DrawFilter.GetPhasesToFilter(params) And DrawPhase.BeforeDrawElement) <> 0 AndAlso DrawFilter.DrawElement(DrawPhase.BeforeDrawElement, params) Then drawn = True
-            Next
-            If Not drawn Then e.PaintContent(e.ClipBounds)
+            If Not Filtered(header, DrawPhase.BeforeDrawElement, e.Graphics) Then
+                e.PaintBackground(e.ClipBounds, False)
+                If Not Filtered(text, DrawPhase.BeforeDrawElement, e.Graphics) Then e.PaintContent(e.ClipBounds)
+            End If
+            Filtered(header, DrawPhase.AfterDrawElement, e.Graphics)
             e.Handled = True
         End Sub
+
+        ''' <summary>Offers an element to the DrawFilter in one phase; True when the filter takes that
+        ''' phase and answers True.</summary>
+        Private Function Filtered(element As UIElement, phase As DrawPhase, graphics As Graphics) As Boolean
+            Dim params As New UIElementDrawParams With {.Element = element, .DrawPhase = phase, .Graphics = graphics}
+            Return (DrawFilter.GetPhasesToFilter(params) And phase) <> 0 AndAlso DrawFilter.DrawElement(phase, params)
+        End Function
 
         Protected Overrides Sub OnDataBindingComplete(e As DataGridViewBindingCompleteEventArgs)
             MyBase.OnDataBindingComplete(e)

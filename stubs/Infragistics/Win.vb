@@ -67,6 +67,7 @@ Namespace Infragistics.Win
     Public Enum DrawPhase
         None = 0
         BeforeDrawElement = 1
+        AfterDrawElement = 2
     End Enum
 
     ''' <summary>Colours and image of one element; holders keep it and the controls read it.</summary>

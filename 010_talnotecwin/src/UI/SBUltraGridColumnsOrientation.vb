@@ -123,6 +123,7 @@ Public Class SBUltraGridColumnsOrientation
             Dim strFormat As New StringFormat()
 
             If prOrientation = pnuWinGridColumnOrientation.eniVertical Then
+                strFormat.Dispose()
                 strFormat = New StringFormat(StringFormatFlags.DirectionVertical)
             End If
             ' Measured with the same format used to draw, so for vertical text Width and Height
@@ -148,7 +149,7 @@ Public Class SBUltraGridColumnsOrientation
 
             ' Starts at the top-left of the inner rectangle and steps right and down once per
             ' character.
-            If prOrientation = pnuWinGridColumnOrientation.eniDiagonalTop Then
+            If prOrientation = pnuWinGridColumnOrientation.eniDiagonalTop AndAlso cap.Length > 0 Then
                 Dim intMarge As Integer = 2
                 Dim intLen As Integer = cap.Length
                 ' Step per character over the size minus an 8 pixel margin, e.g. width 88 and an
@@ -165,7 +166,7 @@ Public Class SBUltraGridColumnsOrientation
                 Next
             End If
 
-            If prOrientation = pnuWinGridColumnOrientation.eniDiagonalBottom Then
+            If prOrientation = pnuWinGridColumnOrientation.eniDiagonalBottom AndAlso cap.Length > 0 Then
                 Dim intMarge As Integer = 2
                 Dim intLen As Integer = cap.Length
                 Dim intW As Integer = CInt((Width - intMarge * 4) / intLen)
@@ -184,9 +185,10 @@ Public Class SBUltraGridColumnsOrientation
             End If
 
             Brush.Dispose()
+            strFormat.Dispose()
         End If
 
-        ' Returning False lets the grid go on with its own drawing of the header element.
+        ' Returning False leaves the header element as the grid has drawn it.
         Return False
     End Function
 
@@ -207,7 +209,7 @@ Public Class SBUltraGridColumnsOrientation
                 Dim headerItem As Infragistics.Win.UltraWinGrid.ColumnHeader = TryCast(headerElement.SelectableItem, Infragistics.Win.UltraWinGrid.ColumnHeader)
 
                 If Not headerItem Is Nothing Then
-                    Return DrawPhase.BeforeDrawElement
+                    Return DrawPhase.AfterDrawElement
                 End If
             End If
         ElseIf drawParams.Element.[GetType]() Is GetType(TextUIElement) Then
