@@ -30,6 +30,12 @@ Public Class SBSQLWhereTests
     End Sub
 
     <Fact>
+    Public Sub WildcardsLeaveNumbersAndFractionalRangesSwap()
+        Assert.Equal("Bert,Berta,Carl,Emil", Names(SBSQLWhere.CreateSearchCondition("Id", "2-4,7", SBSQLWhere.pnuTextType.enuInteger, True, SBSQLWhere.pnuSeachType.enuRowFilter)))
+        Assert.Equal("((Price >= 2.6 and Price <= 2.7))", SBSQLWhere.CreateSearchCondition("Price", "2.7-2.6", SBSQLWhere.pnuTextType.enuDouble, False, SBSQLWhere.pnuSeachType.enuSQL))
+    End Sub
+
+    <Fact>
     Public Sub NonNumericTextIsRejected()
         Assert.False(SBSQLWhere.IsSearchText("1-x", SBSQLWhere.pnuTextType.enuInteger))
         Assert.True(SBSQLWhere.IsSearchText("1-3,5", SBSQLWhere.pnuTextType.enuInteger))
