@@ -27,6 +27,11 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub TaggedPathSkipsEmptySpecialFolders()
+        Assert.Equal("${ApplicationData}/x", SBFile.GetTaggedPath(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/x", SBConst.SBApplicationType.enuSBApplicationTypeWin))
+    End Sub
+
+    <Fact>
     Public Sub NextFreeFileNameCountsUp()
         Dim folder As String = Path.Combine(WorkDir, "names") & "\"
         Directory.CreateDirectory(folder)
