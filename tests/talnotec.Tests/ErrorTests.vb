@@ -34,6 +34,14 @@ Public Class ErrorTests
     End Sub
 
     <Fact>
+    Public Sub SoapErrorWithoutDetailKeepsItsMessage()
+        Dim err As New SBErr
+        err.SetError(New Web.Services.Protocols.SoapException("Server said no", Web.Services.Protocols.SoapException.ServerFaultCode))
+        Assert.Equal(SBErr.TalnotecErrors.enuSoapError, CType(err.ErrorNumber, SBErr.TalnotecErrors))
+        Assert.Equal("Server said no", err.ErrorText)
+    End Sub
+
+    <Fact>
     Public Sub SqlErrorsKeepTheFirstServerError()
         Dim sqlErr As New SBSQLErr
         Try
