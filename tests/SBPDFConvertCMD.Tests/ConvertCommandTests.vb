@@ -60,4 +60,10 @@ Public Class ConvertCommandTests
         Assert.False(File.Exists(Path.Combine(dir, "out.jpg")))
     End Sub
 
+    <Fact>
+    Public Sub NonNumericResGivesStatusZero()
+        Assert.Equal("0", Run("/PDF in.pdf /JPG out.png /RES high /FORMAT PNG /RET status.txt"))
+        Assert.False(File.Exists(Path.Combine(dir, "out.png")))
+    End Sub
+
 End Class
