@@ -72,6 +72,41 @@ Public Class GridTests
         End Using
     End Sub
 
+    ''' <summary>Presses Add All, then Remove All, with no active row in the source grid, as in the
+    ''' real grid before a row is clicked; returns both lists after each press.</summary>
+    Private Shared Function MoveAllWithNoActiveRow(selector As Control, values As UltraGrid, chosen As UltraGrid) As String
+        Dim result As String = Names(values) & "|" & Names(chosen)
+        values.ActiveRow = Nothing
+        Press(selector, "cmdAddAll")
+        result &= "/" & Names(values) & "|" & Names(chosen)
+        chosen.ActiveRow = Nothing
+        Press(selector, "cmdRemoveAll")
+        Return result & "/" & Names(values) & "|" & Names(chosen)
+    End Function
+
+    <Fact>
+    Public Sub AddAllAndRemoveAllMoveTheRowsWithNoActiveRow()
+        Dim plain As New SBSelector With {.ValueListDataSource = Products({1, "Bolt"}), .SelectedListDataSource = Products({2, "Nut"})}
+        Using Host(plain)
+            plain.InitializeSelector(SBUltraGridIns.SBUltraGridColorSet.Office2007BlueColorSet)
+            plain.RefreshData()
+            Assert.Equal("Bolt|Nut/|Nut,Bolt/Nut,Bolt|", MoveAllWithNoActiveRow(plain, plain.ugValueList, plain.ugSelectedList))
+        End Using
+        Dim withHeader As New SBSelectorWithHeader With {.ValueListDataSource = Products({1, "Bolt"}), .SelectedListDataSource = Products({2, "Nut"})}
+        Using Host(withHeader)
+            withHeader.InitializeSelector(SBUltraGridIns.SBUltraGridColorSet.Office2007BlueColorSet)
+            withHeader.RefreshData()
+            Assert.Equal("Bolt|Nut/|Nut,Bolt/Nut,Bolt|", MoveAllWithNoActiveRow(withHeader, withHeader.ugValueList, withHeader.ugSelectedList))
+        End Using
+        Dim cities As New SBSelectorIEnumerable With {.SelectorManager = New SelectorManager(Of City) With {
+            .ValueListDataSource = {New City With {.Name = "Oulu"}}, .SelectedListDataSource = {New City With {.Name = "Pori"}}}}
+        Using Host(cities)
+            cities.InitializeSelector(SBUltraGridIns.SBUltraGridColorSet.OrginalColorSet)
+            cities.RefreshData()
+            Assert.Equal("Oulu|Pori/|Pori,Oulu/Pori,Oulu|", MoveAllWithNoActiveRow(cities, cities.ugValueList, cities.ugSelectedList))
+        End Using
+    End Sub
+
     Public Class City
         Public Property Name As String
     End Class
