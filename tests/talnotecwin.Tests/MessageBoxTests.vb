@@ -83,6 +83,37 @@ Public Class MessageBoxTests
     End Sub
 
     <Fact>
+    Public Sub AnErrorWithoutDetailsShowsTheFriendlyTextWithNoInfoButton()
+        For Each formStyle In {Style.eniOffice2007Form, Style.eniOffice2013Form}
+            Dim shown As String = Nothing
+            Using WhenShown(Of Form)(Sub(f)
+                                         shown = MessageOf(f) & "|" & Find(Of Button)(f, "cmdInfo").Visible
+                                         Click(f, "cmdOk")
+                                     End Sub, which:=Function(f) f.Text = "T")
+                SBWinFormUIZalrorio.ZalrorioShowError("Could not save", CStr(Nothing), "T", formStyle)
+            End Using
+            Assert.Equal("Could not save|False", shown)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ARightToLeftQuestionKeepsItsButtons()
+        Dim style = MsgBoxStyle.YesNo Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading
+        Using box2007 As New SBOffice2007MessageBox, box2013 As New SBOffice2013MessageBox(Nothing)
+            ' On a thread of its own, so that a button loop that never ends fails the case.
+            Dim buttons As New Threading.Thread(Sub()
+                                                    box2007.VisibleButtons(style)
+                                                    box2013.VisibleButtons(style)
+                                                End Sub) With {.IsBackground = True}
+            buttons.Start()
+            Assert.True(buttons.Join(10000))
+            ' A Yes/No box presets No and takes No for Enter and Escape.
+            Assert.Equal({"No", "cmdNo"}, {box2007.MessageDialogResult.ToString(), CType(box2007.AcceptButton, Control).Name})
+            Assert.Equal({"No", "cmdNo"}, {box2013.MessageDialogResult.ToString(), CType(box2013.AcceptButton, Control).Name})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DoNotShowAgainIsRememberedForItsOwnAnswerOnly()
         Dim remembered As Boolean = False
         ' Ticked, but answered No while Yes is the answer to remember: nothing is remembered.
