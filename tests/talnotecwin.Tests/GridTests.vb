@@ -343,6 +343,19 @@ Public Class GridTests
     End Sub
 
     <Fact>
+    Public Sub HeadersAreDrawnTurnedBesideAnEmptyCaption()
+        Dim grid = RightsGrid()
+        Using grid.FindForm()
+            Dim plain = InkHeight(grid, "Admin")
+            grid.DisplayLayout.Bands(0).Columns("Write").Header.Caption = ""
+            For Each turn In {SBUltraGridColumnsOrientation.pnuWinGridColumnOrientation.eniDiagonalTop, SBUltraGridColumnsOrientation.pnuWinGridColumnOrientation.eniDiagonalBottom}
+                grid.DrawFilter = New SBUltraGridColumnsOrientation(New Font(FontFamily.GenericSansSerif, 9), turn)
+                Assert.True(InkHeight(grid, "Admin") > 3 * plain, turn.ToString())
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ToolbarToolsAreBuiltByKeyAndReused()
         Dim manager As New UltraToolbarsManager(New System.ComponentModel.Container)
         Dim main = manager.Toolbars.AddToolbar("Main")
