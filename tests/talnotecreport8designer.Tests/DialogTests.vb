@@ -68,6 +68,44 @@ Public Class DialogTests
         End Using
     End Sub
 
+    <Theory>
+    <InlineData("de-DE", "=", "12,5", "  Dim vVar as Decimal = Decimal.Parse(CType(vSection.Controls(""txtAmount""), DataDynamics.ActiveReports.TextBox).Text)", "  If (vVar = 12.5) Then")>
+    <InlineData("en-US", ">", "abc", "  Dim vVar as String = CType(vSection.Controls(""txtAmount""), DataDynamics.ActiveReports.TextBox).Text", "  If (vVar > ""abc"") Then")>
+    Public Sub AConditionValueIsWrittenAsALiteralOfItsCompareType(culture As String, comparison As String, value As String, variable As String, test As String)
+        Dim before = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(culture)
+        Try
+            Using form = OpenDesigner(CityOrdersReport())
+                Answer(form, "tbbCondition", "FrmConditionalFormatting", Sub(f)
+                                                                            Choose(f, "comboControl", "txtAmount")
+                                                                            Choose(f, "comboOperator", comparison)
+                                                                            Find(Of Panel)(f, "PanelCondition").Controls(0).Text = value
+                                                                            Click(f, "btnAdd")
+                                                                        End Sub)
+                Assert.Equal({variable, test}, form.ActiveReport.Script.Split({vbCrLf, vbLf}, StringSplitOptions.None).Skip(2).Take(2))
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = before
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AConditionOnASectionWithoutControlsIsARoutineWithoutATest()
+        Using form = OpenDesigner()
+            Dim failure As Exception = Nothing
+            Answer(form, "tbbCondition", "FrmConditionalFormatting", Sub(f)
+                                                                        Try
+                                                                            Click(f, "btnAdd")
+                                                                        Catch ex As Exception
+                                                                            failure = ex
+                                                                            f.Close()
+                                                                        End Try
+                                                                    End Sub)
+            Assert.Null(failure)
+            Assert.Equal("Public Sub Detail1_Format()" & vbLf & "  Dim vSection As DataDynamics.ActiveReports.Detail = CType(rpt.Sections(""Detail1""), DataDynamics.ActiveReports.Detail)" & vbLf & "End Sub" & vbLf, form.ActiveReport.Script.Replace(vbCrLf, vbLf))
+        End Using
+    End Sub
+
     ''' <summary>The summary dialog on the group footer's text box: its help is opened and closed,
     ''' then the function is chosen; the preview's last text is the last group's footer.</summary>
     Private Shared Function Summarised(fill As Action(Of Form), ByRef offered As String(), ByRef helpShown As Boolean) As String
