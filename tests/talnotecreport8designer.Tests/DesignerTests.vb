@@ -52,6 +52,22 @@ Public Class DesignerTests
     End Sub
 
     <Fact>
+    Public Sub SavingAfterAFileFailedToOpenAsksForANameAndLeavesThatFile()
+        Dim notLayout = TempFile(".rpx"), saved = TempFile(".rpx")
+        File.WriteAllText(notLayout, "not a layout")
+        Using form = OpenDesigner(CityOrdersReport())
+            Dim shown = WhenMessageShown()
+            WhenFileChosen(notLayout)
+            Press(form, "tbbOpen")
+            Assert.Single(shown)
+            WhenFileChosen(saved)
+            Press(form, "tbbSave")
+            Assert.Equal("not a layout", File.ReadAllText(notLayout))
+            Assert.True(File.Exists(saved))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CutCopyPasteAndDeleteAreUndoneAndRedone()
         Using form = OpenDesigner(CityOrdersReport())
             Dim report = form.ActiveReport
