@@ -90,4 +90,27 @@ Public Class GridPrintTests
             Assert.Equal({"State", "Closed", "Open"}, PageTexts(GridReport(grid)))
         End Using
     End Sub
+
+    ''' <summary>A value-list column that shows images prints each value's image, also from a list
+    ''' that is not among the layout's value lists.</summary>
+    <Fact>
+    Public Sub AnImageValueListColumnPrintsTheImageOfEachValue()
+        Dim table As New DataTable("States")
+        table.Columns.Add("State", GetType(Integer))
+        table.Rows.Add(2)
+        table.Rows.Add(1)
+        Using grid As New UltraGrid, open As New Drawing.Bitmap(4, 4), closed As New Drawing.Bitmap(8, 8)
+            grid.SetDataBinding(table, "")
+            Dim states As New Infragistics.Win.ValueList With {.ShouldDisplayText = False, .ShouldDisplayImage = True}
+            states.ValueListItems.Add(New Infragistics.Win.ValueListItem(1, "Open"))
+            states.ValueListItems.Add(New Infragistics.Win.ValueListItem(2, "Closed"))
+            states.ValueListItems(0).Appearance.Image = open
+            states.ValueListItems(1).Appearance.Image = closed
+            grid.DisplayLayout.Bands(0).Columns("State").ValueList = states
+            Dim print As New clsBUltraWinGridPrint(grid, clsBUltraWinGridPrint.enuColumnCreateMode.eniScaleToPaper)
+            GridReport(grid, print)
+            Dim rows = print.DataSet.Tables(0).Rows
+            Assert.Equal({8, 4}, rows.Cast(Of DataRow).Select(Function(r) DirectCast(r(1), Drawing.Image).Width))
+        End Using
+    End Sub
 End Class
