@@ -37,4 +37,25 @@ Public Class ViewerTests
             End Using
         End Using
     End Sub
+
+    ''' <summary>A report that fails to run shows its error, and PrintToControl says it failed.</summary>
+    <Fact>
+    Public Sub AReportThatFailsToRunIsNotReportedAsShown()
+        Dim report As New GrapeCity.ActiveReports.SectionReport
+        Dim detail As New GrapeCity.ActiveReports.SectionReportModel.Detail
+        AddHandler detail.Format, Sub(sender, e) Throw New InvalidOperationException("no data")
+        report.Sections.Add(detail)
+        Dim errors = 0
+        Using form As New Form, viewer As New SBReportViewer With {.Dock = DockStyle.Fill}
+            form.Controls.Add(viewer)
+            form.Show()
+            Using WhenShown(Of Form)(Sub(f)
+                                         errors += 1
+                                         f.Close()
+                                     End Sub, which:=Function(f) f IsNot form)
+                Assert.False(viewer.PrintToControl(report))
+            End Using
+        End Using
+        Assert.Equal(1, errors)
+    End Sub
 End Class
