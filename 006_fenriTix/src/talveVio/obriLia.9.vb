@@ -1,7 +1,0 @@
-Namespace talveVio
-Partial Public Class obriLia
-    Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
-    
-End Class
-
-End Namespace
