@@ -7,7 +7,7 @@ Imports Infragistics.Win.UltraWinGrid
 Imports talnotec.report8.gridprint.ultrawingrid
 Imports Xunit
 
-''' <summary>Job 2 (001 over 007): an UltraGrid printed as a report, on the CUPS-PDF queue and as a PDF.</summary>
+''' <summary>001 over 007: an UltraGrid printed as a report, on the CUPS-PDF queue and as a PDF.</summary>
 Public Class GridPrintTests
     <Fact>
     Public Sub TheGridPrintsOnThePrinterAndAsPdf()

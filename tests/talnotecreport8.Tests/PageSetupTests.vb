@@ -9,7 +9,7 @@ Imports TextBox = System.Windows.Forms.TextBox
 Imports talnotec.report8.win
 Imports Xunit
 
-''' <summary>Job 4 (009): the paper, orientation and margins chosen in the page setup dialogs show in the re-run report.</summary>
+''' <summary>009: the paper, orientation and margins chosen in the page setup dialogs show in the re-run report.</summary>
 Public Class PageSetupTests
     Private Shared Function LetterReport() As SectionReport
         Dim report As New SectionReport

@@ -7,7 +7,7 @@ Imports talnotec.report8.win
 Imports Xunit
 Imports ValueType = talnotec.report8.Bus.SBReportPrintParameter.enuPrintReportParameterValueType
 
-''' <summary>Job 1 (004 and 009): an .rpx report with parameters and a language file, run with the paper check.</summary>
+''' <summary>004 and 009: an .rpx report with parameters and a language file, run with the paper check.</summary>
 Public Class ReportFileTests
     Private ReadOnly Rpx As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Orders.rpx")
 

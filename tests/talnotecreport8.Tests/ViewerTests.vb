@@ -5,7 +5,7 @@ Imports NPOI.HSSF.UserModel
 Imports talnotec.report8.win
 Imports Xunit
 
-''' <summary>Job 3 (009): a report shown in SBReportViewer, exported to PDF and Excel, a document file loaded.</summary>
+''' <summary>009: a report shown in SBReportViewer, exported to PDF and Excel, a document file loaded.</summary>
 Public Class ViewerTests
     <Fact>
     Public Sub TheViewerShowsExportsAndLoadsAReport()

@@ -7,7 +7,7 @@ Imports GrapeCity.ActiveReports.Design
 Imports Xunit
 Imports AR = GrapeCity.ActiveReports.SectionReportModel
 
-''' <summary>Job 1: designing a report in FrmDesigner (ActiveReportsDesigner, DesignerFileToolbar).</summary>
+''' <summary>Designing a report in FrmDesigner (ActiveReportsDesigner, DesignerFileToolbar).</summary>
 Public Class DesignerTests
     <Fact>
     Public Sub AnOpenedLayoutIsEditedFromTheToolbarsAndSavedToAFileThatLoadsBackTheSame()

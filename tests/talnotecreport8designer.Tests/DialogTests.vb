@@ -3,7 +3,7 @@ Imports GrapeCity.ActiveReports
 Imports GrapeCity.ActiveReports.SectionReportModel
 Imports Xunit
 
-''' <summary>Jobs 2 to 4: the alignment chooser, conditional formatting and summary functions (with
+''' <summary>The alignment chooser, conditional formatting and summary functions (with
 ''' their help), each opened from the designer's toolbar as the user does.</summary>
 Public Class DialogTests
     Private Shared Sub Choose(form As Form, combo As String, text As String)

@@ -5,7 +5,7 @@ Imports Infragistics.Shared
 Imports talnotec.win.UI
 Imports Xunit
 
-''' <summary>Job 5: the Infragistics strings of a culture go into the components' customizers.</summary>
+''' <summary>The Infragistics strings of a culture go into the components' customizers.</summary>
 Public Class LanguageTests
     <Fact>
     Public Sub EachCustomizerHoldsTheStringsOfItsResourceSetAndNothingOlder()

@@ -5,7 +5,7 @@ Imports talnotec.win.UI
 Imports Xunit
 Imports Style = talnotec.win.UI.SBWinFormUIZalrorio.pnuMessageFormStyle
 
-''' <summary>Job 1: messages, errors and questions as a plain box, the Office 2007 form and the
+''' <summary>Messages, errors and questions as a plain box, the Office 2007 form and the
 ''' Office 2013 form, with "don't show again".</summary>
 Public Class MessageBoxTests
     <Fact>

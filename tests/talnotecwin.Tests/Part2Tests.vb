@@ -9,7 +9,7 @@ Imports talnotec.win.Controls
 Imports talnotec.win.UI
 Imports Xunit
 
-''' <summary>Jobs 2, 4 and 6 of talnotec.win: the wizard, the combo helpers, styles, scaling and screens.</summary>
+''' <summary>talnotec.win's wizard, the combo helpers, styles, scaling and screens.</summary>
 Public Class Part2Tests
 
     ''' <summary>A shown form with a tab control of five pages and an SBWizard bound to it.</summary>

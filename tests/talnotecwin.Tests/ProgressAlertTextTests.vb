@@ -5,7 +5,7 @@ Imports talnotec.win.Controls
 Imports talnotec.win.UI
 Imports Xunit
 
-''' <summary>Job 3: the modal progress dialogs with Cancel, the desktop alert and formatted text.</summary>
+''' <summary>The modal progress dialogs with Cancel, the desktop alert and formatted text.</summary>
 Public Class ProgressAlertTextTests
     ''' <summary>Shows the dialog; the given action runs while it is up and tells what it saw.</summary>
     Private Shared Function ShowProgress(dialog As IProgressDialog, cancellable As Boolean, whileShown As Func(Of Form, String)) As String
