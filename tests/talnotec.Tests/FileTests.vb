@@ -49,13 +49,13 @@ Public Class FileTests
         Assert.Equal(SBErr.TalnotecErrors.enuFileNotExist, CType(err.ErrorNumber, SBErr.TalnotecErrors))
         Assert.Equal("The file " & missing & " does not exist.", err.ErrorText)
         Assert.False(SBFileAccessCheck.CanDeleteDirectory(Path.Combine(WorkDir, "no-folder"), err))
-        Assert.Equal(-999997, err.ErrorNumber)
-        Assert.Equal(-999997, SBFile.GetFileList(missing).SBErr.ErrorNumber)
+        Assert.Equal(SBErr.TalnotecErrors.enuFileNotExist, CType(err.ErrorNumber, SBErr.TalnotecErrors))
+        Assert.Equal(SBErr.TalnotecErrors.enuFileNotExist, CType(SBFile.GetFileList(missing).SBErr.ErrorNumber, SBErr.TalnotecErrors))
         Assert.True(SBFile.ReadFileToString(missing).HasError())
         Dim helper As New SBFile
         Assert.True(helper.ForceDelete(missing))
         Assert.False(helper.IsValidFileName("", True))
-        Assert.Equal(-999999, helper.SBErr.ErrorNumber)
+        Assert.Equal(SBErr.TalnotecErrors.enuGeneralError, CType(helper.SBErr.ErrorNumber, SBErr.TalnotecErrors))
         Assert.False(helper.IsValidFileName(WorkDir & "/", True))
     End Sub
 End Class

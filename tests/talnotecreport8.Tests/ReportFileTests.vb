@@ -35,11 +35,11 @@ Public Class ReportFileTests
     End Sub
 
     <Fact>
-    Public Sub AMissingReportFileGivesErrorMinus999997()
+    Public Sub AMissingReportFileGivesFileNotExist()
         Dim print As New SBReportPrint
         Dim missing = Path.Combine(Path.GetTempPath(), "NoSuchReport.rpx")
         Assert.False(print.InitializeReport(missing, True, False, Nothing))
-        Assert.Equal(-999997, print.SBErr.ErrorNumber)
+        Assert.Equal(talnotec.Common.Bus.SBErr.TalnotecErrors.enuFileNotExist, CType(print.SBErr.ErrorNumber, talnotec.Common.Bus.SBErr.TalnotecErrors))
         Assert.Contains(missing, print.SBErr.ErrorText)
         Assert.Null(print.Report)
     End Sub
