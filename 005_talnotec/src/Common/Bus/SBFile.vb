@@ -95,8 +95,6 @@ Public Class SBFile
                 Dim vArray(vLuku - 1) As Byte
                 vFileStream.Read(vArray, 0, vLuku)
                 vReturnValue.ReturnValue = vArray
-                vFileStream.Close()
-                vFileStream.Dispose()
             End Using
         Catch ex As Exception
             vReturnValue.ReturnValue = Nothing

@@ -193,8 +193,7 @@ Namespace DB.SQL
         ''' back as "1e3". Non-numbers throw ArgumentException.
         ''' </summary>
         Private Shared Function SQLNumeroArvo(ByVal vArvo As String) As String
-            Dim ldArvo As Decimal
-            If Not Decimal.TryParse(vArvo, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, ldArvo) Then
+            If Not SQLOnkoNumeroArvo(vArvo) Then
                 Throw New ArgumentException("Invalid numeric search value: " & vArvo)
             End If
             Return vArvo
