@@ -93,9 +93,10 @@ Public Class SBDB
         ' Viimeinen id on id, jota myöhemmin ei voi enää käyttää.
         For Each row As DataRowView In voRows
             ' Both calls share vIDArvo, so IDs generated for inserted rows keep rising across
-            ' the whole view.
+            ' the whole view. The update names no ID column, so its ID parameter takes the row's
+            ' own ID.
             Using Lret As SBFunctionResult(Of Integer) = SBDB.CommandExecuteInsertID(voUpdateCommand, row.Row,
-                                                                                    vIDTableName, vIDColumnName,
+                                                                                    vIDTableName, Nothing,
                                                                                     voColumnMappingList,
                                                                                     vSetNewIDToDatatable, vIDArvo)
                 If Not (Lret.HasError) Then
@@ -209,7 +210,7 @@ Public Class SBDB
                         vIDArvo = vrIDArvo + 1
                     Else
                         Using LRet2 As SBFunctionResult(Of Integer) = SBDB.GetMaxID(vIDTableName, vIDColumnName,
-                                                                                    voCommand.Connection)
+                                                                                    voCommand.Connection, voCommand.Transaction)
                             If (Not (LRet2.HasError)) Then
                                 vIDArvo = LRet2.ReturnValue
                             Else

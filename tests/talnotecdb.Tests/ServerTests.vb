@@ -80,6 +80,21 @@ Public Class ServerTests
         Assert.Equal(2, SBDB.CommandExecuteUpdateOrInsert(update, insert, rows.DefaultView, "Item", "ID", Nothing, True).ReturnValue)
         Assert.Equal("Apricot", SBDB.ReadOneValueFromDB("Item", "Name", "ID = 1", conn).ReturnValue)
         Assert.Equal("Date", SBDB.ReadOneValueFromDB("Item", "Name", "ID = 4", conn).ReturnValue)
+
+        ' An update by ID matches the row's own ID, and a command in a transaction reads the MAX in it.
+        Dim updateByID As New SqlCommand("UPDATE Item SET Name = @Name WHERE ID = @ID", conn)
+        updateByID.Parameters.Add("@Name", SqlDbType.NVarChar, 50, "Name")
+        updateByID.Parameters.Add("@ID", SqlDbType.Int, 4, "ID")
+        rows.Rows.Clear()
+        rows.Rows.Add(4, "E", "Dried date")
+        Assert.Equal(1, SBDB.CommandExecuteUpdateOrInsert(updateByID, insert, rows.DefaultView, "Item", "ID", Nothing, True).ReturnValue)
+        Assert.Equal("Dried date", SBDB.ReadOneValueFromDB("Item", "Name", "ID = 4", conn).ReturnValue)
+        Using trans As SqlTransaction = conn.BeginTransaction()
+            insert.Transaction = trans
+            Assert.Equal(1, SBDB.CommandExecuteInsertID(insert, rows.DefaultView, "Item", "ID", Nothing, True).ReturnValue)
+            trans.Commit()
+        End Using
+        Assert.Equal(5, rows.Rows(0)("ID"))
     End Sub
 
     <Fact>
