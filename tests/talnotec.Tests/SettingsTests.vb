@@ -40,8 +40,7 @@ Public Class SettingsTests
     Public Sub StringsPassBetweenTheOlderAndNewerSettingsClasses()
         Dim file As String = Path.Combine(WorkDir, "shared-settings.xml")
         Using old As New SBSettingsXMLIO(file, "app")
-            old.HaeAsetuksetArvo("Db", "Name", "")
-            old.AsetaAsetuksetArvo("Db", "Name", "alpha")
+            Assert.True(old.AsetaAsetuksetArvo("Db", "Name", "alpha"))
             old.SaveSettings()
         End Using
         Using settings As New SBSettingsXMLIO2(file, "ZalrorioSettings", "app")

@@ -74,5 +74,10 @@ Public Class UtilityTests
         Assert.True(timer.IsTimeForTask(start.AddMilliseconds(2100)))
         timer.StopX()
         Assert.False(timer.IsTimeForTask(start.AddDays(1)))
+        ' A count given to Start limits that mode the same way.
+        timer.Start(start.AddDays(1), SBTimerHandlerBase.enuTimerHandlerMode.eniFast, 2)
+        Assert.True(timer.IsTimeForTask(start.AddDays(1)))
+        Assert.True(timer.IsTimeForTask(start.AddDays(1).AddMilliseconds(100)))
+        Assert.False(timer.IsTimeForTask(start.AddDays(1).AddMilliseconds(200)))
     End Sub
 End Class

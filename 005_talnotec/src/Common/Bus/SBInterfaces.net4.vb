@@ -110,7 +110,9 @@ Namespace Common.Bus
                 vReturnedBitmap.Save(vDestImageNameWithpath, vReturnedBitmap.RawFormat)
 
 
-                ' Return results.
+                ' Return results. Disposing the source image releases its file.
+                vReturnedBitmap.Dispose()
+                SBImage.Dispose()
                 vReturnedBitmap = Nothing
                 vRetBool = True
                 Return True
@@ -119,6 +121,7 @@ Namespace Common.Bus
                 vRetBool = False
             End Try
 
+            If Not IsNothing(SBImage) Then SBImage.Dispose()
             SBImage = Nothing
             Return vRetBool
         End Function
@@ -364,6 +367,11 @@ Namespace Common.Bus
             Dim vRow As Data.DataRow
             Dim vTable As Data.DataTable
 
+            ' Loaded on first use, as HaeAsetuksetArvo does.
+            If IsNothing(proSettingsReco) = True Then
+                proSettingsReco = New DataSet
+                If SettingsRecoFill(proSettingsReco) = False Then proSettingsReco = Nothing : Return False
+            End If
             If SettingsRecoFilter(proSettingsReco, vSection, prConfKey, vKey) = True Then
                 vTable = proSettingsReco.Tables("ZalrorioSettings")
                 If vTable.DefaultView.Count > 0 Then
@@ -484,6 +492,7 @@ Namespace Common.Bus
             End If
 
             prSelctedMode = vMode
+            prIntervalCount(CInt(vMode)) = vCount
 
         End Sub
 
