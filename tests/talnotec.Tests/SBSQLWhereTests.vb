@@ -23,6 +23,16 @@ Public Class SBSQLWhereTests
     End Sub
 
     <Fact>
+    Public Sub DateConditionsWorkAsRowFilters()
+        Dim table As New DataTable()
+        table.Columns.Add("Born", GetType(Date))
+        table.Rows.Add(#1/2/2024#)
+        table.Rows.Add(#3/4/2024#)
+        Assert.Single(table.Select(SBSQLWhere.CreateSearchCondition("Born", "1/2/2024", SBSQLWhere.pnuTextType.enuDate, False, SBSQLWhere.pnuSeachType.enuRowFilter)))
+        Assert.Single(table.Select(SBSQLWhere.CreateSearchCondition("Born", "1/1/2024-2/1/2024", SBSQLWhere.pnuTextType.enuDate, False, SBSQLWhere.pnuSeachType.enuRowFilter)))
+    End Sub
+
+    <Fact>
     Public Sub SqlConditionsUseInLikeAndRanges()
         Assert.Equal("((Id IN (7)) OR (Id >= 2 and Id <= 4))", SBSQLWhere.CreateSearchCondition("Id", "4-2,7", SBSQLWhere.pnuTextType.enuInteger, False, SBSQLWhere.pnuSeachType.enuSQL))
         Assert.Equal("((Name IN (N'O''Neil')) OR (Name like N'Ber%'))", SBSQLWhere.CreateSearchCondition("Name", "Ber%,O'Neil", SBSQLWhere.pnuTextType.enuString, False, SBSQLWhere.pnuSeachType.enuSQL))

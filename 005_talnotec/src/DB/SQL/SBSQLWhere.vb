@@ -51,9 +51,10 @@ Namespace DB.SQL
             Dim lctesti_suora As String = ""
             Dim llOnko_tahtiKriteeri As Boolean   'tahtikriteeri sisältää yhdysmerkin
 
-            ' Only enuDate wraps the field in FORMATPVM(...), and every comparison then applies to
-            ' that expression. enuDateWithoutTime compares the column as it is.
-            If vType = pnuTextType.enuDate Then
+            ' Only enuDate in SQL wraps the field in FORMATPVM(...), and every comparison then
+            ' applies to that expression. enuDateWithoutTime, and a row filter, which knows no such
+            ' function, compare the column as it is.
+            If vType = pnuTextType.enuDate AndAlso vSeachType <> pnuSeachType.enuRowFilter Then
                 valiKentta = "FORMATPVM(" & valiKentta & ")"
 
             End If
@@ -111,11 +112,11 @@ Namespace DB.SQL
                                     Exit Select
 
                                 Case pnuTextType.enuDate
-                                    lctesti2 = SBFormat.RecoToSQL_Date(laosat(li1), False, enuFormatDatabasetype.eniSQLServer)
+                                    lctesti2 = SBFormat.RecoToSQL_Date(laosat(li1), False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
                                     Exit Select
 
                                 Case pnuTextType.enuDateWithoutTime
-                                    lctesti2 = SBFormat.RecoToSQL_Date(laosat(li1), False, enuFormatDatabasetype.eniSQLServer)
+                                    lctesti2 = SBFormat.RecoToSQL_Date(laosat(li1), False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
                                     Exit Select
                             End Select
 
@@ -246,12 +247,12 @@ Namespace DB.SQL
 
                         Exit Select
                     Case pnuTextType.enuDate
-                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, enuFormatDatabasetype.eniSQLServer)
-                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, enuFormatDatabasetype.eniSQLServer)
+                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
+                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
                         Exit Select
                     Case pnuTextType.enuDateWithoutTime
-                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, enuFormatDatabasetype.eniSQLServer)
-                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, enuFormatDatabasetype.eniSQLServer)
+                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
+                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
                         Exit Select
                 End Select
                 lcPalaute = valiKentta & " >= " & lctesti1 & " and " & valiKentta & " <= " & lctesti2
@@ -273,10 +274,10 @@ Namespace DB.SQL
 
                         Exit Select
                     Case pnuTextType.enuDate
-                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, enuFormatDatabasetype.eniSQLServer)
+                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
                         Exit Select
                     Case pnuTextType.enuDateWithoutTime
-                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, enuFormatDatabasetype.eniSQLServer)
+                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
                         Exit Select
                 End Select
                 lcPalaute = valiKentta & " >= " & lctesti1
@@ -300,10 +301,10 @@ Namespace DB.SQL
 
                         Exit Select
                     Case pnuTextType.enuDate
-                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, enuFormatDatabasetype.eniSQLServer)
+                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
                         Exit Select
                     Case pnuTextType.enuDateWithoutTime
-                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, enuFormatDatabasetype.eniSQLServer)
+                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
                         Exit Select
                 End Select
                 lcPalaute = valiKentta & " <= " & lctesti2
@@ -355,10 +356,10 @@ Namespace DB.SQL
 
                             Exit Select
                         Case pnuTextType.enuDate
-                            lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, enuFormatDatabasetype.eniSQLServer)
+                            lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
                             Exit Select
                         Case pnuTextType.enuDateWithoutTime
-                            lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, enuFormatDatabasetype.eniSQLServer)
+                            lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
                             Exit Select
                     End Select
                     lcPalaute = lcPalaute & valiKentta & " = " & lctesti1 & " or "
