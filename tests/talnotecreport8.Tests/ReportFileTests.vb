@@ -16,6 +16,10 @@ Public Class ReportFileTests
         Dim print As New SBReportPrint
         Assert.True(print.InitializeReport(Rpx, True, False, Nothing))
         Assert.Equal({"Customer", "Since"}, print.Parameters.Keys)
+        ' A string parameter without a value is passed on as it is.
+        print.Parameters("Customer").Value(ValueType.eniString) = Nothing
+        print.PrintReport()
+        Assert.Null(print.Report.Parameters("Customer").Value)
         print.Parameters("Customer").Value(ValueType.eniString) = "Kaisa Korhonen"
         print.PrintReport()
         Assert.Equal("Kaisa Korhonen", print.Report.Parameters("Customer").Value)

@@ -442,7 +442,7 @@ Public Class SBReportPrintParameter
                 Case enuPrintReportParameterValueType.eniDate
                     Return prValueDate.ToString
                 Case enuPrintReportParameterValueType.eniString
-                    Return prValueString.ToString
+                    Return prValueString
                 Case Else
                     Return ""
             End Select
