@@ -183,4 +183,13 @@ Public Class DesignerTests
             Assert.Equal(before, File.ReadAllText(rpx))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TwoTextBoxesWithDifferentTextsShowNoText()
+        Using form = OpenDesigner(CityOrdersReport())
+            Dim detail = form.ActiveReport.Sections("Detail1")
+            Perform(Surface(form), "SetSelection", New List(Of Object) From {detail.Controls("txtName"), detail.Controls("txtAmount")})
+            Assert.Equal("", Find(Of Windows.Forms.TextBox)(form, "txtText").Text)
+        End Using
+    End Sub
 End Class

@@ -257,6 +257,7 @@ Public Class ActiveReportsDesigner
                                      ByRef vrPictureAlignmentFound As Boolean, ByRef vrImageFound As Boolean, ByRef vrTextFound As Boolean, ByRef vrSameTextFound As Boolean,
                                      ByRef vrLineColorFound As Boolean)
 
+        Dim vText As String = ""
         For Each vControl As Object In voSelection
             Dim vProperties() As System.Reflection.PropertyInfo = vControl.GetType().GetProperties()
             Dim vFontExists As Boolean = False
@@ -266,7 +267,6 @@ Public Class ActiveReportsDesigner
             Dim vTextExists As Boolean = False
             Dim vImageExists As Boolean = False
             Dim vSameTextExists As Boolean = False
-            Dim vText As String = ""
             Dim vLineColorExists As Boolean = False
 
             For Each vProperty As System.Reflection.PropertyInfo In vProperties
