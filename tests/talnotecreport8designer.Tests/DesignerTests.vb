@@ -192,4 +192,11 @@ Public Class DesignerTests
             Assert.Equal("", Find(Of Windows.Forms.TextBox)(form, "txtText").Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub WithNothingSelectedTheDivButtonsAreDisabled()
+        Using form = OpenDesigner(CityOrdersReport())
+            Assert.False(ToolButton(form, "tbbDivLeft").Enabled)
+        End Using
+    End Sub
 End Class

@@ -172,9 +172,9 @@ Public Class ActiveReportsDesigner
     End Sub
 
     Private Sub UpdateDivs()
-        ChangeDivStatus(True)
-        ' One selected object that is not an ARControl disables every Div button. The Div subs
-        ' loop over the selection typed as ARControl.
+        ChangeDivStatus(Designer1.Selection.Count > 0)
+        ' An empty selection, or one selected object that is not an ARControl, disables every Div
+        ' button. The Div subs read Selection(0) and loop over the selection typed as ARControl.
         For Each vControl As Object In Designer1.Selection
             If Not GetType(ARControl).IsAssignableFrom(vControl.GetType) Then
                 ChangeDivStatus(False)
