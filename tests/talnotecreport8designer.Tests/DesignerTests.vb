@@ -199,4 +199,14 @@ Public Class DesignerTests
             Assert.False(ToolButton(form, "tbbDivLeft").Enabled)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub DeletingTheSelectedPictureDisablesTheAlignmentChooser()
+        Using form = OpenDesigner(CityOrdersReport())
+            Pick(form, "picLogo")
+            Assert.True(ToolButton(form, "tbbAlignChooser").Enabled)
+            Press(form, "tbbDelete")
+            Assert.False(ToolButton(form, "tbbAlignChooser").Enabled)
+        End Using
+    End Sub
 End Class

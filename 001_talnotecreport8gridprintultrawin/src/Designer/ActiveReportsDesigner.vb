@@ -41,7 +41,7 @@ Public Class ActiveReportsDesigner
         'Toolbar text
         clsBUltraWinGridPrintTools.PopulateComboBoxWithFontFamilies(cmbFonts)
         ' The combos are filled before UpdateToolBarText, which selects entries in them. With an
-        ' empty selection that call returns at once.
+        ' empty selection that call only disables the alignment chooser.
         clsBUltraWinGridPrintTools.PopulateComboBoxWithFontSizes(cmbFontSize)
 
         'Toolbar Layout
@@ -213,9 +213,12 @@ Public Class ActiveReportsDesigner
         Dim vTextFound As Boolean = True, vImageFound As Boolean = True, vSameTextFound As Boolean = True, vLineColorFound As Boolean = True
 
         vSelection = Designer1.Selection
-        ' On an empty selection the toolbar keeps its previous state, and prLaunchEvents stays
-        ' True.
-        If Designer1.Selection.Count <= 0 Then Return
+        ' On an empty selection the toolbar keeps its previous state, except the alignment chooser,
+        ' which opens on Selection(0), and prLaunchEvents stays True.
+        If Designer1.Selection.Count <= 0 Then
+            ChangeAlignmentEnabled(False)
+            Return
+        End If
         ' Setting the combo boxes below raises SelectedIndexChanged. With this flag False the
         ' handlers do not write fonts back into the selection. It is set True again at the end.
         prLaunchEvents = False
