@@ -209,4 +209,14 @@ Public Class DesignerTests
             Assert.False(ToolButton(form, "tbbAlignChooser").Enabled)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub BoldOnAPictureAfterATextBoxChangesNothing()
+        Using form = OpenDesigner(CityOrdersReport())
+            Pick(form, "txtName")
+            Pick(form, "picLogo")
+            Press(form, "tbbBold")
+            Assert.False(ToolButton(form, "tbbBold").Pushed)
+        End Using
+    End Sub
 End Class

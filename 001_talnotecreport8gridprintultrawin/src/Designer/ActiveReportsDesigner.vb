@@ -545,8 +545,9 @@ Public Class ActiveReportsDesigner
             ' The style is rebuilt from Regular, so it ends up exactly matching the four buttons.
             ' Example: Bold and Underline pushed gives Bold|Underline and drops any Italic the
             ' control had.
-            vNewStyle = New Font(clsBUltraWinGridPrintTools.GetFont(oSection), FontStyle.Regular)
+            vNewStyle = clsBUltraWinGridPrintTools.GetFont(oSection)
             If vNewStyle Is Nothing Then Return
+            vNewStyle = New Font(vNewStyle, FontStyle.Regular)
             If vBold Then vNewStyle = New Font(vNewStyle, vNewStyle.Style Or FontStyle.Bold)
             If vItalic Then vNewStyle = New Font(vNewStyle, vNewStyle.Style Or FontStyle.Italic)
             If vUnderline Then vNewStyle = New Font(vNewStyle, vNewStyle.Style Or FontStyle.Underline)
