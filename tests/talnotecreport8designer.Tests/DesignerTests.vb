@@ -183,4 +183,40 @@ Public Class DesignerTests
             Assert.Equal(before, File.ReadAllText(rpx))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TwoTextBoxesWithDifferentTextsShowNoText()
+        Using form = OpenDesigner(CityOrdersReport())
+            Dim detail = form.ActiveReport.Sections("Detail1")
+            Perform(Surface(form), "SetSelection", New List(Of Object) From {detail.Controls("txtName"), detail.Controls("txtAmount")})
+            Assert.Equal("", Find(Of Windows.Forms.TextBox)(form, "txtText").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WithNothingSelectedTheDivButtonsAreDisabled()
+        Using form = OpenDesigner(CityOrdersReport())
+            Assert.False(ToolButton(form, "tbbDivLeft").Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeletingTheSelectedPictureDisablesTheAlignmentChooser()
+        Using form = OpenDesigner(CityOrdersReport())
+            Pick(form, "picLogo")
+            Assert.True(ToolButton(form, "tbbAlignChooser").Enabled)
+            Press(form, "tbbDelete")
+            Assert.False(ToolButton(form, "tbbAlignChooser").Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BoldOnAPictureAfterATextBoxChangesNothing()
+        Using form = OpenDesigner(CityOrdersReport())
+            Pick(form, "txtName")
+            Pick(form, "picLogo")
+            Press(form, "tbbBold")
+            Assert.False(ToolButton(form, "tbbBold").Pushed)
+        End Using
+    End Sub
 End Class

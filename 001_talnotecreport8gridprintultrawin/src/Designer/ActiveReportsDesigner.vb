@@ -41,7 +41,7 @@ Public Class ActiveReportsDesigner
         'Toolbar text
         clsBUltraWinGridPrintTools.PopulateComboBoxWithFontFamilies(cmbFonts)
         ' The combos are filled before UpdateToolBarText, which selects entries in them. With an
-        ' empty selection that call returns at once.
+        ' empty selection that call only disables the alignment chooser.
         clsBUltraWinGridPrintTools.PopulateComboBoxWithFontSizes(cmbFontSize)
 
         'Toolbar Layout
@@ -172,9 +172,9 @@ Public Class ActiveReportsDesigner
     End Sub
 
     Private Sub UpdateDivs()
-        ChangeDivStatus(True)
-        ' One selected object that is not an ARControl disables every Div button. The Div subs
-        ' loop over the selection typed as ARControl.
+        ChangeDivStatus(Designer1.Selection.Count > 0)
+        ' An empty selection, or one selected object that is not an ARControl, disables every Div
+        ' button. The Div subs read Selection(0) and loop over the selection typed as ARControl.
         For Each vControl As Object In Designer1.Selection
             If Not GetType(ARControl).IsAssignableFrom(vControl.GetType) Then
                 ChangeDivStatus(False)
@@ -213,9 +213,12 @@ Public Class ActiveReportsDesigner
         Dim vTextFound As Boolean = True, vImageFound As Boolean = True, vSameTextFound As Boolean = True, vLineColorFound As Boolean = True
 
         vSelection = Designer1.Selection
-        ' On an empty selection the toolbar keeps its previous state, and prLaunchEvents stays
-        ' True.
-        If Designer1.Selection.Count <= 0 Then Return
+        ' On an empty selection the toolbar keeps its previous state, except the alignment chooser,
+        ' which opens on Selection(0), and prLaunchEvents stays True.
+        If Designer1.Selection.Count <= 0 Then
+            ChangeAlignmentEnabled(False)
+            Return
+        End If
         ' Setting the combo boxes below raises SelectedIndexChanged. With this flag False the
         ' handlers do not write fonts back into the selection. It is set True again at the end.
         prLaunchEvents = False
@@ -257,6 +260,7 @@ Public Class ActiveReportsDesigner
                                      ByRef vrPictureAlignmentFound As Boolean, ByRef vrImageFound As Boolean, ByRef vrTextFound As Boolean, ByRef vrSameTextFound As Boolean,
                                      ByRef vrLineColorFound As Boolean)
 
+        Dim vText As String = ""
         For Each vControl As Object In voSelection
             Dim vProperties() As System.Reflection.PropertyInfo = vControl.GetType().GetProperties()
             Dim vFontExists As Boolean = False
@@ -266,7 +270,6 @@ Public Class ActiveReportsDesigner
             Dim vTextExists As Boolean = False
             Dim vImageExists As Boolean = False
             Dim vSameTextExists As Boolean = False
-            Dim vText As String = ""
             Dim vLineColorExists As Boolean = False
 
             For Each vProperty As System.Reflection.PropertyInfo In vProperties
@@ -542,8 +545,9 @@ Public Class ActiveReportsDesigner
             ' The style is rebuilt from Regular, so it ends up exactly matching the four buttons.
             ' Example: Bold and Underline pushed gives Bold|Underline and drops any Italic the
             ' control had.
-            vNewStyle = New Font(clsBUltraWinGridPrintTools.GetFont(oSection), FontStyle.Regular)
+            vNewStyle = clsBUltraWinGridPrintTools.GetFont(oSection)
             If vNewStyle Is Nothing Then Return
+            vNewStyle = New Font(vNewStyle, FontStyle.Regular)
             If vBold Then vNewStyle = New Font(vNewStyle, vNewStyle.Style Or FontStyle.Bold)
             If vItalic Then vNewStyle = New Font(vNewStyle, vNewStyle.Style Or FontStyle.Italic)
             If vUnderline Then vNewStyle = New Font(vNewStyle, vNewStyle.Style Or FontStyle.Underline)
