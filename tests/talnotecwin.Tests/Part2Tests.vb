@@ -99,6 +99,28 @@ Public Class Part2Tests
         End Using
     End Sub
 
+    ''' <summary>Shows a five-page wizard on form, with no handlers of its own.</summary>
+    Private Shared Function BareWizard(form As Form) As SBWizard
+        Dim tabs As New UltraTabControl, wizard As New SBWizard With {.Dock = DockStyle.Bottom}
+        For i = 0 To 4
+            tabs.TabPages.Add("Page " & i)
+        Next
+        form.Controls.AddRange({tabs, wizard})
+        form.Show()
+        Assert.True(wizard.InitializeWizard(tabs, Nothing))
+        Return wizard
+    End Function
+
+    <Fact>
+    Public Sub WizardNextMovesOnWithNoInputCheck()
+        Using form As New Form
+            Dim wizard = BareWizard(form)
+            wizard.SelectedPage = 1
+            CType(wizard.Controls("cmdNext"), Button).PerformClick()
+            Assert.Equal(2, wizard.SelectedPage)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub WizardDoesNotStartOnAnEmptyRoute()
         Using host As New WizardHost

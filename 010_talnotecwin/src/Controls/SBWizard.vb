@@ -764,11 +764,10 @@ Public Class SBWizard
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function CheckInput(ByVal vPageNro As Integer) As Boolean
-        Dim blnReturn As Boolean = True
+        Dim blnReturn As Boolean = False
         RaiseEvent PageInputCheck(proTabs.Tabs(vPageNro), blnReturn)
-        ' vCancel is passed in already True, so a handler must set it to False to let Next move
-        ' on. With no PageInputCheck handler attached, this returns False and Next stays on the
-        ' page. cmdFinish_Click starts with False, the opposite default.
+        ' vCancel is passed in False, as in cmdFinish_Click, so a handler only sets it to True to
+        ' keep Next on the page. With no PageInputCheck handler attached, Next moves on.
         Return IIf(blnReturn = True, False, True)
     End Function
 
