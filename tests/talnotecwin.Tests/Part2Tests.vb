@@ -100,13 +100,14 @@ Public Class Part2Tests
     End Sub
 
     ''' <summary>Shows a five-page wizard on form, with no handlers of its own.</summary>
-    Private Shared Function BareWizard(form As Form) As SBWizard
+    Private Shared Function BareWizard(form As Form, Optional fill As SBWizard.FillPageEventHandler = Nothing) As SBWizard
         Dim tabs As New UltraTabControl, wizard As New SBWizard With {.Dock = DockStyle.Bottom}
         For i = 0 To 4
             tabs.TabPages.Add("Page " & i)
         Next
         form.Controls.AddRange({tabs, wizard})
         form.Show()
+        If fill IsNot Nothing Then AddHandler wizard.FillPage, fill
         Assert.True(wizard.InitializeWizard(tabs, Nothing))
         Return wizard
     End Function
@@ -118,6 +119,18 @@ Public Class Part2Tests
             wizard.SelectedPage = 1
             CType(wizard.Controls("cmdNext"), Button).PerformClick()
             Assert.Equal(2, wizard.SelectedPage)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WizardBackToAnAlwaysSkippedFirstPageStaysOnTheSecond()
+        Using form As New Form
+            Dim wizard = BareWizard(form, Sub(tab As UltraTab, first As Boolean, forward As Boolean, ByRef action As SBWizard.SBWizardPageFillAction)
+                                              If tab.Index = 0 Then action = SBWizard.SBWizardPageFillAction.enuSkipAlways
+                                          End Sub)
+            Assert.Equal(1, wizard.SelectedPage)
+            CType(wizard.Controls("cmdPrev"), Button).PerformClick()
+            Assert.Equal(1, wizard.SelectedPage)
         End Using
     End Sub
 

@@ -432,10 +432,10 @@ Public Class SBWizard
                 blnReturn = PageSelect(GetNextTabIndex(1), True)
 
             Case SBWizardPageFillAction.enuSkipAlways
-                ' enuSkipAlways keeps moving in the direction of travel; enuSkip always moves
-                ' forward.
+                ' enuSkipAlways keeps moving in the direction of travel, but turns forward on the
+                ' first route point, which has no page before it; enuSkip always moves forward.
                 proTabs.SelectedTab = proTabs.Tabs(vPageNumber)
-                If vForward Then
+                If vForward OrElse intCurrentRouteIndex = 0 Then
                     blnReturn = PageSelect(GetNextTabIndex(1), True)
                 Else
                     blnReturn = PageSelect(GetNextTabIndex(-1), False)
