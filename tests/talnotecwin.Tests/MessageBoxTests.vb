@@ -114,6 +114,17 @@ Public Class MessageBoxTests
     End Sub
 
     <Fact>
+    Public Sub RetryQuestionsShowRetryAndPresetTheAnswerThatStops()
+        Using box As New SBOffice2013MessageBox(Nothing)
+            box.VisibleButtons(MsgBoxStyle.AbortRetryIgnore)
+            Assert.Equal(MsgBoxResult.Abort, box.MessageDialogResult)
+            Assert.Same(Find(Of Button)(box, "cmdAbort"), box.CancelButton)
+        End Using
+        WhenShown(Of SBOffice2013MessageBox)(Sub(f) Click(f, "cmdRetry"))
+        Assert.Equal(MsgBoxResult.Retry, SBWinFormUIZalrorio.ZalrorioAskQuestion("Again?", MsgBoxStyle.RetryCancel, "T", Style.eniOffice2013Form))
+    End Sub
+
+    <Fact>
     Public Sub DoNotShowAgainIsRememberedForItsOwnAnswerOnly()
         Dim remembered As Boolean = False
         ' Ticked, but answered No while Yes is the answer to remember: nothing is remembered.

@@ -36,6 +36,9 @@ Partial Class SBOffice2013MessageBox
         Me.cmdInfo = New Infragistics.Win.Misc.UltraButton()
         Me.cmdNo = New Infragistics.Win.Misc.UltraButton()
         Me.cmdYes = New Infragistics.Win.Misc.UltraButton()
+        Me.cmdIgnore = New Infragistics.Win.Misc.UltraButton()
+        Me.cmdRetry = New Infragistics.Win.Misc.UltraButton()
+        Me.cmdAbort = New Infragistics.Win.Misc.UltraButton()
         Me._SBOffice2013MessageBox_UltraFormManager_Dock_Area_Left = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
         Me._SBOffice2013MessageBox_UltraFormManager_Dock_Area_Right = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
         Me._SBOffice2013MessageBox_UltraFormManager_Dock_Area_Top = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
@@ -92,6 +95,9 @@ Partial Class SBOffice2013MessageBox
         Me.FlowLayoutPanel1.Controls.Add(Me.cmdInfo)
         Me.FlowLayoutPanel1.Controls.Add(Me.cmdNo)
         Me.FlowLayoutPanel1.Controls.Add(Me.cmdYes)
+        Me.FlowLayoutPanel1.Controls.Add(Me.cmdIgnore)
+        Me.FlowLayoutPanel1.Controls.Add(Me.cmdRetry)
+        Me.FlowLayoutPanel1.Controls.Add(Me.cmdAbort)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
         '
         'cmdCancel
@@ -118,6 +124,21 @@ Partial Class SBOffice2013MessageBox
         '
         resources.ApplyResources(Me.cmdYes, "cmdYes")
         Me.cmdYes.Name = "cmdYes"
+        '
+        'cmdIgnore
+        '
+        resources.ApplyResources(Me.cmdIgnore, "cmdIgnore")
+        Me.cmdIgnore.Name = "cmdIgnore"
+        '
+        'cmdRetry
+        '
+        resources.ApplyResources(Me.cmdRetry, "cmdRetry")
+        Me.cmdRetry.Name = "cmdRetry"
+        '
+        'cmdAbort
+        '
+        resources.ApplyResources(Me.cmdAbort, "cmdAbort")
+        Me.cmdAbort.Name = "cmdAbort"
         '
         '_SBOffice2013MessageBox_UltraFormManager_Dock_Area_Left
         '
@@ -207,6 +228,9 @@ Partial Class SBOffice2013MessageBox
     Friend WithEvents cmdInfo As Infragistics.Win.Misc.UltraButton
     Friend WithEvents cmdNo As Infragistics.Win.Misc.UltraButton
     Friend WithEvents cmdYes As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdIgnore As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdRetry As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdAbort As Infragistics.Win.Misc.UltraButton
     Friend WithEvents _SBOffice2013MessageBox_UltraFormManager_Dock_Area_Left As Infragistics.Win.UltraWinForm.UltraFormDockArea
     Friend WithEvents _SBOffice2013MessageBox_UltraFormManager_Dock_Area_Right As Infragistics.Win.UltraWinForm.UltraFormDockArea
     Friend WithEvents _SBOffice2013MessageBox_UltraFormManager_Dock_Area_Top As Infragistics.Win.UltraWinForm.UltraFormDockArea

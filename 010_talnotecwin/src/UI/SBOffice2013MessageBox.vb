@@ -34,6 +34,9 @@ Public Class SBOffice2013MessageBox
         Me.cmdNo.MinimumSize = New System.Drawing.Size(settings.ButtonWidth, settings.ButtonHeight)
         Me.cmdOk.MinimumSize = New System.Drawing.Size(settings.ButtonWidth, settings.ButtonHeight)
         Me.cmdYes.MinimumSize = New System.Drawing.Size(settings.ButtonWidth, settings.ButtonHeight)
+        Me.cmdAbort.MinimumSize = New System.Drawing.Size(settings.ButtonWidth, settings.ButtonHeight)
+        Me.cmdRetry.MinimumSize = New System.Drawing.Size(settings.ButtonWidth, settings.ButtonHeight)
+        Me.cmdIgnore.MinimumSize = New System.Drawing.Size(settings.ButtonWidth, settings.ButtonHeight)
 
         Me.cmdCancel.StyleSetName = settings.CancelButtonStyleSetName
         Me.cmdInfo.StyleSetName = settings.InfoButtonStyleSetName
@@ -170,6 +173,9 @@ Public Class SBOffice2013MessageBox
         Me.cmdCancel.Visible = False
         Me.cmdYes.Visible = False
         Me.cmdNo.Visible = False
+        Me.cmdAbort.Visible = False
+        Me.cmdRetry.Visible = False
+        Me.cmdIgnore.Visible = False
 
         lIntVbButtons = vStyle
 
@@ -216,6 +222,21 @@ Public Class SBOffice2013MessageBox
                 Me.CancelButton = Me.cmdCancel
                 MessageDialogResult = MsgBoxResult.Cancel
                 SetFocusToButton(vStyle, cmdYes, cmdNo, cmdCancel)
+            Case 2
+                Me.cmdAbort.Visible = True
+                Me.cmdRetry.Visible = True
+                Me.cmdIgnore.Visible = True
+                Me.AcceptButton = Me.cmdAbort
+                Me.CancelButton = Me.cmdAbort
+                MessageDialogResult = MsgBoxResult.Abort
+                SetFocusToButton(vStyle, cmdAbort, cmdRetry, cmdIgnore)
+            Case 5
+                Me.cmdRetry.Visible = True
+                Me.cmdCancel.Visible = True
+                Me.AcceptButton = Me.cmdCancel
+                Me.CancelButton = Me.cmdCancel
+                MessageDialogResult = MsgBoxResult.Cancel
+                SetFocusToButton(vStyle, cmdRetry, cmdCancel, Nothing)
         End Select
 
         ' MoreInfoText must be set, and not Nothing, before ShowMessageBox or ShowQuestion,
@@ -272,6 +293,21 @@ Public Class SBOffice2013MessageBox
 
     Private Sub cmdNo_Click(sender As Object, e As EventArgs) Handles cmdNo.Click
         Me.MessageDialogResult = MsgBoxResult.No
+        Me.Close()
+    End Sub
+
+    Private Sub cmdAbort_Click(sender As Object, e As EventArgs) Handles cmdAbort.Click
+        Me.MessageDialogResult = MsgBoxResult.Abort
+        Me.Close()
+    End Sub
+
+    Private Sub cmdRetry_Click(sender As Object, e As EventArgs) Handles cmdRetry.Click
+        Me.MessageDialogResult = MsgBoxResult.Retry
+        Me.Close()
+    End Sub
+
+    Private Sub cmdIgnore_Click(sender As Object, e As EventArgs) Handles cmdIgnore.Click
+        Me.MessageDialogResult = MsgBoxResult.Ignore
         Me.Close()
     End Sub
 
