@@ -115,13 +115,16 @@ Public Class MessageBoxTests
 
     <Fact>
     Public Sub RetryQuestionsShowRetryAndPresetTheAnswerThatStops()
-        Using box As New SBOffice2013MessageBox(Nothing)
-            box.VisibleButtons(MsgBoxStyle.AbortRetryIgnore)
-            Assert.Equal(MsgBoxResult.Abort, box.MessageDialogResult)
-            Assert.Same(Find(Of Button)(box, "cmdAbort"), box.CancelButton)
+        Using box2007 As New SBOffice2007MessageBox, box2013 As New SBOffice2013MessageBox(Nothing)
+            box2007.VisibleButtons(MsgBoxStyle.AbortRetryIgnore)
+            box2013.VisibleButtons(MsgBoxStyle.AbortRetryIgnore)
+            Assert.Equal({MsgBoxResult.Abort, MsgBoxResult.Abort}, {box2007.MessageDialogResult, box2013.MessageDialogResult})
+            Assert.Same(Find(Of Button)(box2013, "cmdAbort"), box2013.CancelButton)
         End Using
         WhenShown(Of SBOffice2013MessageBox)(Sub(f) Click(f, "cmdRetry"))
         Assert.Equal(MsgBoxResult.Retry, SBWinFormUIZalrorio.ZalrorioAskQuestion("Again?", MsgBoxStyle.RetryCancel, "T", Style.eniOffice2013Form))
+        WhenShown(Of SBOffice2007MessageBox)(Sub(f) Click(f, "cmdRetry"))
+        Assert.Equal(MsgBoxResult.Retry, SBWinFormUIZalrorio.ZalrorioAskQuestion("Again?", MsgBoxStyle.RetryCancel, "T", Style.eniOffice2007Form))
     End Sub
 
     <Fact>

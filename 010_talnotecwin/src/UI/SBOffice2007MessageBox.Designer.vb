@@ -36,6 +36,9 @@ Partial Class SBOffice2007MessageBox
         Me.cmdInfo = New System.Windows.Forms.Button()
         Me.cmdNo = New System.Windows.Forms.Button()
         Me.cmdYes = New System.Windows.Forms.Button()
+        Me.cmdIgnore = New System.Windows.Forms.Button()
+        Me.cmdRetry = New System.Windows.Forms.Button()
+        Me.cmdAbort = New System.Windows.Forms.Button()
         Me._frmMessageBox_Toolbars_Dock_Area_Left = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
         Me.UltraToolbarsManager1 = New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(Me.components)
         Me._frmMessageBox_Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
@@ -95,6 +98,9 @@ Partial Class SBOffice2007MessageBox
         Me.FlowLayoutPanel1.Controls.Add(Me.cmdInfo)
         Me.FlowLayoutPanel1.Controls.Add(Me.cmdNo)
         Me.FlowLayoutPanel1.Controls.Add(Me.cmdYes)
+        Me.FlowLayoutPanel1.Controls.Add(Me.cmdIgnore)
+        Me.FlowLayoutPanel1.Controls.Add(Me.cmdRetry)
+        Me.FlowLayoutPanel1.Controls.Add(Me.cmdAbort)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
         '
         'cmdCancel
@@ -126,6 +132,24 @@ Partial Class SBOffice2007MessageBox
         resources.ApplyResources(Me.cmdYes, "cmdYes")
         Me.cmdYes.Name = "cmdYes"
         Me.cmdYes.UseVisualStyleBackColor = True
+        '
+        'cmdIgnore
+        '
+        resources.ApplyResources(Me.cmdIgnore, "cmdIgnore")
+        Me.cmdIgnore.Name = "cmdIgnore"
+        Me.cmdIgnore.UseVisualStyleBackColor = True
+        '
+        'cmdRetry
+        '
+        resources.ApplyResources(Me.cmdRetry, "cmdRetry")
+        Me.cmdRetry.Name = "cmdRetry"
+        Me.cmdRetry.UseVisualStyleBackColor = True
+        '
+        'cmdAbort
+        '
+        resources.ApplyResources(Me.cmdAbort, "cmdAbort")
+        Me.cmdAbort.Name = "cmdAbort"
+        Me.cmdAbort.UseVisualStyleBackColor = True
         '
         '_frmMessageBox_Toolbars_Dock_Area_Left
         '
@@ -219,6 +243,9 @@ Partial Class SBOffice2007MessageBox
     Friend WithEvents cmdCancel As System.Windows.Forms.Button
     Friend WithEvents cmdNo As System.Windows.Forms.Button
     Friend WithEvents cmdYes As System.Windows.Forms.Button
+    Friend WithEvents cmdIgnore As System.Windows.Forms.Button
+    Friend WithEvents cmdRetry As System.Windows.Forms.Button
+    Friend WithEvents cmdAbort As System.Windows.Forms.Button
     Friend WithEvents chkDoNotShow As Infragistics.Win.UltraWinEditors.UltraCheckEditor
 End Class
 End Namespace

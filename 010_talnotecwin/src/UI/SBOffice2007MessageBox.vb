@@ -302,6 +302,9 @@ Public Class SBOffice2007MessageBox
         cmdCancel.Visible = False
         cmdYes.Visible = False
         cmdNo.Visible = False
+        cmdAbort.Visible = False
+        cmdRetry.Visible = False
+        cmdIgnore.Visible = False
         '
         '---------------------------------------------------------------
         '
@@ -364,6 +367,21 @@ Public Class SBOffice2007MessageBox
                 Me.CancelButton = cmdCancel
                 MessageDialogResult = MsgBoxResult.Cancel
                 SetFocusToButton(vStyle, cmdYes, cmdNo, cmdCancel)
+            Case MsgBoxStyle.AbortRetryIgnore
+                cmdAbort.Visible = True
+                cmdRetry.Visible = True
+                cmdIgnore.Visible = True
+                Me.AcceptButton = cmdAbort
+                Me.CancelButton = cmdAbort
+                MessageDialogResult = MsgBoxResult.Abort
+                SetFocusToButton(vStyle, cmdAbort, cmdRetry, cmdIgnore)
+            Case MsgBoxStyle.RetryCancel
+                cmdRetry.Visible = True
+                cmdCancel.Visible = True
+                Me.AcceptButton = cmdCancel
+                Me.CancelButton = cmdCancel
+                MessageDialogResult = MsgBoxResult.Cancel
+                SetFocusToButton(vStyle, cmdRetry, cmdCancel, Nothing)
         End Select
         '
         '---------------------------------------------------------------
@@ -474,6 +492,21 @@ Public Class SBOffice2007MessageBox
 
     Private Sub cmdNo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdNo.Click
         MessageDialogResult = MsgBoxResult.No
+        Me.Close()
+    End Sub
+
+    Private Sub cmdAbort_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAbort.Click
+        MessageDialogResult = MsgBoxResult.Abort
+        Me.Close()
+    End Sub
+
+    Private Sub cmdRetry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdRetry.Click
+        MessageDialogResult = MsgBoxResult.Retry
+        Me.Close()
+    End Sub
+
+    Private Sub cmdIgnore_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdIgnore.Click
+        MessageDialogResult = MsgBoxResult.Ignore
         Me.Close()
     End Sub
 
