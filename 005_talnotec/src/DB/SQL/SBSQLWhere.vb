@@ -50,6 +50,8 @@ Namespace DB.SQL
             Dim lctesti_like As String = ""
             Dim lctesti_suora As String = ""
             Dim llOnko_tahtiKriteeri As Boolean   'tahtikriteeri sisältää yhdysmerkin
+            ' Dates are written for SQL Server, or as DataTable literals in a row filter.
+            Dim lnPvmTyyppi As enuFormatDatabasetype = If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer)
 
             ' Only enuDate in SQL wraps the field in FORMATPVM(...), and every comparison then
             ' applies to that expression. enuDateWithoutTime, and a row filter, which knows no such
@@ -112,11 +114,11 @@ Namespace DB.SQL
                                     Exit Select
 
                                 Case pnuTextType.enuDate
-                                    lctesti2 = SBFormat.RecoToSQL_Date(laosat(li1), False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
+                                    lctesti2 = SBFormat.RecoToSQL_Date(laosat(li1), False, lnPvmTyyppi)
                                     Exit Select
 
                                 Case pnuTextType.enuDateWithoutTime
-                                    lctesti2 = SBFormat.RecoToSQL_Date(laosat(li1), False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
+                                    lctesti2 = SBFormat.RecoToSQL_Date(laosat(li1), False, lnPvmTyyppi)
                                     Exit Select
                             End Select
 
@@ -217,6 +219,8 @@ Namespace DB.SQL
             Dim lcPalaute As String
             Dim lctesti1 As String
             Dim lctesti2 As String
+            ' Dates are written for SQL Server, or as DataTable literals in a row filter.
+            Dim lnPvmTyyppi As enuFormatDatabasetype = If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer)
 
             lctesti1 = VB.Left(valiKriteeri, InStr(valiKriteeri, VMYDB_VALIEROTIN) - 1)
             lctesti2 = VB.Right(valiKriteeri, Len(valiKriteeri) - InStr(valiKriteeri, VMYDB_VALIEROTIN))
@@ -247,12 +251,12 @@ Namespace DB.SQL
 
                         Exit Select
                     Case pnuTextType.enuDate
-                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
-                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
+                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, lnPvmTyyppi)
+                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, lnPvmTyyppi)
                         Exit Select
                     Case pnuTextType.enuDateWithoutTime
-                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
-                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
+                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, lnPvmTyyppi)
+                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, lnPvmTyyppi)
                         Exit Select
                 End Select
                 lcPalaute = valiKentta & " >= " & lctesti1 & " and " & valiKentta & " <= " & lctesti2
@@ -274,10 +278,10 @@ Namespace DB.SQL
 
                         Exit Select
                     Case pnuTextType.enuDate
-                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
+                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, lnPvmTyyppi)
                         Exit Select
                     Case pnuTextType.enuDateWithoutTime
-                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
+                        lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, lnPvmTyyppi)
                         Exit Select
                 End Select
                 lcPalaute = valiKentta & " >= " & lctesti1
@@ -301,10 +305,10 @@ Namespace DB.SQL
 
                         Exit Select
                     Case pnuTextType.enuDate
-                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
+                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, lnPvmTyyppi)
                         Exit Select
                     Case pnuTextType.enuDateWithoutTime
-                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
+                        lctesti2 = SBFormat.RecoToSQL_Date(lctesti2, False, lnPvmTyyppi)
                         Exit Select
                 End Select
                 lcPalaute = valiKentta & " <= " & lctesti2
@@ -324,6 +328,8 @@ Namespace DB.SQL
             Dim li2 As Integer
             Dim lctesti1 As String
             Dim lcteksti As String = valiKriteeri
+            ' Dates are written for SQL Server, or as DataTable literals in a row filter.
+            Dim lnPvmTyyppi As enuFormatDatabasetype = If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer)
 
             If Len(Trim(lcteksti)) Then
                 If VB.Right(lcteksti, 1) <> VMYDB_PILKKUEROTIN Then
@@ -356,10 +362,10 @@ Namespace DB.SQL
 
                             Exit Select
                         Case pnuTextType.enuDate
-                            lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
+                            lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, lnPvmTyyppi)
                             Exit Select
                         Case pnuTextType.enuDateWithoutTime
-                            lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, If(vSeachType = pnuSeachType.enuRowFilter, enuFormatDatabasetype.eniDatatable, enuFormatDatabasetype.eniSQLServer))
+                            lctesti1 = SBFormat.RecoToSQL_Date(lctesti1, False, lnPvmTyyppi)
                             Exit Select
                     End Select
                     lcPalaute = lcPalaute & valiKentta & " = " & lctesti1 & " or "
